@@ -1,0 +1,3 @@
+Friend Class EmailsSettings
+    Public Emails() As String
+End Class

@@ -1,0 +1,55 @@
+Partial Class EstateBalanceAddEditForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents MTB_MadeVolume As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitToBudjet2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Comment As System.Windows.Forms.RichTextBox
+    Friend WithEvents CB_IsDebts As System.Windows.Forms.CheckBox
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitBeforeRate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitMoneyProc As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Debts2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitNetto As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Debts1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitCost As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents MTB_DirectorPay As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ZaimKredit As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents MTB_WorkerPay As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ReserveCapital As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents MTB_NonMoney As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents MTB_AddCapital As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit5 As System.Windows.Forms.MaskedTextBox
+End Class

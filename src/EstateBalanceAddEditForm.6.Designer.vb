@@ -1,0 +1,55 @@
+Partial Class EstateBalanceAddEditForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Capital2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ZapasCostValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents MTB_MobCostValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents Label160 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents MTB_EstateNZPCostValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents MTB_IznValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitToBudjet1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents MTB_DolValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents MTB_ProfitToBudjet As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents MTB_BaseCostValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents MTB_Profit As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents MTB_RealizationVolume As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+End Class

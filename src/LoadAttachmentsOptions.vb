@@ -1,0 +1,4 @@
+Public Class LoadAttachmentsOptions
+    Public IsCopy As Boolean
+    Public IsPartWriteOff As Boolean
+End Class

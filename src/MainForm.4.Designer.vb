@@ -1,0 +1,53 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cbOktmo As System.Windows.Forms.ComboBox
+    Friend WithEvents mtbOktmoValue As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ofdImportCard As System.Windows.Forms.OpenFileDialog
+    Public WithEvents L_Apartment_Stat As System.Windows.Forms.Label
+    Public WithEvents L_Barn_Stat As System.Windows.Forms.Label
+    Public WithEvents L_Communication_Stat As System.Windows.Forms.Label
+    Public WithEvents L_Transport_Stat As System.Windows.Forms.Label
+    Public WithEvents L_Stuff_Stat As System.Windows.Forms.Label
+    Friend WithEvents btnCopyBarn As System.Windows.Forms.Button
+    Friend WithEvents btnCopyCommunication As System.Windows.Forms.Button
+    Friend WithEvents btnCopyTransport As System.Windows.Forms.Button
+    Friend WithEvents btnCopyStuff As System.Windows.Forms.Button
+    Friend WithEvents btnCopyApartment As System.Windows.Forms.Button
+    Friend WithEvents btnCopyBuilding As System.Windows.Forms.Button
+    Friend WithEvents TextBox_PostAddr_House As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_PostAddr_Description As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_PostAddr_Flat As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_PostAddr_Corpus As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_PostAddr_Building As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEmployeeDirector As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxContactAddrValueDirector As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEmloyeeSubDirector As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxContactAddrValueSubDirector As System.Windows.Forms.TextBox
+    Friend WithEvents miCopyCostOnDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tpLots As TabPage
+    Friend WithEvents tbLotParts As TabPage
+    Friend WithEvents DGV_Lot As DataGridView
+    Friend WithEvents L_Lot_Stat As Label
+    Friend WithEvents btnCopyLot As Button
+    Friend WithEvents btnDeleteLot As Button
+    Friend WithEvents btnEditLot As Button
+    Friend WithEvents btnAddLot As Button
+    Friend WithEvents DGV_LotPart As DataGridView
+    Friend WithEvents L_LotPart_Stat As Label
+End Class
