@@ -51,7 +51,7 @@ Partial Public Class MainForm
         Dim type = aType
 
         Dim Objects As XmlNodeList = XMLOrg.SelectNodes(aPath)
-        Dim statObj = ListStatsObjects.Find(Function(o) o.Type = type)
+        Dim statObj = ListStatsObjects.Find(Function(o) o.Name = type)
 
         If statObj Is Nothing Then
             Exit Sub

@@ -1,0 +1,5 @@
+' SCAFFOLD: replaced under issue 7
+Public Class PartWriteOff
+    Inherits Form
+    Public aOID As String
+End Class
