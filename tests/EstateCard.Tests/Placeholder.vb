@@ -1,2 +1,0 @@
-Public Module Placeholder
-End Module

@@ -1,0 +1,18 @@
+#!/bin/bash
+# Builds the solution and runs the tests under Mono, on Xvfb where there is no display.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build EstateCard.sln -nologo -v q
+out=tests/EstateCard.Tests/bin/Debug
+packages=$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: //')
+# The runner is copied beside the program, so that Application.StartupPath is the output folder.
+cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+if [ -z "$DISPLAY" ]; then
+  Xvfb :90 -screen 0 1400x1000x24 >/dev/null 2>&1 &
+  xvfb=$!
+  trap 'kill $xvfb' EXIT
+  export DISPLAY=:90
+  sleep 1
+fi
+cd "$out"
+LANG=ru_RU.UTF-8 MONO_IOMAP=all mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@"
