@@ -6,6 +6,8 @@ dotnet build EstateCard.sln -nologo -v q
 out=tests/EstateCard.Tests/bin/Debug
 packages=$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: //')
 # The runner is copied beside the program, so that Application.StartupPath is the output folder.
+# The links through which the update checkers find the data files (see src/EstateCard.vbproj).
+cp -P src/bin/Debug/data* "$out/"
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
 if [ -z "$DISPLAY" ]; then
   Xvfb :90 -screen 0 1400x1000x24 >/dev/null 2>&1 &
