@@ -24,6 +24,25 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub СоздатьToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СоздатьToolStripMenuItem.Click
+        ' As LoadFile: an edited card is offered for saving and the current Data is archived first.
+        If OrgIsEdited Then
+            Select Case MsgBox("Данные изменены! Сохранить?", vbQuestion + vbYesNoCancel)
+                Case vbCancel : Exit Sub
+                Case vbYes
+                    If Not CheckText() Then
+                        GetCheckFieldsMessage()
+                        Exit Sub
+                    End If
+                    If Not SaveOrg() Then Exit Sub
+            End Select
+        End If
+        Dim afilename As String = CStr(Date.Today) & "_" & CStr(Hour(Now())) & "-" & CStr(Minute(Now)) & "-" & CStr(Second(Now))
+        CompressZip(aPath & "\Archive\" & afilename & ".ece", aPath & "\Data", "estatecardprotect")
+        ClearRootAttachments()
+        ' The new card is the default one, with an empty history.
+        System.IO.File.Copy(aPath & "\Data\default\Org.xml", aPath & "\Data\Org.xml", True)
+        System.IO.File.Copy(aPath & "\Data\default\History.xml", aPath & "\Data\History.xml", True)
+        ReloadData()
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click

@@ -61,11 +61,11 @@ Partial Public Class UnderConstructionAddEditForm
 
     Private Sub btnAddCost_Click(sender As Object, e As EventArgs) Handles btnAddCost.Click
         ' The same ObjectName string is used for add, edit and remove of costs.
-        Utils.AddCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstructionrn"}, BCostUpdate, DCostUpdate, IsRefreshStats)
+        Utils.AddCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstruction"}, BCostUpdate, DCostUpdate, IsRefreshStats)
     End Sub
 
     Private Sub btnEditCost_Click(sender As Object, e As EventArgs) Handles btnEditCost.Click
-        Utils.UpdateCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstructionrn"}, BCostUpdate, DCostUpdate, IsRefreshStats)
+        Utils.UpdateCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstruction"}, BCostUpdate, DCostUpdate, IsRefreshStats)
     End Sub
 
     Private Sub btnEditElem_Click(sender As Object, e As EventArgs) Handles btnEditElem.Click
@@ -77,7 +77,7 @@ Partial Public Class UnderConstructionAddEditForm
 
 
     Private Sub btnDeleteCost_Click(sender As Object, e As EventArgs) Handles btnDeleteCost.Click
-        Utils.RemoveCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstructionrn"}, BCostUpdate, DCostUpdate, IsRefreshStats)
+        Utils.RemoveCost(New CostSettings With {.BtnApply = btnApply, .DGV = dgvCosts, .ObjectOID = aOID, .ObjectName = "UnderConstruction"}, BCostUpdate, DCostUpdate, IsRefreshStats)
     End Sub
     Private Sub btnDeleteElem_Click(sender As Object, e As EventArgs) Handles btnDeleteElem.Click
         Utils.RemoveConstrElem(New ConstrElemSettings With {.BtnApply = btnApply, .DGV = dgvConstrElems})
