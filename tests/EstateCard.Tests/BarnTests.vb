@@ -1,0 +1,142 @@
+Public Class BarnTests
+
+    ' Opens the Сооружения tab, so that its buttons can be clicked.
+    Private Shared Function StartOnBarns() As EstateCard.MainForm
+        Dim main = UiHarness.StartMain()
+        Dim page As Control = main.DGV_Barn
+        Do Until TypeOf page Is TabPage
+            page = page.Parent
+        Loop
+        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
+        UiHarness.DoEventsFor(100)
+        Return main
+    End Function
+
+    ' Runs steps in the next barn dialog. They run after the harness has handed the dialog over,
+    ' so that the dialogs they open in turn are answered too.
+    Private Shared Sub OnBarn(steps As Action(Of EstateCard.BarnAddEditForm))
+        UiHarness.OnDialog(Of EstateCard.BarnAddEditForm)(Sub(f) f.BeginInvoke(Sub() steps(f)))
+    End Sub
+
+    Private Shared Sub AddBarn(main As EstateCard.MainForm, name As String, inventoryNo As String)
+        OnBarn(Sub(f)
+                   f.TextBoxName.Text = name
+                   f.TextBoxInventaryNo.Text = inventoryNo
+                   f.Button1.PerformClick()
+               End Sub)
+        UiHarness.Click(main, "Button4")
+    End Sub
+
+    Private Shared Function Barns(main As EstateCard.MainForm) As XmlNodeList
+        Return main.XMLOrg.SelectNodes("meta/Barns/Barn")
+    End Function
+
+    <Fact>
+    Public Sub AddedBarnGetsItsRowAndCounts()
+        Dim main = StartOnBarns()
+        AddBarn(main, "Склад", "И-1")
+
+        Assert.Equal(1, Barns(main).Count)
+        Assert.Equal("И-1", Barns(main)(0)("InventaryNo").InnerText)
+        Assert.Equal("Склад", main.DGV_Barn.Rows(0).Cells(1).Value)
+        Assert.Equal(Barns(main)(0)("OID").InnerText, main.DGV_Barn.Rows(0).Cells(0).Value)
+        Assert.StartsWith("Объектов 1 из 1.", main.L_Barn_Stat.Text)
+        Assert.Empty(UiHarness.Unexpected)
+    End Sub
+
+    <Fact>
+    Public Sub EditedBarnKeepsItsCostLawAndAttachment()
+        Dim main = StartOnBarns()
+        AddBarn(main, "Склад", "И-1")
+        Dim file = Path.Combine(Path.GetTempPath(), "plan.txt")
+        IO.File.WriteAllText(file, "план")
+
+        OnBarn(Sub(f)
+                   f.rtbChangeReason.Text = "Оценка"
+                   f.Button4.PerformClick()
+                   f.btnAddLaw.PerformClick()
+                   f.btnAddAttachment.PerformClick()
+                   f.Button1.PerformClick()
+               End Sub)
+        UiHarness.OnDialog(Of EstateCard.FormCost)(Sub(c)
+                                                        c.ComboBox4.SelectedIndex = 1
+                                                        c.MaskedTextBox5.Text = "1000"
+                                                        c.DateTimePicker1.Value = New Date(2024, 1, 1)
+                                                        c.Button2.PerformClick()
+                                                    End Sub)
+        UiHarness.OnDialog(Of EstateCard.LawForm)(Sub(l)
+                                                       l.cbLawKind.SelectedIndex = 0
+                                                       l.dtpStartDate.Value = New Date(2024, 1, 1)
+                                                       l.btnOk.PerformClick()
+                                                   End Sub)
+        UiHarness.OnDialog(Of EstateCard.AttachmentForm)(Sub(a) a.BeginInvoke(Sub()
+                                                                                  a.btnLoad.PerformClick()
+                                                                                  a.btnApply.PerformClick()
+                                                                              End Sub))
+        UiHarness.OnFileDialog(file)
+        UiHarness.Click(main, "Button5")
+
+        Dim barn = Barns(main)(0)
+        Assert.Equal("Оценка", barn("ChangeReason").InnerText)
+        Assert.Equal("1000", barn.SelectSingleNode("EstateCostOnDates/EstateCostOnDate/BalanceCostValue").InnerText)
+        Assert.Equal(1, barn.SelectNodes("Laws/Law").Count)
+        Assert.Equal("000000001880", barn.SelectSingleNode("Attachments/Attachment/ObjectKindID").InnerText)
+        Assert.Equal("plan.txt", barn.SelectSingleNode("Attachments/Attachment/FileName").InnerText)
+        Assert.StartsWith("1000 /", CStr(main.DGV_Barn.Rows(0).Cells(7).Value))
+        Assert.Contains("Стоимость (действ./ост.): 1000 / 0р.", main.L_Barn_Stat.Text)
+        Assert.Empty(UiHarness.Messages)
+        Assert.Empty(UiHarness.Unexpected)
+    End Sub
+
+    <Fact>
+    Public Sub CopiedBarnIsSavedWithoutItsNumbers()
+        Dim main = StartOnBarns()
+        AddBarn(main, "Склад", "И-1")
+
+        OnBarn(Sub(f) f.Button1.PerformClick())
+        UiHarness.Click(main, "btnCopyBarn")
+
+        Assert.Equal(2, Barns(main).Count)
+        Assert.Equal("Склад", Barns(main)(1)("Name").InnerText)
+        Assert.Equal("", Barns(main)(1)("InventaryNo").InnerText)
+        Assert.Equal(2, main.DGV_Barn.Rows.Count)
+        Assert.StartsWith("Объектов 2 из 2.", main.L_Barn_Stat.Text)
+        ' The copy is written to the card on disk at once.
+        Dim saved As New XmlDocument
+        saved.Load(Path.Combine(UiHarness.AppDir, "Data", "Org.xml"))
+        Assert.Equal(2, saved.SelectNodes("meta/Barns/Barn").Count)
+    End Sub
+
+    <Fact>
+    Public Sub DeletedBarnLeavesTheGridAndTheStats()
+        Dim main = StartOnBarns()
+        AddBarn(main, "Склад", "И-1")
+
+        UiHarness.Answers.Enqueue(DialogResult.Yes)
+        UiHarness.Click(main, "Button6")
+
+        Assert.Equal({"Вы действительно хотите удалить запись?"}, UiHarness.Messages)
+        Assert.Equal(0, Barns(main).Count)
+        Assert.Equal(0, main.DGV_Barn.Rows.Count)
+        Assert.StartsWith("Объектов 0 из 0.", main.L_Barn_Stat.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BarnNeedsANameAndAFreeInventoryNumber()
+        Dim main = StartOnBarns()
+        AddBarn(main, "Склад", "И-1")
+
+        OnBarn(Sub(f)
+                   f.TextBoxInventaryNo.Text = "И-2"
+                   f.Button1.PerformClick()
+                   f.TextBoxName.Text = "Навес"
+                   f.TextBoxInventaryNo.Text = "И-1"
+                   f.Button1.PerformClick()
+                   f.Button2.PerformClick()
+               End Sub)
+        UiHarness.Click(main, "Button4")
+
+        Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!", "Данный инвентарный номер уже используется."}, UiHarness.Messages)
+        Assert.Equal(1, Barns(main).Count)
+    End Sub
+End Class
