@@ -724,8 +724,9 @@ Partial Class MainForm
         '
         Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Size = New System.Drawing.Size(126, 22)
-        Me.ToolStripButton3.Text = "Протокол изменений"
+        Me.ToolStripButton3.Size = New System.Drawing.Size(56, 22)
+        Me.ToolStripButton3.Text = "Протокол"
+        Me.ToolStripButton3.ToolTipText = "Протокол изменений"
         '
         'ToolStripSeparator8
         '
@@ -743,7 +744,7 @@ Partial Class MainForm
         Me.FindEdit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.FindEdit.ForeColor = System.Drawing.Color.Gray
         Me.FindEdit.Name = "FindEdit"
-        Me.FindEdit.Size = New System.Drawing.Size(250, 25)
+        Me.FindEdit.Size = New System.Drawing.Size(220, 25)
         Me.FindEdit.Text = "Поиск имущества по всем реестрам"
         '
         'FindButton
@@ -791,7 +792,7 @@ Partial Class MainForm
         Me.tscbShowInvalidCostsObjects.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.tscbShowInvalidCostsObjects.Items.AddRange(New Object() {"объекты с незаполненными стоимостями", "все объекты"})
         Me.tscbShowInvalidCostsObjects.Name = "tscbShowInvalidCostsObjects"
-        Me.tscbShowInvalidCostsObjects.Size = New System.Drawing.Size(230, 25)
+        Me.tscbShowInvalidCostsObjects.Size = New System.Drawing.Size(200, 25)
         '
         'tsbtnInvalidCostsObjectsApply
         '
@@ -818,8 +819,8 @@ Partial Class MainForm
         '
         Me.tslblInvalidCostsObjectsInfo.ForeColor = System.Drawing.SystemColors.GrayText
         Me.tslblInvalidCostsObjectsInfo.Name = "tslblInvalidCostsObjectsInfo"
-        Me.tslblInvalidCostsObjectsInfo.Size = New System.Drawing.Size(330, 22)
-        Me.tslblInvalidCostsObjectsInfo.Text = "незаполненная стоимость: нет вида, балансовой стоимости или даты"
+        Me.tslblInvalidCostsObjectsInfo.Size = New System.Drawing.Size(180, 22)
+        Me.tslblInvalidCostsObjectsInfo.Text = "(нет вида, стоимости или даты)"
         '
         'ToolStripSeparator12
         '
@@ -1405,7 +1406,7 @@ Partial Class MainForm
         Me.GroupBox2.Controls.Add(Me.Label85)
         Me.GroupBox2.Location = New System.Drawing.Point(610, 3)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(580, 318)
+        Me.GroupBox2.Size = New System.Drawing.Size(580, 320)
         Me.GroupBox2.TabIndex = 2
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Коды общероссийских классификаторов"
@@ -1477,7 +1478,7 @@ Partial Class MainForm
         'Label36
         '
         Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(6, 87)
+        Me.Label36.Location = New System.Drawing.Point(6, 85)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(41, 13)
         Me.Label36.TabIndex = 7
@@ -1486,7 +1487,7 @@ Partial Class MainForm
         'cbOktmo
         '
         Me.cbOktmo.FormattingEnabled = True
-        Me.cbOktmo.Location = New System.Drawing.Point(80, 84)
+        Me.cbOktmo.Location = New System.Drawing.Point(80, 82)
         Me.cbOktmo.Name = "cbOktmo"
         Me.cbOktmo.Size = New System.Drawing.Size(310, 21)
         Me.cbOktmo.TabIndex = 8
@@ -1494,7 +1495,7 @@ Partial Class MainForm
         'Label37
         '
         Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(398, 87)
+        Me.Label37.Location = New System.Drawing.Point(398, 85)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(28, 13)
         Me.Label37.TabIndex = 9
@@ -1502,7 +1503,7 @@ Partial Class MainForm
         '
         'mtbOktmoValue
         '
-        Me.mtbOktmoValue.Location = New System.Drawing.Point(436, 84)
+        Me.mtbOktmoValue.Location = New System.Drawing.Point(436, 82)
         Me.mtbOktmoValue.Name = "mtbOktmoValue"
         Me.mtbOktmoValue.Size = New System.Drawing.Size(130, 20)
         Me.mtbOktmoValue.TabIndex = 10
@@ -1512,7 +1513,7 @@ Partial Class MainForm
         Me.Label38.AutoSize = True
         Me.Label38.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label38.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label38.Location = New System.Drawing.Point(80, 107)
+        Me.Label38.Location = New System.Drawing.Point(80, 105)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(342, 13)
         Me.Label38.TabIndex = 11
@@ -1521,7 +1522,7 @@ Partial Class MainForm
         'Label39
         '
         Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(6, 133)
+        Me.Label39.Location = New System.Drawing.Point(6, 129)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(41, 13)
         Me.Label39.TabIndex = 12
@@ -1530,7 +1531,7 @@ Partial Class MainForm
         'cbOkved
         '
         Me.cbOkved.FormattingEnabled = True
-        Me.cbOkved.Location = New System.Drawing.Point(80, 130)
+        Me.cbOkved.Location = New System.Drawing.Point(80, 126)
         Me.cbOkved.Name = "cbOkved"
         Me.cbOkved.Size = New System.Drawing.Size(310, 21)
         Me.cbOkved.TabIndex = 13
@@ -1538,7 +1539,7 @@ Partial Class MainForm
         'Label40
         '
         Me.Label40.AutoSize = True
-        Me.Label40.Location = New System.Drawing.Point(398, 133)
+        Me.Label40.Location = New System.Drawing.Point(398, 129)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(28, 13)
         Me.Label40.TabIndex = 14
@@ -1546,7 +1547,7 @@ Partial Class MainForm
         '
         'mtbOkvedValue
         '
-        Me.mtbOkvedValue.Location = New System.Drawing.Point(436, 130)
+        Me.mtbOkvedValue.Location = New System.Drawing.Point(436, 126)
         Me.mtbOkvedValue.Name = "mtbOkvedValue"
         Me.mtbOkvedValue.Size = New System.Drawing.Size(130, 20)
         Me.mtbOkvedValue.TabIndex = 15
@@ -1556,7 +1557,7 @@ Partial Class MainForm
         Me.Label41.AutoSize = True
         Me.Label41.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label41.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label41.Location = New System.Drawing.Point(80, 153)
+        Me.Label41.Location = New System.Drawing.Point(80, 149)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(321, 13)
         Me.Label41.TabIndex = 16
@@ -1565,7 +1566,7 @@ Partial Class MainForm
         'Label42
         '
         Me.Label42.AutoSize = True
-        Me.Label42.Location = New System.Drawing.Point(6, 179)
+        Me.Label42.Location = New System.Drawing.Point(6, 173)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(41, 13)
         Me.Label42.TabIndex = 17
@@ -1574,7 +1575,7 @@ Partial Class MainForm
         'cbOkonh
         '
         Me.cbOkonh.FormattingEnabled = True
-        Me.cbOkonh.Location = New System.Drawing.Point(80, 176)
+        Me.cbOkonh.Location = New System.Drawing.Point(80, 170)
         Me.cbOkonh.Name = "cbOkonh"
         Me.cbOkonh.Size = New System.Drawing.Size(310, 21)
         Me.cbOkonh.TabIndex = 18
@@ -1582,7 +1583,7 @@ Partial Class MainForm
         'Label43
         '
         Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(398, 179)
+        Me.Label43.Location = New System.Drawing.Point(398, 173)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(28, 13)
         Me.Label43.TabIndex = 19
@@ -1590,7 +1591,7 @@ Partial Class MainForm
         '
         'mtbOkonhValue
         '
-        Me.mtbOkonhValue.Location = New System.Drawing.Point(436, 176)
+        Me.mtbOkonhValue.Location = New System.Drawing.Point(436, 170)
         Me.mtbOkonhValue.Name = "mtbOkonhValue"
         Me.mtbOkonhValue.Size = New System.Drawing.Size(130, 20)
         Me.mtbOkonhValue.TabIndex = 20
@@ -1600,7 +1601,7 @@ Partial Class MainForm
         Me.Label44.AutoSize = True
         Me.Label44.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label44.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label44.Location = New System.Drawing.Point(80, 199)
+        Me.Label44.Location = New System.Drawing.Point(80, 193)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(284, 13)
         Me.Label44.TabIndex = 21
@@ -1609,7 +1610,7 @@ Partial Class MainForm
         'Label45
         '
         Me.Label45.AutoSize = True
-        Me.Label45.Location = New System.Drawing.Point(6, 225)
+        Me.Label45.Location = New System.Drawing.Point(6, 217)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(35, 13)
         Me.Label45.TabIndex = 22
@@ -1618,7 +1619,7 @@ Partial Class MainForm
         'cbOkfs
         '
         Me.cbOkfs.FormattingEnabled = True
-        Me.cbOkfs.Location = New System.Drawing.Point(80, 222)
+        Me.cbOkfs.Location = New System.Drawing.Point(80, 214)
         Me.cbOkfs.Name = "cbOkfs"
         Me.cbOkfs.Size = New System.Drawing.Size(310, 21)
         Me.cbOkfs.TabIndex = 23
@@ -1626,7 +1627,7 @@ Partial Class MainForm
         'Label46
         '
         Me.Label46.AutoSize = True
-        Me.Label46.Location = New System.Drawing.Point(398, 225)
+        Me.Label46.Location = New System.Drawing.Point(398, 217)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(28, 13)
         Me.Label46.TabIndex = 24
@@ -1634,7 +1635,7 @@ Partial Class MainForm
         '
         'mtbOkfsValue
         '
-        Me.mtbOkfsValue.Location = New System.Drawing.Point(436, 222)
+        Me.mtbOkfsValue.Location = New System.Drawing.Point(436, 214)
         Me.mtbOkfsValue.Name = "mtbOkfsValue"
         Me.mtbOkfsValue.Size = New System.Drawing.Size(130, 20)
         Me.mtbOkfsValue.TabIndex = 25
@@ -1644,7 +1645,7 @@ Partial Class MainForm
         Me.Label47.AutoSize = True
         Me.Label47.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label47.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label47.Location = New System.Drawing.Point(80, 245)
+        Me.Label47.Location = New System.Drawing.Point(80, 237)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(248, 13)
         Me.Label47.TabIndex = 26
@@ -1653,7 +1654,7 @@ Partial Class MainForm
         'Label48
         '
         Me.Label48.AutoSize = True
-        Me.Label48.Location = New System.Drawing.Point(6, 271)
+        Me.Label48.Location = New System.Drawing.Point(6, 261)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(41, 13)
         Me.Label48.TabIndex = 27
@@ -1662,7 +1663,7 @@ Partial Class MainForm
         'cbOkopf
         '
         Me.cbOkopf.FormattingEnabled = True
-        Me.cbOkopf.Location = New System.Drawing.Point(80, 268)
+        Me.cbOkopf.Location = New System.Drawing.Point(80, 258)
         Me.cbOkopf.Name = "cbOkopf"
         Me.cbOkopf.Size = New System.Drawing.Size(310, 21)
         Me.cbOkopf.TabIndex = 28
@@ -1670,7 +1671,7 @@ Partial Class MainForm
         'Label49
         '
         Me.Label49.AutoSize = True
-        Me.Label49.Location = New System.Drawing.Point(398, 271)
+        Me.Label49.Location = New System.Drawing.Point(398, 261)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(28, 13)
         Me.Label49.TabIndex = 29
@@ -1678,7 +1679,7 @@ Partial Class MainForm
         '
         'mtbOkopf
         '
-        Me.mtbOkopf.Location = New System.Drawing.Point(436, 268)
+        Me.mtbOkopf.Location = New System.Drawing.Point(436, 258)
         Me.mtbOkopf.Name = "mtbOkopf"
         Me.mtbOkopf.Size = New System.Drawing.Size(130, 20)
         Me.mtbOkopf.TabIndex = 30
@@ -1688,7 +1689,7 @@ Partial Class MainForm
         Me.Label50.AutoSize = True
         Me.Label50.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label50.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label50.Location = New System.Drawing.Point(80, 291)
+        Me.Label50.Location = New System.Drawing.Point(80, 281)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(300, 13)
         Me.Label50.TabIndex = 31
@@ -1699,7 +1700,7 @@ Partial Class MainForm
         Me.Label85.AutoSize = True
         Me.Label85.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.Label85.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.Label85.Location = New System.Drawing.Point(80, 296)
+        Me.Label85.Location = New System.Drawing.Point(80, 300)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(362, 13)
         Me.Label85.TabIndex = 32
