@@ -559,35 +559,35 @@ Partial Public Class MainForm
     Private Sub DGV_Stuff_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Stuff.Paint
         ' Widens the header column to fit the row numbers written in CellFormatting, e.g. three
         ' digits once there are 100 rows.
-        DGV_Stuff.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Stuff.Rows.Count > 0 Then DGV_Stuff.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Building_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Building.Paint
-        DGV_Building.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Building.Rows.Count > 0 Then DGV_Building.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Apartment_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Apartment.Paint
-        DGV_Apartment.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Apartment.Rows.Count > 0 Then DGV_Apartment.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Barn_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Barn.Paint
-        DGV_Barn.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Barn.Rows.Count > 0 Then DGV_Barn.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Communication_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Communication.Paint
-        DGV_Communication.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Communication.Rows.Count > 0 Then DGV_Communication.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Transport_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Transport.Paint
-        DGV_Transport.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Transport.Rows.Count > 0 Then DGV_Transport.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_Lot_Paint(sender As Object, e As PaintEventArgs) Handles DGV_Lot.Paint
-        DGV_Lot.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_Lot.Rows.Count > 0 Then DGV_Lot.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_LotPart_Paint(sender As Object, e As PaintEventArgs) Handles DGV_LotPart.Paint
-        DGV_LotPart.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_LotPart.Rows.Count > 0 Then DGV_LotPart.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub DGV_UnderConstruction_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DGV_UnderConstruction.CellMouseDoubleClick
@@ -595,7 +595,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub DGV_UnderConstruction_Paint(sender As Object, e As PaintEventArgs) Handles DGV_UnderConstruction.Paint
-        DGV_UnderConstruction.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+        If DGV_UnderConstruction.Rows.Count > 0 Then DGV_UnderConstruction.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
     End Sub
 
     Private Sub btnAddUnderConstruction_Click(sender As Object, e As EventArgs) Handles btnAddUnderConstruction.Click
