@@ -1,4 +1,9 @@
 Public Class BarnTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UiHarness.CloseMain()
+    End Sub
 
     ' Opens the Сооружения tab, so that its buttons can be clicked.
     Private Shared Function StartOnBarns() As EstateCard.MainForm
@@ -53,8 +58,12 @@ Public Class BarnTests
 
         OnBarn(Sub(f)
                    f.rtbChangeReason.Text = "Оценка"
+                   ' A tab's buttons can be clicked only while it is shown.
+                   f.TabControl1.SelectedTab = f.TabPage2
                    f.Button4.PerformClick()
+                   f.TabControl1.SelectedTab = f.tpLaw
                    f.btnAddLaw.PerformClick()
+                   f.TabControl1.SelectedTab = f.tpAttachments
                    f.btnAddAttachment.PerformClick()
                    f.Button1.PerformClick()
                End Sub)
