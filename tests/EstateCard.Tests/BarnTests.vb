@@ -50,6 +50,35 @@ Public Class BarnTests
     End Sub
 
     <Fact>
+    Public Sub AddressListsTheStreetsOfTheRegionOrOfItsLocality()
+        Dim main = StartOnBarns()
+        Dim streets = Function(c As ComboBox) c.Items.Cast(Of DictionaryEntry)().Select(Function(d) CStr(d.Key)).ToArray()
+        Dim regionStreets As String() = Nothing, localityStreets As String() = Nothing
+
+        OnBarn(Sub(f)
+                   f.TextBoxName.Text = "Склад"
+                   f.ComboBox1.SelectedIndex = 0
+                   f.ComboBox2.SelectedIndex = 0
+                   f.ComboBox3.SelectedIndex = 0
+                   regionStreets = streets(f.ComboBox5)
+                   f.ComboBox4.SelectedIndex = 0
+                   localityStreets = streets(f.ComboBox5)
+                   f.ComboBox5.SelectedIndex = 0
+                   f.TextBox_PostAddr_House.Text = "5"
+                   f.Button1.PerformClick()
+               End Sub)
+        UiHarness.Click(main, "Button4")
+
+        Assert.Equal({"Садовая"}, regionStreets)
+        Assert.Equal({"Советская"}, localityStreets)
+        Dim barn = Barns(main)(0)
+        Assert.Equal("00000Region1", barn("RegionID").InnerText)
+        Assert.Equal("00000Street1", barn("StreetID").InnerText)
+        Assert.Equal("5", barn("House").InnerText)
+        Assert.Contains("Советская", CStr(main.DGV_Barn.Rows(0).Cells(2).Value))
+    End Sub
+
+    <Fact>
     Public Sub EditedBarnKeepsItsCostLawAndAttachment()
         Dim main = StartOnBarns()
         AddBarn(main, "Склад", "И-1")
@@ -65,6 +94,7 @@ Public Class BarnTests
                    f.btnAddLaw.PerformClick()
                    f.TabControl1.SelectedTab = f.tpAttachments
                    f.btnAddAttachment.PerformClick()
+                   f.btnEditAttachment.PerformClick()
                    f.Button1.PerformClick()
                End Sub)
         UiHarness.OnDialog(Of EstateCard.FormCost)(Sub(c)
@@ -83,6 +113,10 @@ Public Class BarnTests
                                                                                   a.btnApply.PerformClick()
                                                                               End Sub))
         UiHarness.OnFileDialog(file)
+        UiHarness.OnDialog(Of EstateCard.AttachmentForm)(Sub(a)
+                                                              a.tbName.Text = "План участка"
+                                                              a.btnApply.PerformClick()
+                                                          End Sub)
         UiHarness.Click(main, "Button5")
 
         Dim barn = Barns(main)(0)
@@ -91,6 +125,7 @@ Public Class BarnTests
         Assert.Equal(1, barn.SelectNodes("Laws/Law").Count)
         Assert.Equal("000000001880", barn.SelectSingleNode("Attachments/Attachment/ObjectKindID").InnerText)
         Assert.Equal("plan.txt", barn.SelectSingleNode("Attachments/Attachment/FileName").InnerText)
+        Assert.Equal("План участка", barn.SelectSingleNode("Attachments/Attachment/Name").InnerText)
         Assert.StartsWith("1000 /", CStr(main.DGV_Barn.Rows(0).Cells(7).Value))
         Assert.Contains("Стоимость (действ./ост.): 1000 / 0р.", main.L_Barn_Stat.Text)
         Assert.Empty(UiHarness.Messages)
