@@ -1,0 +1,90 @@
+' Stand-in for the ImapX library (not served by NuGet here): only the members EmailSender calls.
+' The IMAP work is handed on to MailKit.
+Imports MailKit
+Imports MailKit.Net.Imap
+Imports MailKit.Security
+Imports MimeKit
+
+Namespace ImapX
+    Public Class ImapClient
+        Implements IDisposable
+
+        Private ReadOnly _client As New MailKit.Net.Imap.ImapClient()
+        Private ReadOnly _host As String
+        Private ReadOnly _port As Integer
+        Private ReadOnly _ssl As Boolean
+
+        Public Sub New(host As String, port As Integer, ssl As Boolean, validateServerCertificate As Boolean)
+            _host = host
+            _port = port
+            _ssl = ssl
+            If Not validateServerCertificate Then
+                _client.ServerCertificateValidationCallback = Function(sender, certificate, chain, errors) True
+            End If
+        End Sub
+
+        Public Function Connect() As Boolean
+            _client.Connect(_host, _port, If(_ssl, SecureSocketOptions.SslOnConnect, SecureSocketOptions.None))
+            Return _client.IsConnected
+        End Function
+
+        Public Function Login(userName As String, password As String) As Boolean
+            _client.Authenticate(userName, password)
+            Return _client.IsAuthenticated
+        End Function
+
+        Public ReadOnly Property Folders As CommonFolderCollection
+            Get
+                Return New CommonFolderCollection(_client)
+            End Get
+        End Property
+
+        Public Sub Disconnect()
+            _client.Disconnect(True)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _client.Dispose()
+        End Sub
+    End Class
+
+    Public Class CommonFolderCollection
+        Private ReadOnly _client As MailKit.Net.Imap.ImapClient
+
+        Friend Sub New(client As MailKit.Net.Imap.ImapClient)
+            _client = client
+        End Sub
+
+        ''' <summary>The folder flagged \Sent (SPECIAL-USE or XLIST), else the personal folder named Sent; Nothing if neither.</summary>
+        Public ReadOnly Property Sent As Folder
+            Get
+                Dim found As IMailFolder = Nothing
+                If (_client.Capabilities And (ImapCapabilities.SpecialUse Or ImapCapabilities.XList)) <> 0 Then
+                    found = _client.GetFolder(SpecialFolder.Sent)
+                End If
+                If found Is Nothing Then
+                    found = _client.GetFolder(_client.PersonalNamespaces(0)).GetSubfolders().FirstOrDefault(Function(f) f.Name = "Sent")
+                End If
+                Return If(found Is Nothing, Nothing, New Folder(found))
+            End Get
+        End Property
+    End Class
+
+    Public Class Folder
+        Private ReadOnly _folder As IMailFolder
+
+        Friend Sub New(folder As IMailFolder)
+            _folder = folder
+        End Sub
+
+        Public Function AppendMessage(message As System.Net.Mail.MailMessage) As Boolean
+            _folder.Append(MimeMessage.CreateFromMailMessage(message), MessageFlags.Seen)
+            Return True
+        End Function
+    End Class
+End Namespace
+
+Namespace ImapX.Enums
+    Friend Module Placeholder
+    End Module
+End Namespace
