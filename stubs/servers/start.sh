@@ -32,7 +32,7 @@ stop() {
 stop
 [ "$1" = stop ] && exit 0
 
-mkdir -p "$state"/{ftp,smtp,imap,http,dovecot/run,dovecot/state}
+mkdir -p "$state"/{ftp,smtp/tmp,smtp/new,smtp/cur,imap,http,dovecot/run,dovecot/state}
 
 bg() { # name, command...
     local name=$1; shift
