@@ -3,11 +3,11 @@
 #   FTP  2121  Debian's python3-pyftpdlib, user card/card, home $STATE/ftp (writable)
 #   SMTP 2525  Debian's python3-aiosmtpd, received messages in the maildir $STATE/smtp
 #   IMAP 1143  Debian's dovecot-imapd (dovecot.conf here), user card/card, mailboxes in $STATE/imap (Sent: $STATE/imap/card/.Sent)
-#   HTTP 8765  the settings service: CardSettings.xml here, encrypted as FileUtils.SimpleDecrypt reads it
-#              (TripleDES ECB PKCS7, key MD5 of the card's EncryptionKey "local-key", base64), zipped as
-#              http://127.0.0.1:8765/CardSettings.zip
+#   HTTP 8765  the update feed www/ here, and the settings service: CardSettings.xml here, encrypted as
+#              FileUtils.SimpleDecrypt reads it (TripleDES ECB PKCS7, key MD5 of the card's EncryptionKey
+#              "local-key", base64), zipped as http://127.0.0.1:8765/CardSettings.zip
 # Usage: stubs/servers/start.sh        (re)starts them all; safe to run again
-#        stubs/servers/start.sh stop   stops them
+#        stubs/servers/start.sh stop   stops them (as does stop.sh)
 # $STATE is $ESTATECARD_SERVERS, default /tmp/estatecard-servers.
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
@@ -48,6 +48,7 @@ echo 'card:{PLAIN}card' >"$state/dovecot/users"
 chown mail:mail "$state/imap"
 dovecot -c "$state/dovecot/dovecot.conf"
 
+cp -r "$here/www/." "$state/http/"
 openssl enc -des-ede -K "$(printf %s "$key" | md5sum | cut -c1-32)" -a -A -in "$here/CardSettings.xml" -out "$state/CardSettings.xml"
 $py -c 'import sys, zipfile; zipfile.ZipFile(sys.argv[1], "w").write(sys.argv[2], "CardSettings.xml")' "$state/http/CardSettings.zip" "$state/CardSettings.xml"
 bg http $py -m http.server 8765 --bind 127.0.0.1 --directory "$state/http"
