@@ -27,7 +27,7 @@ Public Class ExportTests
         main.XMLOrg.SelectSingleNode("meta/" & container).AppendChild(node)
     End Sub
 
-    ' Answers the transfer settings dialog: picks a method (-1 for none), sets the two boxes, and presses OK.
+    ' Answers the transfer settings dialog: picks a method by its place in the list, sets the two boxes, and presses OK.
     Private Shared Sub ChooseMethod(index As Integer, Optional objects As Boolean = True, Optional rates As Boolean = True)
         UiHarness.OnDialog(Of EstateCard.UploadSettingsForm)(
             Sub(f)
@@ -40,8 +40,10 @@ Public Class ExportTests
             End Sub)
     End Sub
 
-    Private Shared Function Export(main As EstateCard.MainForm) As String
+    ' Runs the export from the menu, answering its "Данные изменены! Сохранить?" first; returns its last message.
+    Private Shared Function Export(main As EstateCard.MainForm, Optional save As DialogResult = DialogResult.No) As String
         UiHarness.Messages.Clear()
+        UiHarness.Answers.Enqueue(save)
         main.ВыгрузитьКартуУчетаToolStripMenuItem.PerformClick()
         Return UiHarness.Messages.Last()
     End Function
@@ -56,11 +58,10 @@ Public Class ExportTests
         Dim dir = Path.Combine(Path.GetTempPath(), "export-folder")
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Directory.CreateDirectory(dir)
-        UiHarness.Answers.Enqueue(DialogResult.Yes) ' Данные изменены! Сохранить?
         ChooseMethod(1)
         UiHarness.OnFileDialog(dir)
 
-        Assert.Equal("Карта выгружена.", Export(main))
+        Assert.Equal("Карта выгружена.", Export(main, DialogResult.Yes))
 
         Dim archive = Assert.Single(Directory.GetFiles(dir))
         Assert.Matches("^" & Inn & "_" & Text.RegularExpressions.Regex.Escape(CStr(Date.Today)) & "_\d+-\d+-\d+\.ece$", Path.GetFileName(archive))
@@ -85,12 +86,11 @@ Public Class ExportTests
         Dim sent = Path.Combine(Servers, "imap", "card", ".Sent", "cur")
         Dim receivedBefore = Directory.GetFiles(received)
         Dim sentBefore = If(Directory.Exists(sent), Directory.GetFiles(sent), {})
-        UiHarness.Answers.Enqueue(DialogResult.Yes) ' Данные изменены! Сохранить?
         ChooseMethod(2)
         UiHarness.OnDialog(Sub(f)
                            End Sub) ' the upload window works and closes by itself
 
-        Assert.Equal("Карта выгружена. Уведомления отправлены.", Export(main))
+        Assert.Equal("Карта выгружена. Уведомления отправлены.", Export(main, DialogResult.Yes))
 
         ' Into root_dir/<INN>, one archive of each part; the temporary copies are gone.
         Dim uploaded = Directory.GetFiles(Path.Combine(ftpDir, Inn)).Select(Function(f) Path.GetExtension(f)).OrderBy(Function(e) e)
