@@ -109,12 +109,13 @@ Public Class ExportTests
     Public Sub ExportStopsWithItsMessageOnEachCheck()
         Dim main = StartCard()
 
-        ' OK with no method is refused in the dialog; Cancel then ends the export.
+        ' OK with no method is refused in the dialog; Cancel then ends the export. The clicks run
+        ' after the harness's handler returns, so that it can answer the refusal's message box.
         UiHarness.OnDialog(Of EstateCard.UploadSettingsForm)(
-            Sub(f)
-                UiHarness.Click(f, "btnApply")
-                UiHarness.Click(f, "btnCancel")
-            End Sub)
+            Sub(f) f.BeginInvoke(Sub()
+                                     UiHarness.Click(f, "btnApply")
+                                     UiHarness.Click(f, "btnCancel")
+                                 End Sub))
         Assert.Equal("Карта не выгружена. Ошибка: Не заданы параметры передачи карты.", Export(main))
         Assert.Contains("Не заполнено поле ""Способ передачи"".", UiHarness.Messages)
 
