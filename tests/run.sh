@@ -9,12 +9,15 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: //')
 # The links through which the update checkers find the data files (see src/EstateCard.vbproj).
 cp -P src/bin/Debug/data* "$out/"
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+# The export tests talk to the local servers of stubs/servers.
+bash stubs/servers/start.sh
+cleanup="bash stubs/servers/stop.sh"
 if [ -z "$DISPLAY" ]; then
   Xvfb :90 -screen 0 1400x1000x24 >/dev/null 2>&1 &
-  xvfb=$!
-  trap 'kill $xvfb' EXIT
+  cleanup="$cleanup; kill $!"
   export DISPLAY=:90
   sleep 1
 fi
+trap "cd '$PWD'; $cleanup" EXIT
 cd "$out"
 LANG=ru_RU.UTF-8 MONO_IOMAP=all mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@"

@@ -121,9 +121,11 @@ Public Module UiHarness
             Seen.Add(f)
             If IsMessageBox(f) Then
                 Messages.Add(MessageText(f))
-                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(HasButton(f, DialogResult.No), DialogResult.No, DialogResult.OK))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(HasNo(f), DialogResult.No, DialogResult.OK))
             ElseIf Dialogs.Count > 0 Then
-                Dialogs.Dequeue()(f)
+                ' Posted, so that this tick ends and the timer goes on answering what the handler opens.
+                Dim handler = Dialogs.Dequeue()
+                f.BeginInvoke(New Action(Sub() handler(f)))
             Else
                 Unexpected.Add(f.GetType().Name & ": " & f.Text)
                 f.DialogResult = DialogResult.Cancel
@@ -140,8 +142,10 @@ Public Module UiHarness
         Return If(field IsNot Nothing, CStr(field.GetValue(f)), f.Text)
     End Function
 
-    Private Function HasButton(f As Form, result As DialogResult) As Boolean
-        Return f.Controls.OfType(Of Button)().Any(Function(b) b.DialogResult = result)
+    Private Function HasNo(f As Form) As Boolean
+        Dim field = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim buttons = If(field IsNot Nothing, CType(field.GetValue(f), MessageBoxButtons), MessageBoxButtons.OK)
+        Return buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel
     End Function
 
     Private Function CommonDialogOf(f As Form) As CommonDialog
