@@ -17,10 +17,8 @@ Public Class BarnTests
         Return main
     End Function
 
-    ' Runs steps in the next barn dialog. They run after the harness has handed the dialog over,
-    ' so that the dialogs they open in turn are answered too.
     Private Shared Sub OnBarn(steps As Action(Of EstateCard.BarnAddEditForm))
-        UiHarness.OnDialog(Of EstateCard.BarnAddEditForm)(Sub(f) f.BeginInvoke(Sub() steps(f)))
+        UiHarness.OnDialog(Of EstateCard.BarnAddEditForm)(steps)
     End Sub
 
     Private Shared Sub AddBarn(main As EstateCard.MainForm, name As String, inventoryNo As String)
@@ -108,10 +106,10 @@ Public Class BarnTests
                                                        l.dtpStartDate.Value = New Date(2024, 1, 1)
                                                        l.btnOk.PerformClick()
                                                    End Sub)
-        UiHarness.OnDialog(Of EstateCard.AttachmentForm)(Sub(a) a.BeginInvoke(Sub()
-                                                                                  a.btnLoad.PerformClick()
-                                                                                  a.btnApply.PerformClick()
-                                                                              End Sub))
+        UiHarness.OnDialog(Of EstateCard.AttachmentForm)(Sub(a)
+                                                              a.btnLoad.PerformClick()
+                                                              a.btnApply.PerformClick()
+                                                          End Sub)
         UiHarness.OnFileDialog(file)
         UiHarness.OnDialog(Of EstateCard.AttachmentForm)(Sub(a)
                                                               a.tbName.Text = "План участка"
