@@ -12,17 +12,16 @@ Public Class CommunicationTests
     ''' <summary>Errors thrown inside dialog handlers; the dialog is closed so the test ends.</summary>
     Private Shared ReadOnly Failures As New List(Of Exception)
 
-    ''' <summary>Queues a handler that runs once the dialog's own message loop is running, so it may open nested dialogs.</summary>
+    ''' <summary>Queues a handler for the next dialog; if it throws, the error is kept and the dialog closed.</summary>
     Private Shared Sub Answer(Of T As Form)(handler As Action(Of T))
-        UiHarness.OnDialog(Of T)(Sub(f) f.BeginInvoke(New MethodInvoker(
-            Sub()
-                Try
-                    handler(f)
-                Catch ex As Exception
-                    Failures.Add(ex)
-                    f.Close()
-                End Try
-            End Sub)))
+        UiHarness.OnDialog(Of T)(Sub(f)
+                                     Try
+                                         handler(f)
+                                     Catch ex As Exception
+                                         Failures.Add(ex)
+                                         f.Close()
+                                     End Try
+                                 End Sub)
     End Sub
 
     ''' <summary>Starts the main window; the start-up checks' messages are not this register's.</summary>
