@@ -22,7 +22,7 @@ Public Class RoadBridgeCharacteristicAddEditForm
         Return result
     End Function
 
-    Private Sub BtnDataTPClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnDataTPClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDataTPClear.Click
         If Not dtpDate.Format = DateTimePickerFormat.Custom Then
             ' A single-space custom format shows an empty box. Setting the Custom format is what
             ' CheckText treats as "no date".

@@ -113,6 +113,9 @@ Public Module UiHarness
     End Sub
 
     Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
+        ' A default-instance dialog is hidden, not closed: once hidden it is answered again when shown.
+        Seen.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
+        For Each f In FirstSeen.Keys.Where(Function(k) k.IsDisposed OrElse Not k.Visible).ToList() : FirstSeen.Remove(f) : Next
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
             ' A dialog is answered once it has settled; a file dialog reads its folder first.
