@@ -1,5 +1,7 @@
-' SCAFFOLD: replaced under issue 7
+''' <summary>
+''' Opened only by MainForm.ToolStripMenuItem3_Click, which sets aPath; nothing else about it is
+''' used.
+''' </summary>
 Public Class Form19
-    Inherits Form
     Public aPath As String
 End Class

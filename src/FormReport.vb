@@ -1,5 +1,7 @@
-' SCAFFOLD: replaced under issue 7
+''' <summary>
+''' Shows the page that ReportHTML.MakeReport writes; the caller navigates WebBrowser1 before
+''' ShowDialog.
+''' </summary>
 Public Class FormReport
-    Inherits Form
-    Public WithEvents WebBrowser1 As New WebBrowser
+
 End Class
