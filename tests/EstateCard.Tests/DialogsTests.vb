@@ -5,6 +5,17 @@
 ''' </summary>
 Public Class DialogsTests
 
+    ' The harness answers each dialog instance once, so a default instance shown by an earlier
+    ' test is dropped and made anew.
+    Private Shared Sub RenewDefaultInstances()
+        With EstateCard.My.MyProject.Forms
+            .PartWriteOff = Nothing
+            .FormEstateProductionVolume = Nothing
+            .EstateControlledBusinessAddEditForm = Nothing
+            .FormReport = Nothing
+        End With
+    End Sub
+
     ' Shows the tab pages that hold a control, as the user does before pressing it.
     Private Shared Sub Press(button As Button)
         Dim c As Control = button
@@ -35,6 +46,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub PartWriteOffOfTwoFromFiveLeavesThreeAndAddsARecordOfTwo()
+        RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         AddStuff(main, "Стул", "5")
         Dim source = main.XMLOrg.SelectSingleNode("meta/Stuffs/Stuff")
@@ -71,6 +83,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub PartWriteOffRefusesTheWholeCount()
+        RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         AddStuff(main, "Стол", "5")
 
@@ -93,12 +106,13 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub ProductionVolumeRowReachesItsGridAndTheRecord()
+        RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         Dim rows As String() = Nothing
         UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
             Sub(f)
                 f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "Button13")
+                                  Press(f.Button13)
                                   rows = f.DGV_EstateProductionVolume.Rows.Cast(Of DataGridViewRow).
                                       Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))).ToArray()
                                   UiHarness.Click(f, "Button1")
@@ -129,6 +143,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub BridgeWithACharacteristicAndADefectCategoryIsSavedInTheMotorRoad()
+        RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         UiHarness.OnDialog(Of EstateCard.MotorRoadAddEditForm)(
             Sub(f)
@@ -198,6 +213,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub FormReportShowsThePageMakeReportWrites()
+        RenewDefaultInstances()
         UiHarness.StartMain()
         Dim shown As EstateCard.FormReport = Nothing
         UiHarness.OnDialog(Of EstateCard.FormReport)(
