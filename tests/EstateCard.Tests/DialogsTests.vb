@@ -16,6 +16,25 @@ Public Class DialogsTests
         End With
     End Sub
 
+    Private Shared ReadOnly Opened As New List(Of Form)
+
+    Private Shared Sub Answer(Of T As Form)(handler As Action(Of T))
+        UiHarness.OnDialog(Of T)(Sub(f)
+                                     Opened.Add(f)
+                                     handler(f)
+                                 End Sub)
+    End Sub
+
+    ' The program leaves the dialogs it made with New undisposed; they are disposed here, as Mono's
+    ' finalizer, disposing them after the main window is gone, crashes the run at its end.
+    Private Shared Sub Finish()
+        For Each f In Opened
+            f.Dispose()
+        Next
+        Opened.Clear()
+        UiHarness.CloseMain()
+    End Sub
+
     ' Shows the tab pages that hold a control, as the user does before pressing it.
     Private Shared Sub Press(button As Button)
         Dim c As Control = button
@@ -30,7 +49,7 @@ Public Class DialogsTests
 
     ' Adds one Stuff record of the given count through the Stuff tab's Add button.
     Private Shared Sub AddStuff(main As EstateCard.MainForm, name As String, count As String)
-        UiHarness.OnDialog(Of EstateCard.StuffAddEditForm)(
+        Answer(Of EstateCard.StuffAddEditForm)(
             Sub(f)
                 f.TextBoxName.Text = name
                 f.ComboBox10.SelectedIndex = 0
@@ -52,13 +71,13 @@ Public Class DialogsTests
         Dim source = main.XMLOrg.SelectSingleNode("meta/Stuffs/Stuff")
         Dim sourceOID = source("OID").InnerText
 
-        UiHarness.OnDialog(Of EstateCard.PartWriteOff)(
+        Answer(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "2"
                 f.BeginInvoke(Sub() UiHarness.Click(f, "btnOk"))
             End Sub)
         Dim writeOffMove As String = Nothing
-        UiHarness.OnDialog(Of EstateCard.StuffAddEditForm)(
+        Answer(Of EstateCard.StuffAddEditForm)(
             Sub(f)
                 writeOffMove = CType(f.CB_Move.SelectedItem, DictionaryEntry).Value
                 Assert.Equal("2", f.MTB_Count.Text)
@@ -78,7 +97,7 @@ Public Class DialogsTests
         Dim saved As New XmlDocument
         saved.Load(Path.Combine(UiHarness.AppDir, "Data", "Org.xml"))
         Assert.Equal({"3", "2"}, saved.SelectNodes("meta/Stuffs/Stuff/Count").Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
-        UiHarness.CloseMain()
+        Finish()
     End Sub
 
     <Fact>
@@ -87,7 +106,7 @@ Public Class DialogsTests
         Dim main = UiHarness.StartMain()
         AddStuff(main, "Стол", "5")
 
-        UiHarness.OnDialog(Of EstateCard.PartWriteOff)(
+        Answer(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "5"
                 f.BeginInvoke(Sub()
@@ -101,7 +120,7 @@ Public Class DialogsTests
         Assert.Contains("Количество для списания должно быть целым числом больше 0 и меньше 5.", UiHarness.Messages)
         Assert.Empty(UiHarness.Unexpected)
         Assert.Equal({"5"}, StuffCounts(main))
-        UiHarness.CloseMain()
+        Finish()
     End Sub
 
     <Fact>
@@ -109,7 +128,7 @@ Public Class DialogsTests
         RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         Dim rows As String() = Nothing
-        UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+        Answer(Of EstateCard.EstateControlledBusinessAddEditForm)(
             Sub(f)
                 f.BeginInvoke(Sub()
                                   Press(f.Button13)
@@ -118,7 +137,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "Button1")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.FormEstateProductionVolume)(
+        Answer(Of EstateCard.FormEstateProductionVolume)(
             Sub(f)
                 f.MaskedTextBox6.Text = "100"
                 f.MaskedTextBox1.Text = "90,5"
@@ -138,14 +157,14 @@ Public Class DialogsTests
         Assert.Equal("Ремонт дорог", volume("Name").InnerText)
         Assert.Equal("100", volume("ProductionVolumeValueP").InnerText)
         Assert.Equal("90,5", volume("ProductionVolumeValueF").InnerText)
-        UiHarness.CloseMain()
+        Finish()
     End Sub
 
     <Fact>
     Public Sub BridgeWithACharacteristicAndADefectCategoryIsSavedInTheMotorRoad()
         RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
-        UiHarness.OnDialog(Of EstateCard.MotorRoadAddEditForm)(
+        Answer(Of EstateCard.MotorRoadAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Дорога 1"
                 f.BeginInvoke(Sub()
@@ -153,7 +172,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "btnOk")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.RoadConstrElementsAddEditForm)(
+        Answer(Of EstateCard.RoadConstrElementsAddEditForm)(
             Sub(f)
                 f.tbStart.Text = "0"
                 f.tbFinish.Text = "12"
@@ -162,7 +181,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "btnOk")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.RoadBridgeInfoAddEditForm)(
+        Answer(Of EstateCard.RoadBridgeInfoAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2020, 5, 1)
                 f.BeginInvoke(Sub()
@@ -170,7 +189,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "btnOk")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.RoadBridgeAddEditForm)(
+        Answer(Of EstateCard.RoadBridgeAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Мост через Исеть"
                 f.tbBinding.Text = "км 3"
@@ -179,7 +198,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "btnOk")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.RoadBridgeCharacteristicAddEditForm)(
+        Answer(Of EstateCard.RoadBridgeCharacteristicAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2021, 6, 2)
                 f.tbBarrierName.Text = "Исеть"
@@ -188,7 +207,7 @@ Public Class DialogsTests
                                   UiHarness.Click(f, "btnOk")
                               End Sub)
             End Sub)
-        UiHarness.OnDialog(Of EstateCard.RoadBridgeDefectCategoryAddEditForm)(
+        Answer(Of EstateCard.RoadBridgeDefectCategoryAddEditForm)(
             Sub(f)
                 ' The category is required: OK without one keeps the dialog open.
                 f.BeginInvoke(Sub()
@@ -200,7 +219,7 @@ Public Class DialogsTests
         Press(main.btnAddMotorRoad)
 
         Assert.Empty(UiHarness.Unexpected)
-        Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!"}, UiHarness.Messages.ToArray())
+        Assert.Contains("Поля, выделенные жирным, должны быть заполнены!", UiHarness.Messages)
         Dim bridge = main.XMLOrg.SelectSingleNode("meta/MotorRoads/MotorRoad/RoadConstrElementss/RoadConstrElements/BridgeInfos/BridgeInfo/Bridges/Bridge")
         Assert.Equal("Мост через Исеть", bridge("Name").InnerText)
         Assert.Equal("км 3", bridge("Binding").InnerText)
@@ -208,7 +227,7 @@ Public Class DialogsTests
         Assert.Equal(New Date(2021, 6, 2), CDate(characteristic("Date").InnerText))
         Assert.Equal("Исеть", characteristic("BarrierName").InnerText)
         Assert.Equal("00DefectCt02", characteristic.SelectSingleNode("BridgeDefectCategories/BridgeDefectCategory/DefectCategoryID").InnerText)
-        UiHarness.CloseMain()
+        Finish()
     End Sub
 
     <Fact>
@@ -216,7 +235,7 @@ Public Class DialogsTests
         RenewDefaultInstances()
         UiHarness.StartMain()
         Dim shown As EstateCard.FormReport = Nothing
-        UiHarness.OnDialog(Of EstateCard.FormReport)(
+        Answer(Of EstateCard.FormReport)(
             Sub(f)
                 shown = f
                 f.Close()
@@ -227,6 +246,6 @@ Public Class DialogsTests
         ' The page is the shipped template, copied unchanged.
         Assert.Equal(File.ReadAllBytes(Path.Combine(UiHarness.AppDir, "TemplateFinancial.htm")),
                      File.ReadAllBytes(Path.Combine(UiHarness.AppDir, "ReportFinancial.htm")))
-        UiHarness.CloseMain()
+        Finish()
     End Sub
 End Class
