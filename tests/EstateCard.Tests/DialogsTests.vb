@@ -1,7 +1,5 @@
 ''' <summary>
-''' The dialogs of issue 7, each opened from its caller in the running program. A dialog that
-''' opens another one clicks its button through BeginInvoke, so that the inner dialog runs outside
-''' the harness's timer tick and is answered too.
+''' The dialogs of issue 7, each opened from its caller in the running program.
 ''' </summary>
 Public Class DialogsTests
 
@@ -74,14 +72,14 @@ Public Class DialogsTests
         Answer(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "2"
-                f.BeginInvoke(Sub() UiHarness.Click(f, "btnOk"))
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Dim writeOffMove As String = Nothing
         Answer(Of EstateCard.StuffAddEditForm)(
             Sub(f)
                 writeOffMove = CType(f.CB_Move.SelectedItem, DictionaryEntry).Value
                 Assert.Equal("2", f.MTB_Count.Text)
-                f.BeginInvoke(Sub() UiHarness.Click(f, "Button1"))
+                UiHarness.Click(f, "Button1")
             End Sub)
         main.DGV_Stuff.CurrentCell = main.DGV_Stuff.Rows(0).Cells(1)
         Press(main.btnPartWriteOff)
@@ -109,10 +107,8 @@ Public Class DialogsTests
         Answer(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "5"
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnOk")
-                                  UiHarness.Click(f, "btnCancel")
-                              End Sub)
+                UiHarness.Click(f, "btnOk")
+                UiHarness.Click(f, "btnCancel")
             End Sub)
         main.DGV_Stuff.CurrentCell = main.DGV_Stuff.Rows(0).Cells(1)
         Press(main.btnPartWriteOff)
@@ -130,23 +126,19 @@ Public Class DialogsTests
         Dim rows As String() = Nothing
         Answer(Of EstateCard.EstateControlledBusinessAddEditForm)(
             Sub(f)
-                f.BeginInvoke(Sub()
-                                  Press(f.Button13)
-                                  rows = f.DGV_EstateProductionVolume.Rows.Cast(Of DataGridViewRow).
-                                      Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))).ToArray()
-                                  UiHarness.Click(f, "Button1")
-                              End Sub)
+                Press(f.Button13)
+                rows = f.DGV_EstateProductionVolume.Rows.Cast(Of DataGridViewRow).
+                    Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))).ToArray()
+                UiHarness.Click(f, "Button1")
             End Sub)
         Answer(Of EstateCard.FormEstateProductionVolume)(
             Sub(f)
                 f.MaskedTextBox6.Text = "100"
                 f.MaskedTextBox1.Text = "90,5"
                 ' The kind of activity is required: OK without it keeps the dialog open.
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "OK")
-                                  f.MaskedTextBox5.Text = "Ремонт дорог"
-                                  UiHarness.Click(f, "OK")
-                              End Sub)
+                UiHarness.Click(f, "OK")
+                f.MaskedTextBox5.Text = "Ремонт дорог"
+                UiHarness.Click(f, "OK")
             End Sub)
         Press(main.Button27)
 
@@ -167,54 +159,42 @@ Public Class DialogsTests
         Answer(Of EstateCard.MotorRoadAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Дорога 1"
-                f.BeginInvoke(Sub()
-                                  Press(f.btnAddRoadConstrElements)
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                Press(f.btnAddRoadConstrElements)
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Answer(Of EstateCard.RoadConstrElementsAddEditForm)(
             Sub(f)
                 f.tbStart.Text = "0"
                 f.tbFinish.Text = "12"
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnAddRoadBridgeInfo")
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                UiHarness.Click(f, "btnAddRoadBridgeInfo")
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Answer(Of EstateCard.RoadBridgeInfoAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2020, 5, 1)
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnAddBridge")
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                UiHarness.Click(f, "btnAddBridge")
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Answer(Of EstateCard.RoadBridgeAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Мост через Исеть"
                 f.tbBinding.Text = "км 3"
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnAddBridgeCharacteristic")
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                UiHarness.Click(f, "btnAddBridgeCharacteristic")
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Answer(Of EstateCard.RoadBridgeCharacteristicAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2021, 6, 2)
                 f.tbBarrierName.Text = "Исеть"
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnAddBridgeDefectCategory")
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                UiHarness.Click(f, "btnAddBridgeDefectCategory")
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Answer(Of EstateCard.RoadBridgeDefectCategoryAddEditForm)(
             Sub(f)
                 ' The category is required: OK without one keeps the dialog open.
-                f.BeginInvoke(Sub()
-                                  UiHarness.Click(f, "btnOk")
-                                  f.cbDefectCategory.SelectedIndex = 1
-                                  UiHarness.Click(f, "btnOk")
-                              End Sub)
+                UiHarness.Click(f, "btnOk")
+                f.cbDefectCategory.SelectedIndex = 1
+                UiHarness.Click(f, "btnOk")
             End Sub)
         Press(main.btnAddMotorRoad)
 
