@@ -1,9 +1,550 @@
-' SCAFFOLD: replaced under issue 6
+Imports System.Xml
+
+''' <summary>
+''' Editor for one Lot record (земельный участок). aOID edits an existing record, copyOID copies one,
+''' and neither creates a new record. Node is the record's OID element, or Nothing for a new one.
+''' </summary>
 Public Class LotAddEditForm
-    Inherits Form
+
     Public aOID As String
     Public copyOID As String
     Public IsRefreshStats As Boolean
-    Public ParamCount As Integer
-    Public Node As Xml.XmlNode
+    Public ParamCount As Integer = 0
+    Public Node As XmlNode
+    Private CostUpdate As Double = 0
+    Private dgvCosts As DataGridView
+    Private dgvLaws As DataGridView
+    Private dgvAttachments As DataGridView
+
+    ''' <summary>
+    ''' Clears every text and combo box and hooks its change event to the Apply-enabled flag, as in
+    ''' the other object dialogs. It runs before Load fills the lists.
+    ''' </summary>
+    Private Sub RecursiveSetEvent(ByVal AOwner As Control)
+        For i As Integer = 0 To AOwner.Controls.Count - 1
+            Dim c As Control = AOwner.Controls(i)
+            If TypeOf c Is ComboBox Then
+                CType(c, ComboBox).Items.Clear()
+                c.Text = ""
+                CType(c, ComboBox).SelectedIndex = -1
+                AddHandler CType(c, ComboBox).SelectedIndexChanged, AddressOf MaskedTextBox_TextChanged
+            End If
+            If TypeOf c Is TextBoxBase Then
+                c.Text = ""
+                AddHandler c.TextChanged, AddressOf MaskedTextBox_TextChanged
+            End If
+            If c.Controls.Count > 0 Then RecursiveSetEvent(c)
+        Next i
+    End Sub
+
+    ''' <summary>
+    ''' Button3.Enabled serves as the dirty flag: OK saves only while it is enabled.
+    ''' </summary>
+    Private Sub MaskedTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Button3.Enabled = True
+    End Sub
+
+    Private Sub LotAddEditForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        RecursiveSetEvent(Me)
+        If dgvCosts Is Nothing Then
+            dgvCosts = GeneralUtils.CreateCadCostGridView()
+            TabPage2.Controls.Add(dgvCosts)
+        End If
+        If dgvLaws Is Nothing Then
+            dgvLaws = GeneralUtils.CreateLawGridView()
+            tpLaw.Controls.Add(dgvLaws)
+        End If
+        If dgvAttachments Is Nothing Then
+            dgvAttachments = GeneralUtils.CreateAttachmentGridView()
+            tpAttachments.Controls.Add(dgvAttachments)
+        End If
+        ' Категории земель (Земельный кодекс РФ, ст. 7); the card keeps the code.
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли сельскохозяйственного назначения", "1"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли населенных пунктов", "2"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли промышленности, энергетики, транспорта, связи и иного специального назначения", "3"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли особо охраняемых территорий и объектов", "4"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли лесного фонда", "5"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли водного фонда", "6"))
+        cbGroundCategory.Items.Add(New DictionaryEntry("Земли запаса", "7"))
+        cbGroundCategory.DisplayMember = "Key"
+        cbGroundCategory.ValueMember = "Value"
+
+        GeneralUtils.FillComboBoxMove(CB_Move)
+        LoadAddress()
+
+        If aOID <> "" Then
+            LoadData(False)
+        ElseIf copyOID <> "" Then
+            LoadData(True)
+        Else
+            NewData()
+        End If
+        Button3.Enabled = False
+        ' A copy is a new record, so OK saves it even when nothing was edited.
+        If copyOID <> "" Then Button3.Enabled = True
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' The default instance is reused by the caller, so the grids of a previous record are
+    ''' emptied here.
+    ''' </summary>
+    Private Sub NewData()
+        dgvCosts.Rows.Clear()
+        dgvLaws.Rows.Clear()
+        dgvObjects.Rows.Clear()
+        dgvAttachments.Rows.Clear()
+        GeneralUtils.SetupComboBoxMoveAsNew(CB_Move)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the controls from the record of Node. A copy leaves the register number and the
+    ''' change reason empty, since those belong to the source record.
+    ''' </summary>
+    Private Sub LoadData(ByVal IsCopy As Boolean)
+        If Node Is Nothing Then Exit Sub
+        Dim aNode As XmlNode = Node.ParentNode
+        Dim i As Integer
+        TextBoxCadNo.Text = aNode.SelectSingleNode("CadNo").InnerText
+        If Not IsCopy Then
+            MaskedTextBox3.Text = aNode.SelectSingleNode("RegisterNo").InnerText
+            rtbChangeReason.Text = aNode.SelectSingleNode("ChangeReason").InnerText
+        End If
+        mtbPreciseSpace.Text = aNode.SelectSingleNode("PreciseSpace").InnerText
+        mtbDeclareSpace.Text = aNode.SelectSingleNode("DeclareSpace").InnerText
+        For i = 0 To cbGroundCategory.Items.Count - 1
+            If CType(cbGroundCategory.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("GroundCategoryID").InnerText Then cbGroundCategory.SelectedIndex = i
+        Next
+        TextBoxUsingWay.Text = aNode.SelectSingleNode("UsingWay").InnerText
+        For i = 0 To CB_Move.Items.Count - 1
+            If CType(CB_Move.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("Move").InnerText Then CB_Move.SelectedIndex = i
+        Next
+        RTB_Reason.Text = aNode.SelectSingleNode("Reason").InnerText
+        ' Short format means a date is set; Custom with " " means none.
+        If aNode.SelectSingleNode("OnBalanceDate").InnerText <> "" Then
+            dtpOnBalanceDate.Format = DateTimePickerFormat.Short
+            dtpOnBalanceDate.Value = CDate(aNode.SelectSingleNode("OnBalanceDate").InnerText)
+        Else
+            dtpOnBalanceDate.Format = DateTimePickerFormat.Custom
+            dtpOnBalanceDate.CustomFormat = " "
+        End If
+        If aNode.SelectSingleNode("PetitionDate").InnerText <> "" Then
+            DTP_PetitionDate.Format = DateTimePickerFormat.Short
+            DTP_PetitionDate.Value = CDate(aNode.SelectSingleNode("PetitionDate").InnerText)
+        Else
+            DTP_PetitionDate.Format = DateTimePickerFormat.Custom
+            DTP_PetitionDate.CustomFormat = " "
+        End If
+        TextBox_RegistryGround_PetitionNo.Text = aNode.SelectSingleNode("PetitionNo").InnerText
+
+        'адрес: each level's handler runs before the next level is matched
+        MaskedTextBox14.Text = aNode.SelectSingleNode("PostIndex").InnerText
+        For i = 0 To ComboBox1.Items.Count - 1
+            If CType(ComboBox1.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("CountryID").InnerText Then
+                ComboBox1.SelectedIndex = i
+                ComboBox1_SelectedIndexChanged(ComboBox1, Nothing)
+            End If
+        Next
+        For i = 0 To ComboBox2.Items.Count - 1
+            If CType(ComboBox2.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("ProvinceID").InnerText Then
+                ComboBox2.SelectedIndex = i
+                ComboBox2_SelectedIndexChanged(ComboBox2, Nothing)
+            End If
+        Next
+        For i = 0 To ComboBox3.Items.Count - 1
+            If CType(ComboBox3.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("RegionID").InnerText Then
+                ComboBox3.SelectedIndex = i
+                ComboBox3_SelectedIndexChanged(ComboBox3, Nothing)
+            End If
+        Next
+        For i = 0 To ComboBox4.Items.Count - 1
+            If CType(ComboBox4.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("LocalityID").InnerText Then
+                ComboBox4.SelectedIndex = i
+                ComboBox4_SelectedIndexChanged(ComboBox4, Nothing)
+            End If
+        Next
+        For i = 0 To ComboBox5.Items.Count - 1
+            If CType(ComboBox5.Items(i), DictionaryEntry).Value = aNode.SelectSingleNode("StreetID").InnerText Then ComboBox5.SelectedIndex = i
+        Next
+        TextBox_PostAddr_House.Text = aNode.SelectSingleNode("House").InnerText
+        TextBox_PostAddr_Building.Text = aNode.SelectSingleNode("Building").InnerText
+        TextBox_PostAddr_Corpus.Text = aNode.SelectSingleNode("Corpus").InnerText
+        TextBox_PostAddr_Flat.Text = aNode.SelectSingleNode("Flat").InnerText
+        TextBox_PostAddr_Description.Text = aNode.SelectSingleNode("Description").InnerText
+
+        GeneralUtils.LoadCadCosts(dgvCosts, aNode)
+        GeneralUtils.LoadLaws(dgvLaws, aNode)
+        LoadObjects(aNode)
+        Dim options As New LoadAttachmentsOptions()
+        options.IsCopy = IsCopy
+        GeneralUtils.LoadAttachments(dgvAttachments, aNode.SelectSingleNode("OID").InnerText, "000000001500", options)
+    End Sub
+
+    ''' <summary>
+    ''' Rows hold the kind caption, the object caption, then the hidden kind, object OID and link
+    ''' OID, as ObjectOnLotForm names them.
+    ''' </summary>
+    Private Sub LoadObjects(ByVal aNode As XmlNode)
+        dgvObjects.Rows.Clear()
+        For Each obj As XmlNode In aNode.SelectNodes("Objects/ObjectOnLot")
+            Dim kind As String = obj("ObjectKind").InnerText
+            Dim oid As String = obj("ObjectID").InnerText
+            dgvObjects.Rows.Add(ObjectOnLotForm.GetObjectKind(kind), ObjectOnLotForm.GetObject(kind, oid).Value, kind, oid, obj("OID").InnerText)
+        Next
+    End Sub
+
+    Private Sub SaveObjects(ByVal aNode As XmlNode)
+        Dim objects As XmlNode = aNode.SelectSingleNode("Objects")
+        objects.RemoveAll()
+        For i As Integer = 0 To dgvObjects.RowCount - 1
+            Dim nnew As XmlNode = MainForm.XMLOrg.CreateNode(XmlNodeType.Element, "ObjectOnLot", "")
+            objects.AppendChild(nnew)
+            nnew.InnerXml = MainForm.AddNodeObjectOnLot()
+            nnew("OID").InnerText = dgvObjects.Rows(i).Cells(4).Value
+            nnew("LotID").InnerText = aOID
+            nnew("LotKind").InnerText = "000000001500"
+            nnew("ObjectKind").InnerText = dgvObjects.Rows(i).Cells(2).Value
+            nnew("ObjectID").InnerText = dgvObjects.Rows(i).Cells(3).Value
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads Data\Address.xml (or the default one) into MainForm.XMLAddress once, then lists the
+    ''' countries.
+    ''' </summary>
+    Private Sub LoadAddress()
+        Dim aFile = New System.IO.FileInfo(MainForm.aPath & "\Data\Address.xml")
+        If aFile.Exists And (Not MainForm.XMLAddress.DocumentElement.HasChildNodes) Then
+            Using stream = aFile.OpenRead()
+                MainForm.XMLAddress.Load(stream)
+            End Using
+        Else
+            aFile = New System.IO.FileInfo(MainForm.aPath & "\Data\default\Address.xml")
+            If aFile.Exists And (Not MainForm.XMLAddress.DocumentElement.HasChildNodes) Then
+                Using stream = aFile.OpenRead()
+                    MainForm.XMLAddress.Load(stream)
+                End Using
+            End If
+        End If
+        If Not MainForm.XMLAddress.DocumentElement.HasChildNodes Then
+            MsgBox("Ошибка открытия справочника адресов!", MsgBoxStyle.Critical)
+        Else
+            FillAddressBox(ComboBox1, "meta/AddrCountryRoot/AddrCountry")
+        End If
+    End Sub
+
+    Private Sub FillAddressBox(ByVal box As ComboBox, ByVal path As String)
+        For Each n As XmlNode In MainForm.XMLAddress.SelectNodes(path)
+            box.Items.Add(New DictionaryEntry(n.SelectSingleNode("Name").InnerText, n.SelectSingleNode("OID").InnerText))
+        Next
+        box.DisplayMember = "Key"
+        box.ValueMember = "Value"
+    End Sub
+
+    ''' <summary>
+    ''' Empties the address levels below the given one and the house-level fields.
+    ''' </summary>
+    Private Sub ClearAddressBelow(ByVal ParamArray boxes() As ComboBox)
+        For Each box In boxes
+            box.Items.Clear()
+            box.Text = ""
+        Next
+        TextBox_PostAddr_House.Text = ""
+        TextBox_PostAddr_Building.Text = ""
+        TextBox_PostAddr_Corpus.Text = ""
+        TextBox_PostAddr_Flat.Text = ""
+        TextBox_PostAddr_Description.Text = ""
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
+        ClearAddressBelow(ComboBox2, ComboBox3, ComboBox4, ComboBox5)
+        If ComboBox1.SelectedItem Is Nothing Then Return
+        FillAddressBox(ComboBox2, "meta/AddrProvinceRoot/AddrProvince[CountryID='" & CType(ComboBox1.SelectedItem, DictionaryEntry).Value & "']")
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
+        ClearAddressBelow(ComboBox3, ComboBox4, ComboBox5)
+        If ComboBox2.SelectedItem Is Nothing Then Return
+        FillAddressBox(ComboBox3, "meta/AddrRegionRoot/AddrRegion[ProvinceID='" & CType(ComboBox2.SelectedItem, DictionaryEntry).Value & "']")
+    End Sub
+
+    ''' <summary>
+    ''' A region lists its localities and, until a locality is chosen, its own streets.
+    ''' </summary>
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
+        ClearAddressBelow(ComboBox4, ComboBox5)
+        If ComboBox3.SelectedItem Is Nothing Then Return
+        Dim regionID As String = CType(ComboBox3.SelectedItem, DictionaryEntry).Value
+        FillAddressBox(ComboBox4, "meta/AddrLocalityRoot/AddrLocality[SubRgnID='" & regionID & "']")
+        FillAddressBox(ComboBox5, "meta/AddrStreetRoot/AddrStreet[MainAddrElementID='" & regionID & "']")
+    End Sub
+
+    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox4.SelectedIndexChanged
+        If ComboBox4.SelectedItem IsNot Nothing Then
+            ClearAddressBelow(ComboBox5)
+            FillAddressBox(ComboBox5, "meta/AddrStreetRoot/AddrStreet[MainAddrElementID='" & CType(ComboBox4.SelectedItem, DictionaryEntry).Value & "']")
+        ElseIf ComboBox3.SelectedItem IsNot Nothing Then
+            ComboBox5.Items.Clear()
+            FillAddressBox(ComboBox5, "meta/AddrStreetRoot/AddrStreet[MainAddrElementID='" & CType(ComboBox3.SelectedItem, DictionaryEntry).Value & "']")
+        End If
+    End Sub
+
+    Private Sub ComboBox4_Leave(sender As Object, e As EventArgs) Handles ComboBox4.Leave
+        ' An emptied locality falls back to the region's own streets.
+        If ComboBox4.Text = "" And ComboBox4.SelectedIndex <> -1 Then
+            ComboBox4.SelectedIndex = -1
+            ComboBox4_SelectedIndexChanged(ComboBox4, EventArgs.Empty)
+        End If
+    End Sub
+
+    Private Shared Function SelectedValue(ByVal box As ComboBox) As String
+        If box.SelectedIndex = -1 Then Return ""
+        Return CType(box.SelectedItem, DictionaryEntry).Value
+    End Function
+
+    ''' <summary>
+    ''' Writes the form into the XML record and its DGV_Lot row, refreshes the stat label and logs
+    ''' the change. After the first save aOID holds the new OID, so a later Apply modifies it.
+    ''' </summary>
+    Private Sub AcceptData()
+        Dim aNode As XmlNode
+        Dim Param As String
+        Dim rowIndex As Integer
+        If aOID = "" Then
+            aOID = GeneralUtils.GenerateOID(MainForm.XMLOrg.SelectNodes("meta/Lots/Lot"))
+            aNode = MainForm.XMLOrg.CreateNode(XmlNodeType.Element, "Lot", "")
+            aNode.InnerXml = MainForm.AddNodeLot()
+            aNode.SelectSingleNode("OID").InnerText = aOID
+            MainForm.XMLOrg.SelectSingleNode("meta/Lots").AppendChild(aNode)
+            rowIndex = MainForm.DGV_Lot.Rows.Add(New String() {aOID, "", "", "", "", "", "", "", ""})
+            Param = "append"
+            MainForm.SetOrgIsEdited(True)
+        Else
+            For j As Integer = 0 To MainForm.DGV_Lot.Rows.Count - 1
+                If MainForm.DGV_Lot.Rows(j).Cells(0).Value.ToString = aOID Then
+                    rowIndex = j
+                    Exit For
+                End If
+            Next j
+            Param = "modify"
+            MainForm.SetOrgIsEdited(False)
+        End If
+
+        Node = MainForm.XMLOrg.SelectSingleNode("meta/Lots/Lot/OID[. ='" & aOID & "']")
+        If Node Is Nothing Then Exit Sub
+        aNode = Node.ParentNode
+        ' Taken before any field is assigned; for a new record it is the AddNodeLot template.
+        Dim Value As String = aNode.InnerXml
+        aNode.SelectSingleNode("CadNo").InnerText = TextBoxCadNo.Text
+        aNode.SelectSingleNode("RegisterNo").InnerText = MaskedTextBox3.Text
+        aNode.SelectSingleNode("PreciseSpace").InnerText = mtbPreciseSpace.Text
+        aNode.SelectSingleNode("DeclareSpace").InnerText = mtbDeclareSpace.Text
+        aNode.SelectSingleNode("GroundCategoryID").InnerText = SelectedValue(cbGroundCategory)
+        aNode.SelectSingleNode("UsingWay").InnerText = TextBoxUsingWay.Text
+        aNode.SelectSingleNode("Move").InnerText = SelectedValue(CB_Move)
+        aNode.SelectSingleNode("Reason").InnerText = RTB_Reason.Text
+        aNode.SelectSingleNode("ChangeReason").InnerText = rtbChangeReason.Text
+        If dtpOnBalanceDate.Format = DateTimePickerFormat.Short Then
+            aNode.SelectSingleNode("OnBalanceDate").InnerText = CStr(dtpOnBalanceDate.Value.Date)
+        Else
+            aNode.SelectSingleNode("OnBalanceDate").InnerText = ""
+        End If
+        If DTP_PetitionDate.Format = DateTimePickerFormat.Short Then
+            aNode.SelectSingleNode("PetitionDate").InnerText = CStr(DTP_PetitionDate.Value.Date)
+        Else
+            aNode.SelectSingleNode("PetitionDate").InnerText = ""
+        End If
+        aNode.SelectSingleNode("PetitionNo").InnerText = TextBox_RegistryGround_PetitionNo.Text
+
+        'адрес
+        aNode.SelectSingleNode("PostIndex").InnerText = MaskedTextBox14.Text
+        aNode.SelectSingleNode("CountryID").InnerText = SelectedValue(ComboBox1)
+        aNode.SelectSingleNode("ProvinceID").InnerText = SelectedValue(ComboBox2)
+        aNode.SelectSingleNode("RegionID").InnerText = SelectedValue(ComboBox3)
+        aNode.SelectSingleNode("LocalityID").InnerText = SelectedValue(ComboBox4)
+        aNode.SelectSingleNode("StreetID").InnerText = SelectedValue(ComboBox5)
+        aNode.SelectSingleNode("House").InnerText = TextBox_PostAddr_House.Text
+        aNode.SelectSingleNode("Building").InnerText = TextBox_PostAddr_Building.Text
+        aNode.SelectSingleNode("Corpus").InnerText = TextBox_PostAddr_Corpus.Text
+        aNode.SelectSingleNode("Flat").InnerText = TextBox_PostAddr_Flat.Text
+        aNode.SelectSingleNode("Description").InnerText = TextBox_PostAddr_Description.Text
+
+        ' Costs are saved before GetCadCost and GetCadDate read them for the grid cells below.
+        GeneralUtils.SaveCadCosts(dgvCosts, aNode, aOID, "000000001500")
+        GeneralUtils.SaveLaws(dgvLaws, aNode, aOID, "000000001500")
+        SaveObjects(aNode)
+        GeneralUtils.SaveAttachments(dgvAttachments, aNode, aOID, "000000001500")
+
+        With MainForm.DGV_Lot.Rows(rowIndex)
+            .Cells(1).Value = TextBoxCadNo.Text
+            .Cells(2).Value = MainForm.GetAddress("Lot", aOID)
+            .Cells(3).Value = MaskedTextBox3.Text
+            .Cells(4).Value = mtbDeclareSpace.Text
+            .Cells(5).Value = mtbPreciseSpace.Text
+            .Cells(6).Value = MainForm.GetCadCost(aNode).ToString
+            .Cells(7).Value = MainForm.GetCadDate(aNode)
+            .Cells(8).Value = RTB_Reason.Text
+        End With
+        If IsRefreshStats Then MainForm.UpdateCadStat("meta/Lots/Lot", MainForm.L_Lot_Stat)
+        CostUpdate = 0
+        ParamCount = 0
+        MainForm.AddToHistory(Param, "Lot", Value, aNode.InnerXml)
+    End Sub
+
+    ''' <summary>
+    ''' The cadastral number is the only required field, matching the bold label.
+    ''' </summary>
+    Private Function ValidateData() As Boolean
+        If TextBoxCadNo.Text = "" Then
+            MsgBox("Поля, выделенные жирным, должны быть заполнены!", MsgBoxStyle.Information)
+            Return False
+        End If
+        ' Only a stored 12-character OID counts as a change that needs its reason.
+        If Not String.IsNullOrEmpty(aOID) AndAlso aOID.Length = 12 AndAlso rtbChangeReason.Text = "" Then
+            MsgBox("При изменении объекта необходимо заполнить поле ""Основание изменения"".", MsgBoxStyle.Information)
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If Button3.Enabled Then
+            If Not ValidateData() Then Exit Sub
+            AcceptData()
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If Not ValidateData() Then Exit Sub
+        AcceptData()
+        Button3.Enabled = False
+    End Sub
+
+    Private Function CadCostSet() As CadCostSettings
+        Return New CadCostSettings With {.BtnApply = Button3, .DGV = dgvCosts, .Node = If(Node Is Nothing, Nothing, Node.ParentNode)}
+    End Function
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Utils.AddCadCost(CadCostSet(), CostUpdate, IsRefreshStats)
+    End Sub
+
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        Utils.UpdateCadCost(CadCostSet(), CostUpdate, IsRefreshStats)
+    End Sub
+
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        Utils.RemoveCadCost(CadCostSet(), CostUpdate, IsRefreshStats)
+    End Sub
+
+    Private Sub btnAddLaw_Click(sender As Object, e As EventArgs) Handles btnAddLaw.Click
+        Utils.AddLaw(New LawSettings With {.BtnApply = Button3, .DGV = dgvLaws})
+    End Sub
+
+    Private Sub btnEditLaw_Click(sender As Object, e As EventArgs) Handles btnEditLaw.Click
+        Utils.UpdateLaw(New LawSettings With {.BtnApply = Button3, .DGV = dgvLaws})
+    End Sub
+
+    Private Sub btnRemoveLaw_Click(sender As Object, e As EventArgs) Handles btnRemoveLaw.Click
+        Utils.RemoveLaw(New LawSettings With {.BtnApply = Button3, .DGV = dgvLaws})
+    End Sub
+
+    ''' <summary>
+    ''' Opens ObjectOnLotForm, preselected from the given row when editing, and writes the choice
+    ''' into that row or a new one.
+    ''' </summary>
+    Private Sub EditObject(ByVal row As DataGridViewRow)
+        Dim f As New ObjectOnLotForm
+        With f
+            .Text = If(row Is Nothing, "Добавление", "Редактирование")
+            If row IsNot Nothing Then
+                For i As Integer = 0 To .cbObjectKind.Items.Count - 1
+                    If CType(.cbObjectKind.Items(i), DictionaryEntry).Key = row.Cells(2).Value Then .cbObjectKind.SelectedIndex = i
+                Next
+                For i As Integer = 0 To .cbObject.Items.Count - 1
+                    If CType(.cbObject.Items(i), DictionaryEntry).Key = row.Cells(3).Value Then .cbObject.SelectedIndex = i
+                Next
+            End If
+            .ResOK = False
+            .ShowDialog()
+            If .ResOK Then
+                Dim kind As String = CType(.cbObjectKind.SelectedItem, DictionaryEntry).Key
+                Dim obj As DictionaryEntry = CType(.cbObject.SelectedItem, DictionaryEntry)
+                If row Is Nothing Then row = dgvObjects.Rows(dgvObjects.Rows.Add())
+                row.SetValues(.GetObjectKind(kind), obj.Value, kind, obj.Key, row.Cells(4).Value)
+                Button3.Enabled = True
+            End If
+        End With
+    End Sub
+
+    Private Sub btnAddObject_Click(sender As Object, e As EventArgs) Handles btnAddObject.Click
+        EditObject(Nothing)
+    End Sub
+
+    Private Sub btnEditObject_Click(sender As Object, e As EventArgs) Handles btnEditObject.Click
+        If dgvObjects.CurrentRow Is Nothing Then Exit Sub
+        EditObject(dgvObjects.CurrentRow)
+    End Sub
+
+    Private Sub btnRemoveObject_Click(sender As Object, e As EventArgs) Handles btnRemoveObject.Click
+        If dgvObjects.CurrentRow Is Nothing Then Exit Sub
+        dgvObjects.Rows.Remove(dgvObjects.CurrentRow)
+        Button3.Enabled = True
+    End Sub
+
+    Private Function AttachmentSet() As AttachmentSettings
+        Return New AttachmentSettings With {.objectID = aOID, .objectKindID = "000000001500", .BtnApply = Button3, .DGV = dgvAttachments}
+    End Function
+
+    Private Sub btnAddAttachment_Click(sender As Object, e As EventArgs) Handles btnAddAttachment.Click
+        Utils.AddAttachment(AttachmentSet())
+    End Sub
+
+    Private Sub btnEditAttachment_Click(sender As Object, e As EventArgs) Handles btnEditAttachment.Click
+        Utils.UpdateAttachment(AttachmentSet())
+    End Sub
+
+    Private Sub btnRemoveAttachment_Click(sender As Object, e As EventArgs) Handles btnRemoveAttachment.Click
+        Utils.RemoveAttachment(AttachmentSet())
+    End Sub
+
+    ''' <summary>
+    ''' Switching to the blank Custom format is how a date is cleared; AcceptData then stores "".
+    ''' </summary>
+    Private Sub B_Petition_Click(sender As Object, e As EventArgs) Handles B_Petition.Click
+        If DTP_PetitionDate.Format <> DateTimePickerFormat.Custom Then
+            DTP_PetitionDate.Format = DateTimePickerFormat.Custom
+            DTP_PetitionDate.CustomFormat = " "
+            Button3.Enabled = True
+        End If
+    End Sub
+
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+        If DTP_PetitionDate.Format <> DateTimePickerFormat.Short Then DTP_PetitionDate.Format = DateTimePickerFormat.Short
+        Button3.Enabled = True
+    End Sub
+
+    Private Sub btnOnBalanceDate_Click(sender As Object, e As EventArgs) Handles btnOnBalanceDate.Click
+        If dtpOnBalanceDate.Format <> DateTimePickerFormat.Custom Then
+            dtpOnBalanceDate.Format = DateTimePickerFormat.Custom
+            dtpOnBalanceDate.CustomFormat = " "
+            Button3.Enabled = True
+        End If
+    End Sub
+
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+        If dtpOnBalanceDate.Format <> DateTimePickerFormat.Short Then dtpOnBalanceDate.Format = DateTimePickerFormat.Short
+        Button3.Enabled = True
+    End Sub
+
+    Private Sub Space_Leave(sender As Object, e As EventArgs) Handles mtbPreciseSpace.Leave, mtbDeclareSpace.Leave
+        ' An area that is not a number is cleared, as in the other object dialogs.
+        If Not IsNumeric(DirectCast(sender, MaskedTextBox).Text.Replace(".", ",")) Then
+            DirectCast(sender, MaskedTextBox).Text = ""
+        End If
+    End Sub
 End Class
