@@ -2,8 +2,7 @@ Imports System.Xml
 
 ''' <summary>
 ''' Editor for one LotPart record (часть земельного участка). aOID edits an existing record, copyOID
-''' copies one,
-''' and neither creates a new record. Node is the record's OID element, or Nothing for a new one.
+''' copies one, and neither creates a new record. Node is the record's OID element, or Nothing for a new one.
 ''' </summary>
 Public Class LotPartAddEditForm
 
