@@ -174,7 +174,7 @@ Public Class LotAddEditForm
 
         GeneralUtils.LoadCadCosts(dgvCosts, aNode)
         GeneralUtils.LoadLaws(dgvLaws, aNode)
-        LoadObjects(aNode)
+        LoadObjects(aNode, IsCopy)
         Dim options As New LoadAttachmentsOptions()
         options.IsCopy = IsCopy
         GeneralUtils.LoadAttachments(dgvAttachments, aNode.SelectSingleNode("OID").InnerText, "000000001500", options)
@@ -182,14 +182,14 @@ Public Class LotAddEditForm
 
     ''' <summary>
     ''' Rows hold the kind caption, the object caption, then the hidden kind, object OID and link
-    ''' OID, as ObjectOnLotForm names them.
+    ''' OID, as ObjectOnLotForm names them. A copy drops the link OID, which belongs to the source.
     ''' </summary>
-    Private Sub LoadObjects(ByVal aNode As XmlNode)
+    Private Sub LoadObjects(ByVal aNode As XmlNode, ByVal IsCopy As Boolean)
         dgvObjects.Rows.Clear()
         For Each obj As XmlNode In aNode.SelectNodes("Objects/ObjectOnLot")
             Dim kind As String = obj("ObjectKind").InnerText
             Dim oid As String = obj("ObjectID").InnerText
-            dgvObjects.Rows.Add(ObjectOnLotForm.GetObjectKind(kind), ObjectOnLotForm.GetObject(kind, oid).Value, kind, oid, obj("OID").InnerText)
+            dgvObjects.Rows.Add(ObjectOnLotForm.GetObjectKind(kind), ObjectOnLotForm.GetObject(kind, oid).Value, kind, oid, If(IsCopy, "", obj("OID").InnerText))
         Next
     End Sub
 
