@@ -907,7 +907,6 @@ Partial Class LotAddEditForm
         Me.Controls.Add(Me.Panel2)
         Me.Name = "LotAddEditForm"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "LotAddEditForm"
         Me.Panel2.ResumeLayout(False)
         Me.SplitContainer1.Panel1.ResumeLayout(False)

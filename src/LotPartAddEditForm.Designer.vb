@@ -650,7 +650,6 @@ Partial Class LotPartAddEditForm
         Me.Controls.Add(Me.Panel2)
         Me.Name = "LotPartAddEditForm"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "LotPartAddEditForm"
         Me.Panel2.ResumeLayout(False)
         Me.SplitContainer1.Panel1.ResumeLayout(False)
