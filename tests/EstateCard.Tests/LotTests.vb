@@ -9,14 +9,6 @@ Public Class LotTests
     Private Const RequiredMessage As String = "Поля, выделенные жирным, должны быть заполнены!"
 
     ''' <summary>
-    ''' Runs the steps after the dialog handler returns, so that the dialogs they open are answered
-    ''' by the harness.
-    ''' </summary>
-    Private Shared Sub Later(f As Form, steps As Action)
-        f.BeginInvoke(steps)
-    End Sub
-
-    ''' <summary>
     ''' Queues FormCadCost's answer (after the handler of the dialog that opens it): a value on a
     ''' date, then OK. The program reuses FormCadCost's default instance, which the harness answers
     ''' only once, so a fresh one is made each time.
@@ -67,11 +59,9 @@ Public Class LotTests
             Sub(f)
                 f.TextBoxCadNo.Text = "50:01:0000001:1"
                 f.mtbDeclareSpace.Text = "1200"
-                Later(f, Sub()
-                             f.Button4.PerformClick()
-                             AddObject(f.TabControl1, f.tpObjects, f.btnAddObject)
-                             f.Button1.PerformClick()
-                         End Sub)
+                f.Button4.PerformClick()
+                AddObject(f.TabControl1, f.tpObjects, f.btnAddObject)
+                f.Button1.PerformClick()
             End Sub)
         AnswerCadCost("1500000", New Date(2024, 1, 1))
         AnswerBuilding()
@@ -98,10 +88,8 @@ Public Class LotTests
                 Assert.Equal("50:01:0000001:1", f.TextBoxCadNo.Text)
                 Assert.Equal(1, f.dgvObjects.Rows.Count)
                 f.mtbDeclareSpace.Text = "1300"
-                Later(f, Sub()
-                             f.Button4.PerformClick()
-                             f.Button1.PerformClick()
-                         End Sub)
+                f.Button4.PerformClick()
+                f.Button1.PerformClick()
             End Sub)
         AnswerCadCost("2000000", New Date(2025, 1, 1))
         main.btnEditLot.PerformClick()
@@ -112,7 +100,7 @@ Public Class LotTests
         Assert.Contains("2000000", main.L_Lot_Stat.Text)
 
         ' Copy: OK saves a new lot with the costs and objects of the source.
-        UiHarness.OnDialog(Of LotAddEditForm)(Sub(f) Later(f, Sub() f.Button1.PerformClick()))
+        UiHarness.OnDialog(Of LotAddEditForm)(Sub(f) f.Button1.PerformClick())
         main.btnCopyLot.PerformClick()
         lots = main.XMLOrg.SelectNodes("meta/Lots/Lot")
         Assert.Equal(2, lots.Count)
@@ -132,11 +120,9 @@ Public Class LotTests
         UiHarness.OnDialog(Of LotAddEditForm)(
             Sub(f)
                 f.TextBoxUsingWay.Text = "под склад"
-                Later(f, Sub()
-                             f.Button1.PerformClick()
-                             Assert.True(f.Visible)
-                             f.Button2.PerformClick()
-                         End Sub)
+                f.Button1.PerformClick()
+                Assert.True(f.Visible)
+                f.Button2.PerformClick()
             End Sub)
         main.btnAddLot.PerformClick()
         Assert.Contains(RequiredMessage, UiHarness.Messages)
@@ -162,15 +148,13 @@ Public Class LotTests
         UiHarness.OnDialog(Of LotPartAddEditForm)(
             Sub(f)
                 f.TextBoxNom.Text = "1"
-                Later(f, Sub()
-                             f.Button1.PerformClick()
-                             Assert.True(f.Visible)
-                             Assert.Contains(RequiredMessage, UiHarness.Messages)
-                             f.cbLot.SelectedIndex = 0
-                             f.Button4.PerformClick()
-                             AddObject(f.TabControl1, f.tpObjects, f.btnAddObject)
-                             f.Button1.PerformClick()
-                         End Sub)
+                f.Button1.PerformClick()
+                Assert.True(f.Visible)
+                Assert.Contains(RequiredMessage, UiHarness.Messages)
+                f.cbLot.SelectedIndex = 0
+                f.Button4.PerformClick()
+                AddObject(f.TabControl1, f.tpObjects, f.btnAddObject)
+                f.Button1.PerformClick()
             End Sub)
         AnswerCadCost("300000", New Date(2024, 1, 1))
         AnswerBuilding()
@@ -192,10 +176,8 @@ Public Class LotTests
             Sub(f)
                 Assert.Equal("50:01:0000001:7", f.cbLot.Text)
                 f.TextBoxNom.Text = "2"
-                Later(f, Sub()
-                             f.Button5.PerformClick()
-                             f.Button1.PerformClick()
-                         End Sub)
+                f.Button5.PerformClick()
+                f.Button1.PerformClick()
             End Sub)
         AnswerCadCost("350000", New Date(2024, 1, 1))
         main.btnEditLotPart.PerformClick()
@@ -205,7 +187,7 @@ Public Class LotTests
         Assert.Equal("modify", main.XMLHistory.SelectNodes("meta/LotPart/type")(1).InnerText)
 
         ' Copy, then delete the copy.
-        UiHarness.OnDialog(Of LotPartAddEditForm)(Sub(f) Later(f, Sub() f.Button1.PerformClick()))
+        UiHarness.OnDialog(Of LotPartAddEditForm)(Sub(f) f.Button1.PerformClick())
         main.btnCopyLotPart.PerformClick()
         parts = main.XMLOrg.SelectNodes("meta/LotParts/LotPart")
         Assert.Equal(2, parts.Count)
