@@ -16,7 +16,7 @@ Public Class EstateCardWriter
         Dim node As XmlNode = Org.CreateElement(register.Name)
         node.InnerXml = register.Template
         node("OID").InnerText = GenerateOID(register)
-        node("Move").InnerText = move
+        If move <> "" Then node("Move").InnerText = move
         For Each field In fields
             node(field.Key).InnerText = field.Value
         Next
