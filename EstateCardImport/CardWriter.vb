@@ -28,8 +28,20 @@ Public Class CardWriter
         RegisterLogTarget()
         orgPath = orgXmlPath
         historyPath = historyXmlPath
-        Org.Load(orgPath)
-        History.Load(historyPath)
+        Load(Org, orgPath)
+        Load(History, historyPath)
+    End Sub
+
+    ''' <summary>
+    ''' Loads a card file. As in the program, a file not yet saved to Data is read from
+    ''' Data\default; Save then writes it to Data.
+    ''' </summary>
+    Private Shared Sub Load(doc As XmlDocument, path As String)
+        If Not IO.File.Exists(path) Then
+            Dim i As Integer = path.LastIndexOfAny({"\"c, "/"c})
+            path = path.Substring(0, i + 1) & "default" & path.Substring(i)
+        End If
+        doc.Load(path)
     End Sub
 
     ''' <summary>
