@@ -95,7 +95,7 @@ Public Class CardWriter
         End If
         costNode("ObjectID").InnerText = node("OID").InnerText
         costNode("ObjectKindID").InnerText = register.KindID
-        costNode("CostDate").InnerText = cost.CostDate.Date.ToString(RuCulture)
+        costNode("CostDate").InnerText = cost.CostDate.ToString("d", RuCulture)
     End Sub
 
     Private Shared Function FormatCost(value As Double) As String

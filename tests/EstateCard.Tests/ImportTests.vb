@@ -90,6 +90,18 @@ Public Class ImportTests
         Return doc
     End Function
 
+    ''' <summary>Puts an object, as the program's window makes it, into the card on disk; the import reads it from there.</summary>
+    Private Shared Sub Seed(register As String, template As String, ParamArray fields As String())
+        Dim doc = Card()
+        Dim node = doc.CreateElement(register)
+        node.InnerXml = template
+        For i As Integer = 0 To fields.Length - 1 Step 2
+            node(fields(i)).InnerText = fields(i + 1)
+        Next
+        doc.SelectSingleNode("meta/" & register & "s").AppendChild(node)
+        doc.Save(Path.Combine(UiHarness.AppDir, "Data", "Org.xml"))
+    End Sub
+
     Private Shared Function ChildNames(node As XmlNode) As String
         Return String.Join(",", node.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name))
     End Function
@@ -118,7 +130,7 @@ Public Class ImportTests
         Assert.Equal("newid1", building("OID").InnerText)
         Assert.Equal("", building("Move").InnerText)
         Dim cost = building.SelectSingleNode("EstateCostOnDates/EstateCostOnDate")
-        Assert.Equal({"newid1", "000000001854", "Действительная стоимость", "1500000,00", "1200000,00", "01.01.2025 0:00:00"},
+        Assert.Equal({"newid1", "000000001854", "Действительная стоимость", "1500000,00", "1200000,00", "01.01.2025"},
                      {cost("ObjectID").InnerText, cost("ObjectKindID").InnerText, cost("CostKindID").InnerText, cost("BalanceCostValue").InnerText,
                       cost("DepreciatedCostValue").InnerText, cost("CostDate").InnerText})
         Dim lot = doc.SelectSingleNode("meta/Lots/Lot")
@@ -126,12 +138,12 @@ Public Class ImportTests
         expected.InnerXml = main.AddNodeLot()
         Assert.Equal(ChildNames(expected), ChildNames(lot))
         Dim cadCost = lot.SelectSingleNode("CadastreCostOnDates/CadastreCostOnDate")
-        Assert.Equal({"250000,50", "01.01.2025 0:00:00", "000000001500"}, {cadCost("CostValue").InnerText, cadCost("CostDate").InnerText, cadCost("ObjectKindID").InnerText})
+        Assert.Equal({"250000,50", "01.01.2025", "000000001500"}, {cadCost("CostValue").InnerText, cadCost("CostDate").InnerText, cadCost("ObjectKindID").InnerText})
         Assert.Equal({"Building:append", "Lot:append", "Transport:append"},
                      History().DocumentElement.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name & ":" & n("type").InnerText).ToArray())
 
         ' The reloaded grids show them.
-        Assert.Equal({"newid1", "Склад", "", "R-1", "INV-1", "1985", "120,5", "1500000,00 / 1200000,00", "01.01.2025 0:00:00", ""},
+        Assert.Equal({"newid1", "Склад", "", "R-1", "INV-1", "1985", "120,5", "1500000,00 / 1200000,00", "01.01.2025", ""},
                      main.DGV_Building.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray())
         Assert.Equal("50:01:0001", main.DGV_Lot.Rows(0).Cells(1).Value)
         Assert.Equal("ГАЗ-3302", main.DGV_Transport.Rows(0).Cells(1).Value)
@@ -151,16 +163,15 @@ Public Class ImportTests
 
     <Fact>
     Public Sub LeaveImportSetsTheMoveOfTheObjectFound()
-        Import(main.miImportCard, Header,
-            New Object() {"Прочее имущество", "Компьютер", "INV-1"},
-            New Object() {"Здания", "Склад", "INV-2", "R-2"})
+        Seed("Stuff", main.AddNodeStuff(), "OID", "000000000101", "Name", "Компьютер", "InventoryNo", "INV-1")
+        Seed("Building", main.AddNodeBuilding(), "OID", "000000000102", "Name", "Склад", "InventaryNo", "INV-2", "RegisterNo", "R-2")
         Dim log = Import(main.miImportLeave,
             New Object() {"Реестр", "Инвентарный номер", "Реестровый номер", "Движение"},
             New Object() {"Прочее имущество", "INV-1", "", "предполагается списание"},
             New Object() {"Здания", "", "R-2", "3"})
 
         Assert.Equal("объект «Склад»: предполагается передача на баланс в другую организацию.", log(1).Message)
-        Assert.Equal(2, UiHarness.Messages.Where(Function(m) m = "Импорт завершен успешно").Count())
+        Assert.Contains("Импорт завершен успешно", UiHarness.Messages)
         Assert.Equal("3", Card().SelectSingleNode("meta/Buildings/Building/Move").InnerText)
         Assert.Equal("предполагается списание", main.DGV_Stuff.Rows(0).Cells(9).Value)
         Dim entry = History().SelectSingleNode("meta/Stuff[type='modify']")
@@ -170,18 +181,17 @@ Public Class ImportTests
 
     <Fact>
     Public Sub ChangeCostImportAddsACostOnTheDateToTheObjectFound()
-        Import(main.miImportCard, Header,
-            New Object() {"Здания", "Склад", "INV-1", "", "", "", "", "Действительная стоимость", 1500000, 1200000, "01.01.2025"},
-            New Object() {"Земельные участки", "", "", "R-2", "50:01:0001"})
+        Seed("Building", main.AddNodeBuilding(), "OID", "000000000101", "Name", "Склад", "InventaryNo", "INV-1")
+        Seed("Lot", main.AddNodeLot(), "OID", "000000000102", "CadNo", "50:01:0001", "RegisterNo", "R-2")
         Dim log = Import(main.miImportChangeCost, Header,
             New Object() {"Здания", "", "INV-1", "", "", "", "", "Действительная стоимость", "1600000,5", 1250000, "01.07.2025"},
             New Object() {"Земельные участки", "", "", "R-2", "", "", "", "", 300000, "", "01.07.2025"})
 
         Assert.Equal("объекту «Склад» добавлена стоимость на 01.07.2025.", log(0).Message)
         Assert.Equal("1600000,50 / 1250000,00", main.DGV_Building.Rows(0).Cells(7).Value)
-        Assert.Equal("01.07.2025 0:00:00", main.DGV_Building.Rows(0).Cells(8).Value)
+        Assert.Equal("01.07.2025", main.DGV_Building.Rows(0).Cells(8).Value)
         Dim doc = Card()
-        Assert.Equal(2, doc.SelectNodes("meta/Buildings/Building/EstateCostOnDates/EstateCostOnDate").Count)
+        Assert.Equal("000000000101", doc.SelectSingleNode("meta/Buildings/Building/EstateCostOnDates/EstateCostOnDate/ObjectID").InnerText)
         Assert.Equal("300000,00", doc.SelectSingleNode("meta/Lots/Lot/CadastreCostOnDates/CadastreCostOnDate/CostValue").InnerText)
         Assert.Equal(1, History().SelectNodes("meta/Lot[type='modify']").Count)
     End Sub
