@@ -372,7 +372,7 @@ Partial Public Class MainForm
 
 
             Application.DoEvents()
-            LoadData()
+            ReloadData()
 
             MsgBox("Загрузка файла завершена.", vbInformation)
         End If
