@@ -162,6 +162,9 @@ Public Class CardLifecycleTests
         Dim card = MakeCardFile("v141.ece", Sub(org)
                                                org.SelectSingleNode("meta/version").InnerText = "1.4.1"
                                                org.SelectSingleNode("meta/Org/Inn").InnerText = "4345000000"
+                                               org.SelectSingleNode("meta/Buildings").InnerXml =
+                                                   "<Building><OID>000000000007</OID><Name>Школа</Name><RegisterNo /><InventaryNo /><BuildYear /><DeclareSpace /><Reason />" &
+                                                   "<PostIndex /><RegionID /><LocalityID /><StreetID /><House /><Building /><Flat /><Corpus /></Building>"
                                            End Sub)
         UiHarness.OnFileDialog(card)
 
@@ -171,6 +174,11 @@ Public Class CardLifecycleTests
         Assert.Equal("2.2.3.0", main.XMLOrg.SelectSingleNode("meta/version").InnerText)
         Assert.Equal("2.2.3.0", Saved("Org.xml").SelectSingleNode("meta/version").InnerText)
         Assert.Equal("4345000000", main.mtbInn.Text)
+        ' The steps add the parts that later versions keep on each object.
+        Dim building = Saved("Org.xml").SelectSingleNode("meta/Buildings/Building")
+        Assert.NotNull(building("Laws"))
+        Assert.NotNull(building("ConstrHousingStocks"))
+        Assert.Equal("Школа", main.DGV_Building.Rows(0).Cells(1).Value)
         UiHarness.CloseMain()
     End Sub
 
