@@ -345,16 +345,16 @@ Partial Public Class BuildingAddEditForm
                 xmlBuildingNode("OKOF").InnerText = ""
             End If
 
-            ' A DateTimePicker cannot be empty, so a format other than Short means no date, and an
+            ' A DateTimePicker cannot be empty, so a format other than Long means no date, and an
             ' empty string is stored. The Date value is turned into a string by implicit
             ' conversion under the current culture.
-            If dtpOnBalanceDate.Format = DateTimePickerFormat.Short Then
+            If dtpOnBalanceDate.Format = DateTimePickerFormat.Long Then
                 xmlBuildingNode("OnBalanceDate").InnerText = dtpOnBalanceDate.Value.Date
             Else
                 xmlBuildingNode("OnBalanceDate").InnerText = ""
             End If
 
-            If DTP_PetitionDate.Format = DateTimePickerFormat.Short Then
+            If DTP_PetitionDate.Format = DateTimePickerFormat.Long Then
                 xmlBuildingNode("PetitionDate").InnerText = DTP_PetitionDate.Value.Date
             Else
                 xmlBuildingNode("PetitionDate").InnerText = ""
