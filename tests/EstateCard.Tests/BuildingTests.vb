@@ -206,6 +206,7 @@ Public Class BuildingTests
     <Fact>
     Public Sub ConstructiveElementsAreAddedThroughTheirDialog()
         Dim main = StartOnBuildings()
+        Dim elemForm As Form = Nothing
         UiHarness.OnDialog(Of EstateCard.BuildingAddEditForm)(
             Sub(f)
                 f.TextBoxName.Text = "Котельная"
@@ -218,6 +219,7 @@ Public Class BuildingTests
             End Sub)
         UiHarness.OnDialog(Of EstateCard.ConstrElemForm)(
             Sub(f)
+                elemForm = f
                 Pick(f.cbMaterial, "Кирпич")
                 f.Button2.PerformClick()
                 Pick(f.cbConstrElemKind, "Стены")
@@ -226,6 +228,8 @@ Public Class BuildingTests
                 f.Button2.PerformClick()
             End Sub)
         main.btnBuildingAdd.PerformClick()
+        ' The program never disposes this dialog; Mono's finalizer would lay out its owner off the UI thread.
+        elemForm.Dispose()
 
         Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!"}, UiHarness.Messages)
         Dim elem = Building(main, "Котельная").SelectSingleNode("ConstrElems/ConstrElem")
