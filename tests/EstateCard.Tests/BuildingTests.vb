@@ -15,11 +15,26 @@ Public Class BuildingTests
     ' Queues a handler for the building dialog: fills it, presses OK, and cancels if OK did not close it.
     Private Shared Sub OnBuildingDialog(fill As Action(Of EstateCard.BuildingAddEditForm))
         UiHarness.OnDialog(Of EstateCard.BuildingAddEditForm)(
-            Sub(f)
-                fill(f)
-                f.btnOk.PerformClick()
-                If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
-            End Sub)
+            Sub(f) WhenShown(f, Sub()
+                                    fill(f)
+                                    f.btnOk.PerformClick()
+                                    If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
+                                End Sub))
+    End Sub
+
+    ' The dialog's Load pumps messages, so the harness may call a handler before Load is done; this waits for Shown
+    ' (Mono's Form.shown_raised) on a timer of its own.
+    Private Shared Sub WhenShown(f As Form, act As Action)
+        If CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) Then
+            act()
+            Return
+        End If
+        Dim wait As New Timer With {.Interval = 50}
+        AddHandler wait.Tick, Sub()
+                                  wait.Dispose()
+                                  WhenShown(f, act)
+                              End Sub
+        wait.Start()
     End Sub
 
     Private Shared Sub Pick(box As ComboBox, text As String)
@@ -45,18 +60,20 @@ Public Class BuildingTests
         Assert.Equal("00BuildDest1", added("BuildingDestID").InnerText)
         Assert.Equal(onBalance, CDate(added("OnBalanceDate").InnerText))
 
+        Dim shown As New List(Of String)
         OnBuildingDialog(Sub(f)
-                             Assert.Equal("Школа", f.TextBoxName.Text)
-                             Assert.Equal("101", f.TextBoxInventaryNo.Text)
+                             shown.Add(f.TextBoxName.Text & " " & f.TextBoxInventaryNo.Text)
                              f.TextBoxName.Text = "Школа № 1"
                          End Sub)
         main.btnBuildingEdit.PerformClick()
+        Assert.Equal({"Школа 101"}, shown)
         Assert.Equal("Школа № 1", added("Name").InnerText)
         Assert.Equal("Школа № 1", main.DGV_Building.Rows(0).Cells(1).Value)
 
         ' A copy opens with the source's fields but no inventory number, and the card is saved after it.
-        OnBuildingDialog(Sub(f) Assert.Equal("", f.TextBoxInventaryNo.Text))
+        OnBuildingDialog(Sub(f) shown.Add(f.TextBoxName.Text & " " & f.TextBoxInventaryNo.Text))
         main.btnCopyBuilding.PerformClick()
+        Assert.Equal("Школа № 1 ", shown.Last())
         Dim saved As New XmlDocument
         saved.Load(Path.Combine(UiHarness.AppDir, "Data", "Org.xml"))
         Assert.Equal(2, saved.SelectNodes("meta/Buildings/Building[Name='Школа № 1']").Count)
@@ -125,23 +142,24 @@ Public Class BuildingTests
     <Fact>
     Public Sub HousingStockIsSavedAndLoadedBack()
         Dim main = StartOnBuildings()
+        Dim shown As New List(Of Object)
         OnBuildingDialog(Sub(f)
                              f.TextBoxName.Text = "Общежитие"
                              Pick(f.cbBuildingDest, "Жилое")
                              Pick(f.cbHousingStockKind, "Специализированный")
                              ' The sub-kinds are those ConstrHousingStockLink ties to the kind.
-                             Assert.Equal({"Служебные жилые помещения", "Общежития"},
-                                          f.cbSubHousingStockKind.Items.Cast(Of DictionaryEntry).Select(Function(d) CStr(d.Value)))
+                             shown.Add(String.Join(", ", f.cbSubHousingStockKind.Items.Cast(Of DictionaryEntry).Select(Function(d) d.Value)))
                              Pick(f.cbSubHousingStockKind, "Общежития")
-                             Assert.False(f.gbDestination.Visible)
+                             shown.Add(f.gbDestination.Visible)
                              Pick(f.cbSubHousingStockKind, "Служебные жилые помещения")
-                             Assert.True(f.gbDestination.Visible)
+                             shown.Add(f.gbDestination.Visible)
                              Pick(f.cbDestination, "Здравоохранение")
                              Pick(f.cbFactProgram, "Земский доктор")
                              Pick(f.cbPlanProgram, "Земский доктор")
                              f.mtbPlanProgramYear.Text = "2025"
                          End Sub)
         main.btnBuildingAdd.PerformClick()
+        Assert.Equal({"Служебные жилые помещения, Общежития", False, True}, shown)
         ' Service housing without a tenancy law only warns.
         Assert.Single(UiHarness.Messages)
         Dim stock = Building(main, "Общежитие").SelectSingleNode("ConstrHousingStocks/ConstrHousingStock")
@@ -153,15 +171,12 @@ Public Class BuildingTests
         Assert.Equal("000000Doctor", dest.SelectSingleNode("ConstrFactParticipationPrograms/*/ProgramID").InnerText)
         Assert.Equal("2025", dest.SelectSingleNode("ConstrPlanParticipationPrograms/*/Year").InnerText)
 
-        OnBuildingDialog(Sub(f)
-                             Assert.True(f.gbDestination.Visible)
-                             Assert.Equal("Служебные жилые помещения", f.cbSubHousingStockKind.Text)
-                             Assert.Equal("Здравоохранение", f.cbDestination.Text)
-                             Assert.Equal("Земский доктор", f.cbFactProgram.Text)
-                             Assert.Equal("Земский доктор", f.cbPlanProgram.Text)
-                             Assert.Equal("2025", f.mtbPlanProgramYear.Text)
-                         End Sub)
+        ' Editing shows it all again.
+        shown.Clear()
+        OnBuildingDialog(Sub(f) shown.AddRange({f.gbDestination.Visible, f.cbSubHousingStockKind.Text, f.cbDestination.Text,
+                                                f.cbFactProgram.Text, f.cbPlanProgram.Text, f.mtbPlanProgramYear.Text}))
         main.btnBuildingEdit.PerformClick()
+        Assert.Equal({True, "Служебные жилые помещения", "Здравоохранение", "Земский доктор", "Земский доктор", "2025"}, shown)
         Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub
@@ -189,7 +204,7 @@ Public Class BuildingTests
                 Pick(f.cbDestination, "Образование")
                 ' A fact program must suit the destination.
                 Pick(f.cbFactProgram, "Земский доктор")
-                Assert.Equal(-1, f.cbFactProgram.SelectedIndex)
+                seen.Add(UiHarness.Messages.Last() & " " & f.cbFactProgram.Text)
                 Pick(f.cbPlanProgram, "Земский учитель")
                 pressOk()
             End Sub)
@@ -198,6 +213,7 @@ Public Class BuildingTests
         Assert.Equal({"Для вида назначения объекта не ""Жилое"" запрещается заполнение полей ""Вид жилищного фонда"", ""Подвид жилищного фонда"".",
                       "Поле ""Подвид жилищного фонда"" не заполнено.",
                       "Поля, выделенные жирным, должны быть заполнены!",
+                      "Для значения ""Здравоохранение"" поля ""Предназначение"" может быть выбрано только значение ""Земский доктор"". ",
                       "Поле ""Год"" не заполнено."}, seen)
         Assert.Empty(main.XMLOrg.SelectNodes("meta/Buildings/Building"))
         UiHarness.CloseMain()
@@ -207,26 +223,23 @@ Public Class BuildingTests
     Public Sub ConstructiveElementsAreAddedThroughTheirDialog()
         Dim main = StartOnBuildings()
         Dim elemForm As Form = Nothing
-        UiHarness.OnDialog(Of EstateCard.BuildingAddEditForm)(
-            Sub(f)
-                f.TextBoxName.Text = "Котельная"
-                Pick(f.cbBuildingDest, "Нежилое")
-                f.TabControl1.SelectedTab = f.TabPage1
-                UiHarness.DoEventsFor(100)
-                f.Button9.PerformClick()
-                f.btnOk.PerformClick()
-                If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
-            End Sub)
+        OnBuildingDialog(Sub(f)
+                             f.TextBoxName.Text = "Котельная"
+                             Pick(f.cbBuildingDest, "Нежилое")
+                             f.TabControl1.SelectedTab = f.TabPage1
+                             UiHarness.DoEventsFor(100)
+                             f.Button9.PerformClick()
+                         End Sub)
         UiHarness.OnDialog(Of EstateCard.ConstrElemForm)(
-            Sub(f)
-                elemForm = f
-                Pick(f.cbMaterial, "Кирпич")
-                f.Button2.PerformClick()
-                Pick(f.cbConstrElemKind, "Стены")
-                f.tbTechnicalState.Text = "Хорошее"
-                f.mtbExhPercent.Text = "15"
-                f.Button2.PerformClick()
-            End Sub)
+            Sub(f) WhenShown(f, Sub()
+                                    elemForm = f
+                                    Pick(f.cbMaterial, "Кирпич")
+                                    f.Button2.PerformClick()
+                                    Pick(f.cbConstrElemKind, "Стены")
+                                    f.tbTechnicalState.Text = "Хорошее"
+                                    f.mtbExhPercent.Text = "15"
+                                    f.Button2.PerformClick()
+                                End Sub))
         main.btnBuildingAdd.PerformClick()
         ' The program never disposes this dialog; Mono's finalizer would lay out its owner off the UI thread.
         elemForm.Dispose()
