@@ -151,7 +151,7 @@ Public Class ApartmentTests
     End Sub
 
     <Fact>
-    Public Sub HousingStockRulesThenTheSave()
+    Public Sub HousingStockRulesThenTheSaveAndTheClearing()
         Dim main = StartOnApartments()
         Dim seen As New List(Of String)
         OnApartmentDialog(
@@ -191,6 +191,14 @@ Public Class ApartmentTests
         Dim dest = subStock.SelectSingleNode("ConstrDestinations/ConstrDestination")
         Assert.Equal("000Education", dest("DestinationID").InnerText)
         Assert.Equal("2026", dest.SelectSingleNode("ConstrPlanParticipationPrograms/*/Year").InnerText)
+
+        ' A cleared kind clears what was stored.
+        OnApartmentDialog(Sub(f)
+                              f.cbHousingStockKind.SelectedIndex = -1
+                              f.cbHousingStockKind.Text = ""
+                          End Sub)
+        main.Button17.PerformClick()
+        Assert.Empty(Apartment(main, "Комната").SelectNodes("ConstrHousingStocks/*"))
         Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub

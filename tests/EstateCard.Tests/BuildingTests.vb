@@ -140,7 +140,7 @@ Public Class BuildingTests
     End Sub
 
     <Fact>
-    Public Sub HousingStockIsSavedAndLoadedBack()
+    Public Sub HousingStockIsSavedLoadedBackAndCleared()
         Dim main = StartOnBuildings()
         Dim shown As New List(Of Object)
         OnBuildingDialog(Sub(f)
@@ -177,6 +177,16 @@ Public Class BuildingTests
                                                 f.cbFactProgram.Text, f.cbPlanProgram.Text, f.mtbPlanProgramYear.Text}))
         main.btnBuildingEdit.PerformClick()
         Assert.Equal({True, "Служебные жилые помещения", "Здравоохранение", "Земский доктор", "Земский доктор", "2025"}, shown)
+
+        ' A cleared kind clears what was stored, as the rule for a non-"Жилое" purpose asks.
+        OnBuildingDialog(Sub(f)
+                             Pick(f.cbBuildingDest, "Нежилое")
+                             f.cbHousingStockKind.SelectedIndex = -1
+                             f.cbHousingStockKind.Text = ""
+                         End Sub)
+        main.btnBuildingEdit.PerformClick()
+        Assert.Equal("00BuildDest1", Building(main, "Общежитие")("BuildingDestID").InnerText)
+        Assert.Empty(Building(main, "Общежитие").SelectNodes("ConstrHousingStocks/*"))
         Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub
