@@ -87,14 +87,13 @@ Partial Public Class ApartmentAddEditForm
     End Sub
 
     Private Sub SaveHousingStockInfo(ByVal xmlObject As XmlNode, ByVal objectId As String, ByVal objectKind As String)
-        ' Nothing is written when no housing-stock kind is chosen, so the stored classification is
-        ' kept. Each lower level is written only if its parent level was written. Each level's
-        ' RemoveAll drops the old children and attributes before one fresh node is built from its
-        ' template.
-        If cbHousingStockKind.SelectedIndex = -1 Then Exit Sub
-        
+        ' With no housing-stock kind chosen, the stored classification is cleared. Each lower level
+        ' is written only if its parent level was written. Each level's RemoveAll drops the old
+        ' children and attributes before one fresh node is built from its template.
         Dim xmlConstrHousingStocks As XmlNode = xmlObject.SelectSingleNode("ConstrHousingStocks")
         xmlConstrHousingStocks.RemoveAll()
+        If cbHousingStockKind.SelectedIndex = -1 Then Exit Sub
+
         Dim xmlConstrHousingStock As XmlNode = MainForm.XMLOrg.CreateNode(XmlNodeType.Element, "ConstrHousingStock", "")
         xmlConstrHousingStocks.AppendChild(xmlConstrHousingStock)
         xmlConstrHousingStock.InnerXml = MainForm.AddNodeConstrHousingStock

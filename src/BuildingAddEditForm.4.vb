@@ -134,8 +134,8 @@ Partial Public Class BuildingAddEditForm
 
     ''' <summary>
     ''' Writes the nested chain kind &gt; sub-kind &gt; destination &gt; fact/plan program. Each
-    ''' level is written only when its combo has a selection and its parent level was written. When
-    ''' a combo has no selection, that level's stored node is left as it was and is not cleared.
+    ''' level is written only when its combo has a selection and its parent level was written. With
+    ''' no kind selected, the stored chain is cleared.
     ''' </summary>
     Private Sub SaveHousingStockInfo(ByVal xmlObject As XmlNode, ByVal objectId As String, ByVal objectKind As String)
 
@@ -211,6 +211,8 @@ Partial Public Class BuildingAddEditForm
                     End If
                 End If
             End If
+        Else
+            xmlObject.SelectSingleNode("ConstrHousingStocks").RemoveAll()
         End If
     End Sub
 
