@@ -37,6 +37,13 @@ Public Class ApartmentTests
         wait.Start()
     End Sub
 
+    ' The messages shown since the last call, in order; the start-up update offer may come in between and is left out.
+    Private Shared Function Said() As String
+        Dim text = String.Join(" | ", UiHarness.Messages.Where(Function(m) Not m.StartsWith("Доступно обновление")))
+        UiHarness.Messages.Clear()
+        Return text
+    End Function
+
     Private Shared Sub Pick(box As ComboBox, text As String)
         box.SelectedIndex = box.FindStringExact(text)
     End Sub
@@ -86,7 +93,7 @@ Public Class ApartmentTests
         Assert.Equal(2, main.DGV_Apartment.Rows.Count)
         UiHarness.Answers.Enqueue(DialogResult.Yes)
         main.Button16.PerformClick()
-        Assert.Equal(2, UiHarness.Messages.Where(Function(m) m = "Вы действительно хотите удалить запись?").Count)
+        Assert.Equal("Вы действительно хотите удалить запись? | Вы действительно хотите удалить запись?", Said())
         Assert.Equal(1, main.DGV_Apartment.Rows.Count)
         Assert.Equal(1, main.XMLOrg.SelectNodes("meta/Apartments/Apartment").Count)
         Assert.NotNull(main.XMLHistory.SelectSingleNode("meta/Apartment[type='delete']"))
@@ -101,7 +108,7 @@ Public Class ApartmentTests
         main.Button18.PerformClick()
         OnApartmentDialog(Sub(f) f.TextBoxApartmentName.Text = "Кабинет")
         main.Button18.PerformClick()
-        Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!", "Поля, выделенные жирным, должны быть заполнены!"}, UiHarness.Messages)
+        Assert.Equal("Поля, выделенные жирным, должны быть заполнены! | Поля, выделенные жирным, должны быть заполнены!", Said())
 
         ' The same inventory number is refused for another apartment, but not for the apartment itself.
         For Each name In {"Кабинет", "Архив"}
@@ -112,7 +119,7 @@ Public Class ApartmentTests
                               End Sub)
             main.Button18.PerformClick()
         Next
-        Assert.Equal("Данный инвентарный номер уже используется.", UiHarness.Messages.Last())
+        Assert.Equal("Данный инвентарный номер уже используется.", Said())
         Assert.Equal(1, main.XMLOrg.SelectNodes("meta/Apartments/Apartment").Count)
 
         ' Once an address part is given, the floor and its type are both required.
@@ -121,9 +128,9 @@ Public Class ApartmentTests
                               f.tbHouse.Text = "5"
                               For Each fill In New Action() {Sub() f.mtbNumberFloor.Text = "", Sub() f.mtbNumberFloor.Text = "2", Sub() Pick(f.cbFloorPos, "Этаж")}
                                   fill()
-                                  UiHarness.Messages.Clear()
+                                  Said()
                                   f.Button3.PerformClick()
-                                  seen.Add(String.Join(" | ", UiHarness.Messages))
+                                  seen.Add(Said())
                               Next
                           End Sub)
         main.Button17.PerformClick()
@@ -132,12 +139,11 @@ Public Class ApartmentTests
         Assert.Equal("2", Apartment(main, "Кабинет")("NumberFloor").InnerText)
 
         ' An apartment that came from the registry (a 12-character OID) needs a change reason.
-        UiHarness.Messages.Clear()
         Apartment(main, "Кабинет")("OID").InnerText = "000000004712"
         main.DGV_Apartment.Rows(0).Cells(0).Value = "000000004712"
         OnApartmentDialog(Sub(f) f.TextBoxCadNo.Text = "43:40:000000:3")
         main.Button17.PerformClick()
-        Assert.Equal({"При изменении объекта необходимо заполнить поле ""Основание изменения""."}, UiHarness.Messages)
+        Assert.Equal("При изменении объекта необходимо заполнить поле ""Основание изменения"".", Said())
         Assert.Equal("", Apartment(main, "Кабинет")("CadNo").InnerText)
         OnApartmentDialog(Sub(f)
                               f.TextBoxCadNo.Text = "43:40:000000:3"
@@ -157,9 +163,9 @@ Public Class ApartmentTests
         OnApartmentDialog(
             Sub(f)
                 Dim apply = Sub()
-                                UiHarness.Messages.Clear()
+                                Said()
                                 f.Button3.PerformClick()
-                                seen.Add(String.Join(" | ", UiHarness.Messages))
+                                seen.Add(Said())
                             End Sub
                 f.TextBoxApartmentName.Text = "Комната"
                 Pick(f.ComboBox10, "Нежилое")

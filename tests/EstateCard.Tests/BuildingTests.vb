@@ -37,6 +37,13 @@ Public Class BuildingTests
         wait.Start()
     End Sub
 
+    ' The messages shown since the last call, in order; the start-up update offer may come in between and is left out.
+    Private Shared Function Said() As String
+        Dim text = String.Join(" | ", UiHarness.Messages.Where(Function(m) Not m.StartsWith("Доступно обновление")))
+        UiHarness.Messages.Clear()
+        Return text
+    End Function
+
     Private Shared Sub Pick(box As ComboBox, text As String)
         box.SelectedIndex = box.FindStringExact(text)
     End Sub
@@ -86,7 +93,7 @@ Public Class BuildingTests
         Assert.Equal(2, main.DGV_Building.Rows.Count)
         UiHarness.Answers.Enqueue(DialogResult.Yes)
         main.btnBuildingDelete.PerformClick()
-        Assert.Equal(2, UiHarness.Messages.Where(Function(m) m = "Вы действительно хотите удалить запись?").Count)
+        Assert.Equal("Вы действительно хотите удалить запись? | Вы действительно хотите удалить запись?", Said())
         Assert.Equal(1, main.DGV_Building.Rows.Count)
         Assert.Equal(1, main.XMLOrg.SelectNodes("meta/Buildings/Building").Count)
         Assert.NotNull(main.XMLHistory.SelectSingleNode("meta/Building[type='delete']"))
@@ -101,7 +108,7 @@ Public Class BuildingTests
         main.btnBuildingAdd.PerformClick()
         OnBuildingDialog(Sub(f) f.TextBoxName.Text = "Склад")
         main.btnBuildingAdd.PerformClick()
-        Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!", "Поля, выделенные жирным, должны быть заполнены!"}, UiHarness.Messages)
+        Assert.Equal("Поля, выделенные жирным, должны быть заполнены! | Поля, выделенные жирным, должны быть заполнены!", Said())
         Assert.Empty(main.XMLOrg.SelectNodes("meta/Buildings/Building"))
 
         ' The same inventory number is refused for another building, but not for the building itself.
@@ -113,12 +120,11 @@ Public Class BuildingTests
                              End Sub)
             main.btnBuildingAdd.PerformClick()
         Next
-        Assert.Equal("Данный инвентарный номер уже используется.", UiHarness.Messages.Last())
+        Assert.Equal("Данный инвентарный номер уже используется.", Said())
         Assert.Equal(1, main.XMLOrg.SelectNodes("meta/Buildings/Building").Count)
-        UiHarness.Messages.Clear()
         OnBuildingDialog(Sub(f) f.TextBoxCadNo.Text = "43:40:000000:1")
         main.btnBuildingEdit.PerformClick()
-        Assert.Empty(UiHarness.Messages)
+        Assert.Equal("", Said())
         Assert.Equal("43:40:000000:1", Building(main, "Склад")("CadNo").InnerText)
 
         ' A building that came from the registry (a 12-character OID) needs a change reason.
@@ -126,7 +132,7 @@ Public Class BuildingTests
         main.DGV_Building.Rows(0).Cells(0).Value = "000000004711"
         OnBuildingDialog(Sub(f) f.TextBoxCadNo.Text = "43:40:000000:2")
         main.btnBuildingEdit.PerformClick()
-        Assert.Equal({"При изменении объекта необходимо заполнить поле ""Основание изменения""."}, UiHarness.Messages)
+        Assert.Equal("При изменении объекта необходимо заполнить поле ""Основание изменения"".", Said())
         Assert.Equal("43:40:000000:1", Building(main, "Склад")("CadNo").InnerText)
         OnBuildingDialog(Sub(f)
                              f.TextBoxCadNo.Text = "43:40:000000:2"
@@ -161,7 +167,7 @@ Public Class BuildingTests
         main.btnBuildingAdd.PerformClick()
         Assert.Equal({"Служебные жилые помещения, Общежития", False, True}, shown)
         ' Service housing without a tenancy law only warns.
-        Assert.Single(UiHarness.Messages)
+        Assert.StartsWith("Не забудьте добавить данные по договору найма", Said())
         Dim stock = Building(main, "Общежитие").SelectSingleNode("ConstrHousingStocks/ConstrHousingStock")
         Assert.Equal("0HousStock01", stock("HousingStockKindID").InnerText)
         Dim subStock = stock.SelectSingleNode("ConstrSubHousingStocks/ConstrSubHousingStock")
@@ -198,9 +204,9 @@ Public Class BuildingTests
         OnBuildingDialog(
             Sub(f)
                 Dim pressOk = Sub()
-                                  UiHarness.Messages.Clear()
+                                  Said()
                                   f.btnApply.PerformClick()
-                                  seen.Add(String.Join(" | ", UiHarness.Messages))
+                                  seen.Add(Said())
                               End Sub
                 f.TextBoxName.Text = "Дом"
                 Pick(f.cbBuildingDest, "Нежилое")
@@ -214,7 +220,7 @@ Public Class BuildingTests
                 Pick(f.cbDestination, "Образование")
                 ' A fact program must suit the destination.
                 Pick(f.cbFactProgram, "Земский доктор")
-                seen.Add(UiHarness.Messages.Last() & " " & f.cbFactProgram.Text)
+                seen.Add(Said() & " " & f.cbFactProgram.Text)
                 Pick(f.cbPlanProgram, "Земский учитель")
                 pressOk()
             End Sub)
@@ -254,7 +260,7 @@ Public Class BuildingTests
         ' The program never disposes this dialog; Mono's finalizer would lay out its owner off the UI thread.
         elemForm.Dispose()
 
-        Assert.Equal({"Поля, выделенные жирным, должны быть заполнены!"}, UiHarness.Messages)
+        Assert.Equal("Поля, выделенные жирным, должны быть заполнены!", Said())
         Dim elem = Building(main, "Котельная").SelectSingleNode("ConstrElems/ConstrElem")
         Assert.Equal("Кирпич", elem("MaterialID").InnerText)
         Assert.Equal("Стены", elem("ConstrElemKindID").InnerText)
