@@ -134,8 +134,8 @@ Partial Public Class BuildingAddEditForm
 
     ''' <summary>
     ''' Writes the nested chain kind &gt; sub-kind &gt; destination &gt; fact/plan program. Each
-    ''' level is written only when its combo has a selection and its parent level was written. When
-    ''' a combo has no selection, that level's stored node is left as it was and is not cleared.
+    ''' level is written only when its combo has a selection and its parent level was written. With
+    ''' no kind selected, the stored chain is cleared.
     ''' </summary>
     Private Sub SaveHousingStockInfo(ByVal xmlObject As XmlNode, ByVal objectId As String, ByVal objectKind As String)
 
@@ -211,6 +211,8 @@ Partial Public Class BuildingAddEditForm
                     End If
                 End If
             End If
+        Else
+            xmlObject.SelectSingleNode("ConstrHousingStocks").RemoveAll()
         End If
     End Sub
 
@@ -345,16 +347,16 @@ Partial Public Class BuildingAddEditForm
                 xmlBuildingNode("OKOF").InnerText = ""
             End If
 
-            ' A DateTimePicker cannot be empty, so a format other than Short means no date, and an
+            ' A DateTimePicker cannot be empty, so a format other than Long means no date, and an
             ' empty string is stored. The Date value is turned into a string by implicit
             ' conversion under the current culture.
-            If dtpOnBalanceDate.Format = DateTimePickerFormat.Short Then
+            If dtpOnBalanceDate.Format = DateTimePickerFormat.Long Then
                 xmlBuildingNode("OnBalanceDate").InnerText = dtpOnBalanceDate.Value.Date
             Else
                 xmlBuildingNode("OnBalanceDate").InnerText = ""
             End If
 
-            If DTP_PetitionDate.Format = DateTimePickerFormat.Short Then
+            If DTP_PetitionDate.Format = DateTimePickerFormat.Long Then
                 xmlBuildingNode("PetitionDate").InnerText = DTP_PetitionDate.Value.Date
             Else
                 xmlBuildingNode("PetitionDate").InnerText = ""
