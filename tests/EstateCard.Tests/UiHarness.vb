@@ -17,6 +17,9 @@ Public Module UiHarness
 
     Private WithEvents Pump As Timer
     Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly HandlerErrors As New List(Of Exception)
+    Private ReadOnly ShownField As FieldInfo = GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance)
     Private ReadOnly FirstSeen As New Dictionary(Of Form, DateTime)
 
     Public ReadOnly Property AppDir As String
@@ -28,7 +31,7 @@ Public Module UiHarness
     ''' <summary>Resets the card to the shipped default, opens the main window and waits until the card is loaded.</summary>
     Public Function StartMain() As EstateCard.MainForm
         CloseMain()
-        Messages.Clear() : Answers.Clear() : Dialogs.Clear() : Unexpected.Clear()
+        Messages.Clear() : Answers.Clear() : Dialogs.Clear() : Unexpected.Clear() : HandlerErrors.Clear()
         Dim data = Path.Combine(AppDir, "Data")
         For Each f In Directory.GetFiles(data) : File.Delete(f) : Next
         If Directory.Exists(Path.Combine(data, "attachments")) Then Directory.Delete(Path.Combine(data, "attachments"), True)
@@ -48,6 +51,14 @@ Public Module UiHarness
                 main.Dispose()
             End If
             EstateCard.My.MyProject.Forms.MainForm = Nothing
+        End If
+        ' Dialogs the program never disposes would be finalized at exit, which Mono may not survive.
+        For Each f In Answered : f.Dispose() : Next
+        Answered.Clear()
+        If HandlerErrors.Count > 0 Then
+            Dim errors = HandlerErrors.ToArray()
+            HandlerErrors.Clear()
+            Throw New AggregateException("A dialog handler failed", errors)
         End If
     End Sub
 
@@ -121,6 +132,8 @@ Public Module UiHarness
             ' A dialog is answered once it has settled; a file dialog reads its folder first.
             If Not FirstSeen.ContainsKey(f) Then FirstSeen(f) = DateTime.Now
             If (DateTime.Now - FirstSeen(f)).TotalMilliseconds < If(CommonDialogOf(f) Is Nothing, 150, 1500) Then Continue For
+            ' A dialog whose Load pumps messages is answered only once it has been shown.
+            If ShownField IsNot Nothing AndAlso Not CBool(ShownField.GetValue(f)) Then Continue For
             Seen.Add(f)
             If IsMessageBox(f) Then
                 Messages.Add(MessageText(f))
@@ -128,7 +141,16 @@ Public Module UiHarness
             ElseIf Dialogs.Count > 0 Then
                 ' Posted, so that this tick ends and the timer goes on answering what the handler opens.
                 Dim handler = Dialogs.Dequeue()
-                f.BeginInvoke(New Action(Sub() handler(f)))
+                Answered.Add(f)
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 handler(f)
+                                             Catch ex As Exception
+                                                 ' Reported by CloseMain; the dialog is cancelled so the test goes on.
+                                                 HandlerErrors.Add(ex)
+                                                 f.DialogResult = DialogResult.Cancel
+                                             End Try
+                                         End Sub))
             Else
                 Unexpected.Add(f.GetType().Name & ": " & f.Text)
                 f.DialogResult = DialogResult.Cancel
