@@ -96,7 +96,11 @@ Public Class RatesTests
             main, "EstateCharacteristic", main.DGV_EstateCharacteristic,
             main.Button21, main.Button20, main.btnCopyCharacteristic, main.Button19, "Button1",
             Sub(f, v) f.MTB_Capital.Text = v, Function(f) f.MTB_Capital.Text, Function(n) n("Capital").InnerText)
-        Assert.Equal({"Вы действительно хотите удалить запись?"}, UiHarness.Messages)
+        ' The confirm answered No keeps the record and its row.
+        Press(main.Button19)
+        Assert.Equal(2, UiHarness.Messages.Count)
+        Assert.Equal(1, Records(main, "EstateCharacteristic").Count)
+        Assert.Equal(1, main.DGV_EstateCharacteristic.Rows.Count)
         UiHarness.CloseMain()
     End Sub
 
@@ -151,6 +155,126 @@ Public Class RatesTests
         Assert.Equal({"10", "5", "3", "12", "10", "4", "2", "12"},
                      {"Fund01P", "Fund02P", "Fund03P", "Fund04P", "Fund01F", "Fund02F", "Fund03F", "Fund04F"}.Select(Function(e) fund(e).InnerText).ToArray())
         Assert.Equal({"Вы действительно хотите удалить запись?"}, UiHarness.Messages)
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub FundNeedsTheNameAndAllEightFigures()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        Dim stillOpen As Integer = 0
+        UiHarness.OnDialog(Of EstateCard.FormEstateFunds)(
+            Sub(f)
+                For Each box In {f.MTB_Name, f.MTB_BeginP, f.MTB_addP, f.MTB_minusP, f.MTB_itogoP, f.MTB_BeginF, f.MTB_addF, f.MTB_minusF, f.MTB_itogoF}
+                    FillFund(f, "Фонд")
+                    box.Text = ""
+                    UiHarness.Click(f, "Button2")
+                    If f.Visible Then stillOpen += 1
+                Next
+                UiHarness.Click(f, "Button1")
+            End Sub)
+        Press(main.Button30)
+
+        Assert.Equal(9, stillOpen)
+        Assert.Equal(Enumerable.Repeat("Поля, выделенные жирным, должны быть заполнены!", 9), UiHarness.Messages)
+        Assert.Equal(0, Records(main, "EstateFunds").Count)
+        Assert.Equal(0, main.DGV_Funds.Rows.Count)
+        Assert.Empty(UiHarness.Unexpected)
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub BusinessYearThatMissesTheDateOnlyWarns()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+            Sub(f)
+                f.mtbYear.Text = "2000"
+                UiHarness.Click(f, "Button1")
+            End Sub)
+        Press(main.Button27)
+
+        Assert.Equal({"Значение поля 'Отчетный год' не совпадает с годом отчетной даты."}, UiHarness.Messages)
+        Assert.Equal("2000", Records(main, "EstateControlledBusiness")(0)("Year").InnerText)
+        Assert.Equal(1, main.DGV_EstateControlledBusiness.Rows.Count)
+        Assert.Empty(UiHarness.Unexpected)
+        UiHarness.CloseMain()
+    End Sub
+
+    ' A stored business record with a date and its closing balance (line 47, plan and fact).
+    Private Shared Sub AddBusinessRecord(main As EstateCard.MainForm, oid As String, day As String, closingP As String, closingF As String)
+        Dim record = main.XMLOrg.CreateElement("EstateControlledBusiness")
+        record.InnerXml = main.AddNodeEstateControlledBusiness()
+        record("OID").InnerText = oid
+        record("Date").InnerText = day
+        record("Debit47P").InnerText = closingP
+        record("Debit47F").InnerText = closingF
+        main.XMLOrg.SelectSingleNode("meta/EstateControlledBusinesss").AppendChild(record)
+    End Sub
+
+    <Fact>
+    Public Sub NewBusinessRecordOpensWithTheLatestClosingBalanceAndTotalsFollowTheLines()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        ' The latest record by date, not the last one stored, gives the opening balance.
+        AddBusinessRecord(main, "1", "01.01.2021", "5", "6")
+        AddBusinessRecord(main, "2", "01.01.2020", "8", "9")
+        Dim opening As String() = Nothing
+        Dim totals As String() = Nothing
+        UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+            Sub(f)
+                opening = {f.MTB_Issue02P.Text, f.MTB_Issue02F.Text}
+                f.MTB_Issue04P.Text = "7"
+                f.MTB_Issue28P.Text = "1"
+                f.MTB_Issue29P.Text = "2"
+                f.MTB_Debit36P.Text = "4"
+                ' The box left holds no number: it becomes 0 before the totals are counted.
+                f.MTB_Issue30P.Text = "abc"
+                f.MTB_Leave(f.MTB_Issue30P, EventArgs.Empty)
+                totals = {f.MTB_Issue30P.Text, f.MTB_Issue27P.Text, f.MTB_Issue03P.Text, f.MTB_Issue01P.Text,
+                          f.MTB_Debit35P.Text, f.MTB_Debit28P.Text, f.MTB_Debit48P.Text, f.MTB_Debit46P.Text, f.mtbProfitNettoP.Text}
+                UiHarness.Click(f, "Button2")
+            End Sub)
+        Press(main.Button27)
+
+        Assert.Equal({"5", "6"}, opening)
+        ' 27 = 28 + 29 + 30; 03 = 04; 01 = 03 + 05 + 27; 35 = 36..40; 28 takes 35; 48 = 01 + 28 of
+        ' the liabilities; 46 = assets 01 + 02 - 48 - 47; net profit = 04.
+        Assert.Equal({"0", "3", "7", "10", "4", "4", "4", "11", "7"}, totals)
+        Assert.Empty(UiHarness.Unexpected)
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub CharacteristicAndBalanceBoxesDropTextThatIsNoNumber()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        Dim kept As New List(Of String)
+        UiHarness.OnDialog(Of EstateCard.EstateCharacteristicAddEditForm)(
+            Sub(f)
+                For Each value In {"12.5", "12,5", "abc"}
+                    f.MTB_BalanceCostValue.Text = value
+                    f.MTB_Leave(f.MTB_BalanceCostValue, EventArgs.Empty)
+                    kept.Add(f.MTB_BalanceCostValue.Text)
+                Next
+                UiHarness.Click(f, "Button2")
+            End Sub)
+        Press(main.Button21)
+        UiHarness.OnDialog(Of EstateCard.EstateBalanceAddEditForm)(
+            Sub(f)
+                For Each value In {"12.5", "12,5", "abc"}
+                    f.mtbAsset1.Text = value
+                    f.MTB_Leave(f.mtbAsset1, EventArgs.Empty)
+                    kept.Add(f.mtbAsset1.Text)
+                Next
+                UiHarness.Click(f, "Button2")
+            End Sub)
+        Press(main.Button24)
+
+        Assert.Equal({"12.5", "12,5", "", "12.5", "12,5", ""}, kept)
+        ' Cancel stores nothing.
+        Assert.Equal(0, Records(main, "EstateCharacteristic").Count + Records(main, "EstateBalance").Count)
+        Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub
 End Class
