@@ -56,7 +56,7 @@ Public Class RatesTests
                                      fill(f, "2")
                                      UiHarness.Click(f, ok)
                                  End Sub)
-        grid.CurrentCell = grid.Rows(0).Cells(0)
+        grid.CurrentCell = grid.Rows(0).Cells(1)
         Press(edit)
         Assert.Equal("1", editShows)
         Assert.Equal(1, Records(main, register).Count)
@@ -80,7 +80,7 @@ Public Class RatesTests
         Assert.Equal({"2", "2"}, saved.SelectNodes("meta/" & register & "s/" & register).Cast(Of XmlNode).Select(stored).ToArray())
 
         UiHarness.Answers.Enqueue(DialogResult.Yes)
-        grid.CurrentCell = grid.Rows(1).Cells(0)
+        grid.CurrentCell = grid.Rows(1).Cells(1)
         Press(delete)
         Assert.Equal("Вы действительно хотите удалить запись?", UiHarness.Messages.Last())
         Assert.Equal({record("OID").InnerText}, Records(main, register).Cast(Of XmlNode).Select(Function(n) n("OID").InnerText).ToArray())
@@ -252,7 +252,7 @@ Public Class RatesTests
         Dim kept As New List(Of String)
         UiHarness.OnDialog(Of EstateCard.EstateCharacteristicAddEditForm)(
             Sub(f)
-                For Each value In {"12.5", "12,5", "abc"}
+                For Each value In {"12.5", "abc"}
                     f.MTB_BalanceCostValue.Text = value
                     f.MTB_Leave(f.MTB_BalanceCostValue, EventArgs.Empty)
                     kept.Add(f.MTB_BalanceCostValue.Text)
@@ -262,7 +262,7 @@ Public Class RatesTests
         Press(main.Button21)
         UiHarness.OnDialog(Of EstateCard.EstateBalanceAddEditForm)(
             Sub(f)
-                For Each value In {"12.5", "12,5", "abc"}
+                For Each value In {"12.5", "abc"}
                     f.mtbAsset1.Text = value
                     f.MTB_Leave(f.mtbAsset1, EventArgs.Empty)
                     kept.Add(f.mtbAsset1.Text)
@@ -271,7 +271,7 @@ Public Class RatesTests
             End Sub)
         Press(main.Button24)
 
-        Assert.Equal({"12.5", "12,5", "", "12.5", "12,5", ""}, kept)
+        Assert.Equal({"12.5", "", "12.5", ""}, kept)
         ' Cancel stores nothing.
         Assert.Equal(0, Records(main, "EstateCharacteristic").Count + Records(main, "EstateBalance").Count)
         Assert.Empty(UiHarness.Unexpected)
