@@ -2978,7 +2978,7 @@ Partial Class MainForm
         '
         'clReason
         '
-        Me.clReason.HeaderText = "Основание изменения"
+        Me.clReason.HeaderText = "Основание"
         Me.clReason.Name = "clReason"
         Me.clReason.ReadOnly = True
         Me.clReason.Width = 200
@@ -3141,7 +3141,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn75
         '
-        Me.DataGridViewTextBoxColumn75.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn75.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn75.Name = "DataGridViewTextBoxColumn75"
         Me.DataGridViewTextBoxColumn75.ReadOnly = True
         Me.DataGridViewTextBoxColumn75.Width = 200
@@ -3304,7 +3304,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn76
         '
-        Me.DataGridViewTextBoxColumn76.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn76.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn76.Name = "DataGridViewTextBoxColumn76"
         Me.DataGridViewTextBoxColumn76.ReadOnly = True
         Me.DataGridViewTextBoxColumn76.Width = 200
@@ -3467,7 +3467,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn77
         '
-        Me.DataGridViewTextBoxColumn77.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn77.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn77.Name = "DataGridViewTextBoxColumn77"
         Me.DataGridViewTextBoxColumn77.ReadOnly = True
         Me.DataGridViewTextBoxColumn77.Width = 200
@@ -3616,7 +3616,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn78
         '
-        Me.DataGridViewTextBoxColumn78.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn78.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn78.Name = "DataGridViewTextBoxColumn78"
         Me.DataGridViewTextBoxColumn78.ReadOnly = True
         Me.DataGridViewTextBoxColumn78.Width = 200
@@ -3810,7 +3810,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn79
         '
-        Me.DataGridViewTextBoxColumn79.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn79.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn79.Name = "DataGridViewTextBoxColumn79"
         Me.DataGridViewTextBoxColumn79.ReadOnly = True
         Me.DataGridViewTextBoxColumn79.Width = 180
@@ -3966,7 +3966,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn80
         '
-        Me.DataGridViewTextBoxColumn80.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn80.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn80.Name = "DataGridViewTextBoxColumn80"
         Me.DataGridViewTextBoxColumn80.ReadOnly = True
         Me.DataGridViewTextBoxColumn80.Width = 200
@@ -4115,7 +4115,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn81
         '
-        Me.DataGridViewTextBoxColumn81.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn81.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn81.Name = "DataGridViewTextBoxColumn81"
         Me.DataGridViewTextBoxColumn81.ReadOnly = True
         Me.DataGridViewTextBoxColumn81.Width = 200
@@ -4278,7 +4278,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn82
         '
-        Me.DataGridViewTextBoxColumn82.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn82.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn82.Name = "DataGridViewTextBoxColumn82"
         Me.DataGridViewTextBoxColumn82.ReadOnly = True
         Me.DataGridViewTextBoxColumn82.Width = 200
@@ -4448,7 +4448,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn83
         '
-        Me.DataGridViewTextBoxColumn83.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn83.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn83.Name = "DataGridViewTextBoxColumn83"
         Me.DataGridViewTextBoxColumn83.ReadOnly = True
         Me.DataGridViewTextBoxColumn83.Width = 180
@@ -4597,7 +4597,7 @@ Partial Class MainForm
         '
         'DataGridViewTextBoxColumn84
         '
-        Me.DataGridViewTextBoxColumn84.HeaderText = "Основание изменения"
+        Me.DataGridViewTextBoxColumn84.HeaderText = "Основание"
         Me.DataGridViewTextBoxColumn84.Name = "DataGridViewTextBoxColumn84"
         Me.DataGridViewTextBoxColumn84.ReadOnly = True
         Me.DataGridViewTextBoxColumn84.Width = 200
