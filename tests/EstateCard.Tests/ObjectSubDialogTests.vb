@@ -148,6 +148,8 @@ Public Class ObjectSubDialogTests
                                                   End Sub)
                                Press(b.btnAddLaw)
                                Answer(Of LawForm)(Sub(l)
+                                                      Pick(l.cbLawKind, "Служебные жилые помещения")
+                                                      panel.Add(l.pLawSubjectPerson.Visible)
                                                       Pick(l.cbLawKind, "Федеральная собственность")
                                                       panel.Add(l.pLawSubjectPerson.Visible)
                                                       l.dtpStartDate.Value = New Date(2020, 1, 1)
@@ -164,13 +166,49 @@ Public Class ObjectSubDialogTests
 
         Assert.Equal({Required & vbNewLine, Required & vbNewLine, "Длина ИНН должна быть 12 символов" & vbNewLine},
                      UiHarness.Messages.ToArray())
-        Assert.Equal({True, False}, panel.ToArray())
+        Assert.Equal({True, True, False}, panel.ToArray())
         Assert.True(ownershipLocked)
         Dim tenancy = Building(main).SelectSingleNode("Laws/Law[LawKind='Наем жилого помещения']")
         Assert.Equal(New Date(2025, 3, 1), CDate(tenancy("StartDate").InnerText))
         Assert.Equal("Иванов", tenancy.SelectSingleNode(".//LastName").InnerText)
         Assert.Equal("123456789012", tenancy.SelectSingleNode(".//SocialNo").InnerText)
         Assert.NotNull(Building(main).SelectSingleNode("Laws/Law[LawKind='Федеральная собственность']"))
+    End Sub
+
+    <Fact>
+    Public Sub TenancyOfServiceHousingNeedsTheWholePerson()
+        Dim main = Start()
+        Dim lawRows = 0
+        Answer(Of BuildingAddEditForm)(Sub(b)
+                                           b.TextBoxName.Text = "Общежитие"
+                                           Pick(b.cbBuildingDest, "Жилое")
+                                           Pick(b.cbHousingStockKind, "Специализированный")
+                                           Pick(b.cbSubHousingStockKind, "Служебные жилые помещения")
+                                           Answer(Of LawForm)(Sub(l)
+                                                                  Pick(l.cbLawKind, "Наем жилого помещения")
+                                                                  l.dtpStartDate.Value = New Date(2025, 3, 1)
+                                                                  l.tbLastName.Text = "Петров"
+                                                                  l.btnOk.PerformClick()
+                                                                  l.tbFirstName.Text = "Пётр"
+                                                                  l.mtbInn.Text = "123456789012"
+                                                                  l.tbJobTitle.Text = "Врач"
+                                                                  l.tbContractNo.Text = "17"
+                                                                  l.dtbContractDate.Value = New Date(2025, 2, 1)
+                                                                  l.tbOrgDepartmentText.Text = "Терапия"
+                                                                  l.tbJob.Text = "Больница"
+                                                                  Pick(l.cbEmployeeKind, "Работник")
+                                                                  l.btnOk.PerformClick()
+                                                              End Sub)
+                                           Press(b.btnAddLaw)
+                                           lawRows = b.dgvLaws.RowCount
+                                           b.btnCancel.PerformClick()
+                                       End Sub)
+        Run(main.btnBuildingAdd)
+
+        Assert.Equal({"Поля: 'Имя', 'Дата рождения' или 'ИНН', 'Должность', 'Номер договора', 'Дата договора', " &
+                      "'Структурное подразделение', 'Место работы', 'Тип работника' должны быть заполнены!" & vbNewLine},
+                     UiHarness.Messages.ToArray())
+        Assert.Equal(1, lawRows)
     End Sub
 
     <Fact>
