@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports EstateCard
 
 ''' <summary>
@@ -35,7 +34,7 @@ Public Class ObjectSubDialogTests
         Return main
     End Function
 
-    ''' <summary>Clicks a button, bringing its tab page to the front first, and waits until its dialogs are done.</summary>
+    ''' <summary>Clicks a button, bringing its tab page to the front first.</summary>
     Private Shared Sub Press(button As Button)
         Dim c = button.Parent
         While c IsNot Nothing
@@ -45,6 +44,7 @@ Public Class ObjectSubDialogTests
         button.PerformClick()
     End Sub
 
+    ''' <summary>Clicks a main-window button and waits until its dialogs are done.</summary>
     Private Shared Sub Run(button As Button)
         Press(button)
         UiHarness.DoEventsFor(200)
@@ -294,7 +294,7 @@ Public Class ObjectSubDialogTests
         ' Saving the card (as the copy button and closing do; the menu item first wants the organisation's fields)
         ' writes the file under Data\attachments\<kind>\<OID>\.
         UiHarness.Messages.Clear()
-        Assert.True(main.SaveOrg(), "save")
+        Assert.True(main.SaveOrg())
         Dim oid = Building(main)("OID").InnerText
         Assert.Equal("0123456789", IO.File.ReadAllText(Path.Combine(data, "attachments", "000000001854", oid, "отчет.txt")))
 
