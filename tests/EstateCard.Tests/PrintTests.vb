@@ -1,0 +1,89 @@
+Public Class PrintTests
+    ' Opens the default card and fills it as the user would: the organisation's fields, and objects of
+    ' four registers made from the program's own node templates, one building marked for write-off.
+    Private Shared Function OpenCard() As EstateCard.MainForm
+        Dim main = UiHarness.StartMain()
+        main.MaskedTextBox4.Text = "ООО Ромашка"
+        main.mtbInn.Text = "6658000001"
+        main.TextBoxEmployeeDirector.Text = "Иванов И.И."
+        main.mtbExecutorName.Text = "Петров П.П."
+        Dim org = main.XMLOrg.SelectSingleNode("meta")
+        Dim b = Add(org("Buildings"), "Building", main.AddNodeBuilding(), "OID", "b1", "Name", "Административное здание", "RegisterNo", "Р-1", "BuildYear", "1975", "DeclareSpace", "120,5")
+        Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "1000", "DepreciatedCostValue", "400")
+        b = Add(org("Buildings"), "Building", main.AddNodeBuilding(), "OID", "b2", "Name", "Склад", "Move", "4", "DeclareSpace", "30")
+        Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "500", "DepreciatedCostValue", "100")
+        b = Add(org("Apartments"), "Apartment", main.AddNodeApart(), "OID", "a1", "ApartmentName", "Кабинет", "SubNumber", "12", "Move", "1", "DeclareSpace", "40")
+        Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "300", "DepreciatedCostValue", "")
+        b = Add(org("Transports"), "Transport", main.AddNodeTransport(), "OID", "t1", "Model", "ГАЗ-3302", "ReleaseYear", "2010")
+        Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "200", "DepreciatedCostValue", "")
+        b = Add(org("Lots"), "Lot", main.AddNodeLot(), "OID", "l1", "CadNo", "66:41:0000000:1")
+        Add(b("CadastreCostOnDates"), "CadastreCostOnDate", main.AddNodeCadCost(), "CostDate", "01.01.2020", "CostValue", "700")
+        Return main
+    End Function
+
+    Private Shared Function Add(parent As XmlNode, name As String, template As String, ParamArray values As String()) As XmlElement
+        Dim node = parent.OwnerDocument.CreateElement(name)
+        node.InnerXml = template
+        For i = 0 To values.Length - 1 Step 2
+            node(values(i)).InnerText = values(i + 1)
+        Next
+        parent.AppendChild(node)
+        Return node
+    End Function
+
+    ' Файл → Печать, the options ticked in "Параметры печати", "Сформировать"; returns what the report window shows.
+    Private Shared Function Print(main As EstateCard.MainForm, exclude As Boolean, showMove As Boolean) As String
+        Dim report As String = Nothing
+        UiHarness.OnDialog(Of EstateCard.PrintReportParam)(
+            Sub(p)
+                p.cbExcludeWrittenOffObjects.Checked = exclude
+                p.cbShowMoveColumn.Checked = showMove
+                p.BeginInvoke(New Action(AddressOf p.btnMake.PerformClick))
+            End Sub)
+        UiHarness.OnDialog(Of EstateCard.PrintCardForm)(
+            Sub(f)
+                report = UiHarness.Find(f, "ReportViewer1").Controls(0).Text
+                f.Close()
+            End Sub)
+        main.ПечатьToolStripMenuItem.PerformClick()
+        Assert.Empty(UiHarness.Unexpected)
+        Return report
+    End Function
+
+    Private Shared Function Line(report As String, text As String) As String
+        Return report.Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(l) l.Contains(text))
+    End Function
+
+    <Fact>
+    Public Sub PrintShowsTheOrganisationTotalsAndObjectsWithTheirMoves()
+        Dim main = OpenCard()
+        Dim report = Print(main, False, True)
+        Assert.Equal("OrgName: ООО Ромашка", Line(report, "OrgName:"))
+        Assert.Equal("INN: 6658000001", Line(report, "INN:"))
+        Assert.Equal("FIOruk: Иванов И.И.", Line(report, "FIOruk:"))
+        Assert.StartsWith("FIOsost: Петров П.П. (т./ф.:", Line(report, "FIOsost:"))
+        Assert.Equal("TotalBalanceCostBuild: 1500", Line(report, "TotalBalanceCostBuild:"))
+        Assert.Equal("TotalAreaBuild: 150,5", Line(report, "TotalAreaBuild:"))
+        Assert.Equal("TotalBalanceCostLot: 700", Line(report, "TotalBalanceCostLot:"))
+        Assert.Equal("TotalBalanceCost: 2700", Line(report, "TotalBalanceCost:"))
+        Assert.Equal("ShowMoveColumnInReport: True", Line(report, "ShowMoveColumnInReport:"))
+        Assert.Contains("Р-1", Line(report, "Административное здание"))
+        Assert.Contains("предполагается списание", Line(report, "Склад"))
+        Assert.Contains("предполагается принятие на баланс", Line(report, "Кабинет"))
+        Assert.Contains("200", Line(report, "ГАЗ-3302"))
+        Assert.Contains("700", Line(report, "66:41:0000000:1"))
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub PrintCanLeaveOutObjectsMarkedForWriteOff()
+        Dim main = OpenCard()
+        Dim report = Print(main, True, False)
+        Assert.DoesNotContain("Склад", report)
+        Assert.Contains("Административное здание", report)
+        Assert.Equal("TotalBalanceCostBuild: 1000", Line(report, "TotalBalanceCostBuild:"))
+        Assert.Equal("TotalBalanceCost: 2200", Line(report, "TotalBalanceCost:"))
+        Assert.Equal("ShowMoveColumnInReport: False", Line(report, "ShowMoveColumnInReport:"))
+        UiHarness.CloseMain()
+    End Sub
+End Class
