@@ -47,6 +47,9 @@ Public Class PrintTests
             End Sub)
         main.ПечатьToolStripMenuItem.PerformClick()
         Assert.Empty(UiHarness.Unexpected)
+        ' Both windows are default instances: drop them, so the next print opens fresh ones as the harness expects.
+        EstateCard.My.MyProject.Forms.PrintReportParam = Nothing
+        EstateCard.My.MyProject.Forms.PrintCardForm = Nothing
         Return report
     End Function
 
