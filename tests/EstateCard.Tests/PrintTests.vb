@@ -89,4 +89,33 @@ Public Class PrintTests
         Assert.Equal("ShowMoveColumnInReport: False", Line(report, "ShowMoveColumnInReport:"))
         UiHarness.CloseMain()
     End Sub
+
+    <Fact>
+    Public Sub PrintIsRefusedByAReportThatLacksAParameter()
+        Dim main = OpenCard()
+        ' The shipped report beside the program, less one parameter the print form sets.
+        Dim rdlc = Path.Combine(UiHarness.AppDir, "Report1.rdlc")
+        Dim shipped = File.ReadAllText(rdlc)
+        Dim report As New XmlDocument
+        report.LoadXml(shipped)
+        Dim parameter = report.SelectSingleNode("//*[local-name()='ReportParameter'][@Name='ShowMoveColumnInReport']")
+        parameter.ParentNode.RemoveChild(parameter)
+        report.Save(rdlc)
+        Dim refused As Exception = Nothing
+        Dim handler As Threading.ThreadExceptionEventHandler = Sub(s, e)
+                                                                  refused = e.Exception
+                                                              End Sub
+        AddHandler Application.ThreadException, handler
+        Dim shown As String
+        Try
+            shown = Print(main, False, False)
+        Finally
+            RemoveHandler Application.ThreadException, handler
+            File.WriteAllText(rdlc, shipped)
+        End Try
+        ' SetParameters refuses the name the report does not declare, so the window shows no report.
+        Assert.Contains("'ShowMoveColumnInReport'", Assert.IsType(Of ArgumentException)(refused).Message)
+        Assert.Equal("", shown)
+        UiHarness.CloseMain()
+    End Sub
 End Class
