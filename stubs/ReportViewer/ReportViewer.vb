@@ -31,6 +31,7 @@ Namespace Microsoft.Reporting.WinForms
 
         Public Sub RefreshReport()
             Output.Text = LocalReport.Render()
+            Output.Select(0, 0)
         End Sub
     End Class
 
