@@ -113,6 +113,9 @@ Public Module UiHarness
     End Sub
 
     Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
+        ' A default-instance dialog is hidden, not closed: once hidden it is answered again when shown.
+        Seen.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
+        For Each f In FirstSeen.Keys.Where(Function(k) k.IsDisposed OrElse Not k.Visible).ToList() : FirstSeen.Remove(f) : Next
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Seen.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
             ' A dialog is answered once it has settled; a file dialog reads its folder first.
@@ -121,9 +124,11 @@ Public Module UiHarness
             Seen.Add(f)
             If IsMessageBox(f) Then
                 Messages.Add(MessageText(f))
-                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(HasButton(f, DialogResult.No), DialogResult.No, DialogResult.OK))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(HasNo(f), DialogResult.No, DialogResult.OK))
             ElseIf Dialogs.Count > 0 Then
-                Dialogs.Dequeue()(f)
+                ' Posted, so that this tick ends and the timer goes on answering what the handler opens.
+                Dim handler = Dialogs.Dequeue()
+                f.BeginInvoke(New Action(Sub() handler(f)))
             Else
                 Unexpected.Add(f.GetType().Name & ": " & f.Text)
                 f.DialogResult = DialogResult.Cancel
@@ -140,8 +145,10 @@ Public Module UiHarness
         Return If(field IsNot Nothing, CStr(field.GetValue(f)), f.Text)
     End Function
 
-    Private Function HasButton(f As Form, result As DialogResult) As Boolean
-        Return f.Controls.OfType(Of Button)().Any(Function(b) b.DialogResult = result)
+    Private Function HasNo(f As Form) As Boolean
+        Dim field = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim buttons = If(field IsNot Nothing, CType(field.GetValue(f), MessageBoxButtons), MessageBoxButtons.OK)
+        Return buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel
     End Function
 
     Private Function CommonDialogOf(f As Form) As CommonDialog
