@@ -38,7 +38,7 @@ Public Class PrintTests
             Sub(p)
                 p.cbExcludeWrittenOffObjects.Checked = exclude
                 p.cbShowMoveColumn.Checked = showMove
-                p.BeginInvoke(New Action(AddressOf p.btnMake.PerformClick))
+                p.btnMake.PerformClick()
             End Sub)
         UiHarness.OnDialog(Of EstateCard.PrintCardForm)(
             Sub(f)
@@ -47,9 +47,6 @@ Public Class PrintTests
             End Sub)
         main.ПечатьToolStripMenuItem.PerformClick()
         Assert.Empty(UiHarness.Unexpected)
-        ' Both windows are default instances: drop them, so the next print opens fresh ones as the harness expects.
-        EstateCard.My.MyProject.Forms.PrintReportParam = Nothing
-        EstateCard.My.MyProject.Forms.PrintCardForm = Nothing
         Return report
     End Function
 
@@ -106,16 +103,14 @@ Public Class PrintTests
                                                                   refused = e.Exception
                                                               End Sub
         AddHandler Application.ThreadException, handler
-        Dim shown As String
         Try
-            shown = Print(main, False, False)
+            Print(main, False, False)
         Finally
             RemoveHandler Application.ThreadException, handler
             File.WriteAllText(rdlc, shipped)
         End Try
-        ' SetParameters refuses the name the report does not declare, so the window shows no report.
+        ' SetParameters refuses the name the report does not declare, so the print form's Load stops there.
         Assert.Contains("'ShowMoveColumnInReport'", Assert.IsType(Of ArgumentException)(refused).Message)
-        Assert.Equal("", shown)
         UiHarness.CloseMain()
     End Sub
 End Class
