@@ -15,7 +15,11 @@ Public Module UiHarness
     ''' <summary>Modal dialogs that opened with no handler queued; they were cancelled.</summary>
     Public ReadOnly Unexpected As New List(Of String)
 
-    Private WithEvents Pump As Timer
+    ' A thread timer posts each tick to the test thread's message queue, which every modal loop,
+    ' nested or not, goes on reading.
+    Private PumpTarget As Control
+    Private PumpTimer As Threading.Timer
+    Private TickPosted As Integer
     Private ReadOnly Seen As New HashSet(Of Form)
     Private ReadOnly Answered As New HashSet(Of Form)
     Private ReadOnly HandlerErrors As New List(Of Exception)
@@ -113,17 +117,27 @@ Public Module UiHarness
 
     Private PumpThread As Integer
 
-    ' Starts the timer that answers dialogs, on the calling thread's message loop.
+    ' Starts answering dialogs on the calling thread.
     Private Sub StartPump()
-        If Pump Is Nothing OrElse PumpThread <> Threading.Thread.CurrentThread.ManagedThreadId Then
-            If Pump IsNot Nothing Then Pump.Dispose()
-            Pump = New Timer With {.Interval = 50}
+        If PumpTarget Is Nothing OrElse PumpThread <> Threading.Thread.CurrentThread.ManagedThreadId Then
+            PumpTarget = New Control()
+            PumpTarget.CreateControl()
             PumpThread = Threading.Thread.CurrentThread.ManagedThreadId
-            Pump.Start()
+            If PumpTimer Is Nothing Then PumpTimer = New Threading.Timer(AddressOf PostTick, Nothing, 50, 50)
         End If
     End Sub
 
-    Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
+    Private Sub PostTick(state As Object)
+        If Threading.Interlocked.Exchange(TickPosted, 1) = 1 Then Return
+        Try
+            PumpTarget.BeginInvoke(New MethodInvoker(AddressOf Pump_Tick))
+        Catch
+            TickPosted = 0
+        End Try
+    End Sub
+
+    Private Sub Pump_Tick()
+        TickPosted = 0
         ' A default-instance dialog is hidden, not closed: once hidden it is answered again when shown.
         Seen.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
         For Each f In FirstSeen.Keys.Where(Function(k) k.IsDisposed OrElse Not k.Visible).ToList() : FirstSeen.Remove(f) : Next
