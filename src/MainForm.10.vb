@@ -599,7 +599,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnAddUnderConstruction_Click(sender As Object, e As EventArgs) Handles btnAddUnderConstruction.Click
-        With UnderConstructionAddEditForm
+        With New UnderConstructionAddEditForm
             .aOID = ""
             .copyOID = ""
             .IsRefreshStats = True
