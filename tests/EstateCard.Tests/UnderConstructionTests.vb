@@ -18,7 +18,6 @@ Public Class UnderConstructionTests
     ' values carry over.
     Private Shared Function StartOnRegister() As EstateCard.MainForm
         With EstateCard.My.MyProject.Forms
-            .UnderConstructionAddEditForm = Nothing
             .SimpleCostForm = Nothing
             .BudgetOrRealCostAddEditFrom = Nothing
             .FormCost = Nothing
@@ -261,6 +260,29 @@ Public Class UnderConstructionTests
         Assert.Equal("Бюджет 2023", comment)
         Assert.Equal("3000 " & New Date(2023, 2, 1).ToShortDateString, budget)
         Assert.Equal("2500 " & New Date(2023, 4, 1).ToShortDateString, real)
+    End Sub
+
+    <Fact>
+    Public Sub NextAddedObjectStartsWithoutTheSumsOfThePreviousOne()
+        Dim main = StartOnRegister()
+        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+                                                               f.tbName.Text = "Корпус Б"
+                                                               Press(f.btnAddProjectCost)
+                                                               f.btnOk.PerformClick()
+                                                           End Sub)
+        AnswerSimpleCost("5000", New Date(2023, 3, 1))
+        Press(main.btnAddUnderConstruction)
+        Dim rows = -1
+        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+                                                               rows = f.dgvProjectCostOnDate.Rows.Count
+                                                               f.tbName.Text = "Корпус В"
+                                                               f.btnOk.PerformClick()
+                                                           End Sub)
+        Press(main.btnAddUnderConstruction)
+
+        Assert.Equal(0, rows)
+        Assert.Equal(1, Objects(main)(0).SelectNodes("ProjectCostOnDates/ProjectCostOnDate").Count)
+        Assert.Equal(0, Objects(main)(1).SelectNodes("ProjectCostOnDates/ProjectCostOnDate").Count)
     End Sub
 
     <Fact>
