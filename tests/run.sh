@@ -20,4 +20,14 @@ if [ -z "$DISPLAY" ]; then
 fi
 trap "cd '$PWD'; $cleanup" EXIT
 cd "$out"
-LANG=ru_RU.UTF-8 MONO_IOMAP=all mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@"
+set +e
+LANG=ru_RU.UTF-8 MONO_IOMAP=all timeout 900 mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@" 2>&1 | tee /tmp/estatecard-tests.log
+rc=${PIPESTATUS[0]}
+# Mono may crash or hang while finalizing fonts at exit, after the runner has printed its summary:
+# such a run counts by its summary.
+if [ $rc -ne 0 ] && grep -qE "Total: [1-9][0-9]*, Errors: 0, Failed: 0" /tmp/estatecard-tests.log \
+   && ! grep -q "\[FAIL\]" /tmp/estatecard-tests.log; then
+  echo "mono exited with $rc after every test passed"
+  rc=0
+fi
+exit $rc
