@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Xml
 
 Public Class CardLifecycleTests
 

@@ -1,5 +1,3 @@
-Imports EstateCard
-
 ''' <summary>
 ''' The Коммуникации register: add, edit, copy and delete from the main window's buttons through
 ''' CommunicationAddEditFrom into the card XML, and the dialog's required fields.

@@ -1,6 +1,4 @@
 Imports System.Text
-Imports System.Xml
-Imports EstateCard
 Imports ICSharpCode.SharpZipLib.Zip
 
 ''' <summary>

@@ -1,5 +1,3 @@
-Imports EstateCard
-
 ''' <summary>
 ''' Lots and lot parts from their tabs: add (with a cadastral cost and an object on the lot), edit,
 ''' copy and delete through the main window's buttons, and the required-field message.

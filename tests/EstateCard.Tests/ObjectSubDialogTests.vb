@@ -1,5 +1,3 @@
-Imports EstateCard
-
 ''' <summary>
 ''' The dialogs every object dialog shares, driven from the Building dialog opened by the main
 ''' window (the technical parameters from the Communication one): costs on date, laws, tech and

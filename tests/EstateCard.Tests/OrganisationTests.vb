@@ -1,5 +1,3 @@
-Imports System.Xml
-
 Public Class OrganisationTests
 
     Private Shared Function Items(box As ComboBox) As String()

@@ -1,5 +1,3 @@
-Imports System.Xml
-
 Public Class ServiceJobsTests
 
     ' Adds buildings through the building dialog; a building with a cost gets it through the cost dialog.
