@@ -15,26 +15,11 @@ Public Class ApartmentTests
     ' Queues a handler for the apartment dialog: fills it, presses OK, and cancels if OK did not close it.
     Private Shared Sub OnApartmentDialog(fill As Action(Of EstateCard.ApartmentAddEditForm))
         UiHarness.OnDialog(Of EstateCard.ApartmentAddEditForm)(
-            Sub(f) WhenShown(f, Sub()
-                                    fill(f)
-                                    f.Button1.PerformClick()
-                                    If f.DialogResult = DialogResult.None Then f.Button2.PerformClick()
-                                End Sub))
-    End Sub
-
-    ' The dialog's Load pumps messages, so the harness may call a handler before Load is done; this waits for Shown
-    ' (Mono's Form.shown_raised) on a timer of its own.
-    Private Shared Sub WhenShown(f As Form, act As Action)
-        If CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) Then
-            act()
-            Return
-        End If
-        Dim wait As New Timer With {.Interval = 50}
-        AddHandler wait.Tick, Sub()
-                                  wait.Dispose()
-                                  WhenShown(f, act)
-                              End Sub
-        wait.Start()
+            Sub(f)
+                fill(f)
+                f.Button1.PerformClick()
+                If f.DialogResult = DialogResult.None Then f.Button2.PerformClick()
+            End Sub)
     End Sub
 
     ' The messages shown since the last call, in order; the start-up update offer may come in between and is left out.

@@ -8,12 +8,7 @@ Public Class BarnTests
     ' Opens the Сооружения tab, so that its buttons can be clicked.
     Private Shared Function StartOnBarns() As EstateCard.MainForm
         Dim main = UiHarness.StartMain()
-        Dim page As Control = main.DGV_Barn
-        Do Until TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-        UiHarness.DoEventsFor(100)
+        UiHarness.ShowTabsOf(main.DGV_Barn)
         Return main
     End Function
 

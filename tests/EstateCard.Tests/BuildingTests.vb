@@ -15,26 +15,11 @@ Public Class BuildingTests
     ' Queues a handler for the building dialog: fills it, presses OK, and cancels if OK did not close it.
     Private Shared Sub OnBuildingDialog(fill As Action(Of EstateCard.BuildingAddEditForm))
         UiHarness.OnDialog(Of EstateCard.BuildingAddEditForm)(
-            Sub(f) WhenShown(f, Sub()
-                                    fill(f)
-                                    f.btnOk.PerformClick()
-                                    If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
-                                End Sub))
-    End Sub
-
-    ' The dialog's Load pumps messages, so the harness may call a handler before Load is done; this waits for Shown
-    ' (Mono's Form.shown_raised) on a timer of its own.
-    Private Shared Sub WhenShown(f As Form, act As Action)
-        If CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) Then
-            act()
-            Return
-        End If
-        Dim wait As New Timer With {.Interval = 50}
-        AddHandler wait.Tick, Sub()
-                                  wait.Dispose()
-                                  WhenShown(f, act)
-                              End Sub
-        wait.Start()
+            Sub(f)
+                fill(f)
+                f.btnOk.PerformClick()
+                If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
+            End Sub)
     End Sub
 
     ' The messages shown since the last call, in order; the start-up update offer may come in between and is left out.
@@ -238,7 +223,6 @@ Public Class BuildingTests
     <Fact>
     Public Sub ConstructiveElementsAreAddedThroughTheirDialog()
         Dim main = StartOnBuildings()
-        Dim elemForm As Form = Nothing
         OnBuildingDialog(Sub(f)
                              f.TextBoxName.Text = "Котельная"
                              Pick(f.cbBuildingDest, "Нежилое")
@@ -247,18 +231,15 @@ Public Class BuildingTests
                              f.Button9.PerformClick()
                          End Sub)
         UiHarness.OnDialog(Of EstateCard.ConstrElemForm)(
-            Sub(f) WhenShown(f, Sub()
-                                    elemForm = f
-                                    Pick(f.cbMaterial, "Кирпич")
-                                    f.Button2.PerformClick()
-                                    Pick(f.cbConstrElemKind, "Стены")
-                                    f.tbTechnicalState.Text = "Хорошее"
-                                    f.mtbExhPercent.Text = "15"
-                                    f.Button2.PerformClick()
-                                End Sub))
+            Sub(f)
+                Pick(f.cbMaterial, "Кирпич")
+                f.Button2.PerformClick()
+                Pick(f.cbConstrElemKind, "Стены")
+                f.tbTechnicalState.Text = "Хорошее"
+                f.mtbExhPercent.Text = "15"
+                f.Button2.PerformClick()
+            End Sub)
         main.btnBuildingAdd.PerformClick()
-        ' The program never disposes this dialog; Mono's finalizer would lay out its owner off the UI thread.
-        elemForm.Dispose()
 
         Assert.Equal("Поля, выделенные жирным, должны быть заполнены!", Said())
         Dim elem = Building(main, "Котельная").SelectSingleNode("ConstrElems/ConstrElem")

@@ -42,20 +42,6 @@ Public Class CommunicationTests
         Return main.XMLOrg.SelectNodes("meta/Communications/Communication")
     End Function
 
-    ''' <summary>Brings the tab page holding a control to the front, so its buttons can be clicked.</summary>
-    Private Shared Sub Reveal(control As Control)
-        Dim c = control.Parent
-        While c IsNot Nothing
-            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
-            c = c.Parent
-        End While
-    End Sub
-
-    Private Shared Sub Press(button As Button)
-        Reveal(button)
-        button.PerformClick()
-    End Sub
-
     ''' <summary>Adds a record holding only the required fields, through the add button.</summary>
     Private Shared Sub AddPlain(main As MainForm, name As String)
         Answer(Of CommunicationAddEditFrom)(Sub(f)

@@ -3,8 +3,8 @@
 ''' </summary>
 Public Class DialogsTests
 
-    ' The harness answers each dialog instance once, so a default instance shown by an earlier
-    ' test is dropped and made anew.
+    ' A default instance shown by an earlier test keeps that test's values, so it is dropped and
+    ' made anew.
     Private Shared Sub RenewDefaultInstances()
         With EstateCard.My.MyProject.Forms
             .PartWriteOff = Nothing
@@ -14,40 +14,15 @@ Public Class DialogsTests
         End With
     End Sub
 
-    Private Shared ReadOnly Opened As New List(Of Form)
-
-    Private Shared Sub Answer(Of T As Form)(handler As Action(Of T))
-        UiHarness.OnDialog(Of T)(Sub(f)
-                                     Opened.Add(f)
-                                     handler(f)
-                                 End Sub)
-    End Sub
-
-    ' The program leaves the dialogs it made with New undisposed; they are disposed here, as Mono's
-    ' finalizer, disposing them after the main window is gone, crashes the run at its end.
-    Private Shared Sub Finish()
-        For Each f In Opened
-            f.Dispose()
-        Next
-        Opened.Clear()
-        UiHarness.CloseMain()
-    End Sub
-
-    ' Shows the tab pages that hold a control, as the user does before pressing it.
+    ' Presses as the user does, then lets the dialogs it opens finish.
     Private Shared Sub Press(button As Button)
-        Dim c As Control = button
-        Do While c IsNot Nothing
-            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
-            c = c.Parent
-        Loop
-        UiHarness.DoEventsFor(100)
-        button.PerformClick()
+        UiHarness.Press(button)
         UiHarness.DoEventsFor(300)
     End Sub
 
     ' Adds one Stuff record of the given count through the Stuff tab's Add button.
     Private Shared Sub AddStuff(main As EstateCard.MainForm, name As String, count As String)
-        Answer(Of EstateCard.StuffAddEditForm)(
+        OnDialog(Of EstateCard.StuffAddEditForm)(
             Sub(f)
                 f.TextBoxName.Text = name
                 f.ComboBox10.SelectedIndex = 0
@@ -69,13 +44,13 @@ Public Class DialogsTests
         Dim source = main.XMLOrg.SelectSingleNode("meta/Stuffs/Stuff")
         Dim sourceOID = source("OID").InnerText
 
-        Answer(Of EstateCard.PartWriteOff)(
+        OnDialog(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "2"
                 UiHarness.Click(f, "btnOk")
             End Sub)
         Dim writeOffMove As String = Nothing
-        Answer(Of EstateCard.StuffAddEditForm)(
+        OnDialog(Of EstateCard.StuffAddEditForm)(
             Sub(f)
                 writeOffMove = CType(f.CB_Move.SelectedItem, DictionaryEntry).Value
                 Assert.Equal("2", f.MTB_Count.Text)
@@ -95,7 +70,7 @@ Public Class DialogsTests
         Dim saved As New XmlDocument
         saved.Load(Path.Combine(UiHarness.AppDir, "Data", "Org.xml"))
         Assert.Equal({"3", "2"}, saved.SelectNodes("meta/Stuffs/Stuff/Count").Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
-        Finish()
+        UiHarness.CloseMain()
     End Sub
 
     <Fact>
@@ -104,7 +79,7 @@ Public Class DialogsTests
         Dim main = UiHarness.StartMain()
         AddStuff(main, "Стол", "5")
 
-        Answer(Of EstateCard.PartWriteOff)(
+        OnDialog(Of EstateCard.PartWriteOff)(
             Sub(f)
                 f.mtbWriteOffCount.Text = "5"
                 UiHarness.Click(f, "btnOk")
@@ -116,7 +91,7 @@ Public Class DialogsTests
         Assert.Contains("Количество для списания должно быть целым числом больше 0 и меньше 5.", UiHarness.Messages)
         Assert.Empty(UiHarness.Unexpected)
         Assert.Equal({"5"}, StuffCounts(main))
-        Finish()
+        UiHarness.CloseMain()
     End Sub
 
     <Fact>
@@ -124,14 +99,14 @@ Public Class DialogsTests
         RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
         Dim rows As String() = Nothing
-        Answer(Of EstateCard.EstateControlledBusinessAddEditForm)(
+        OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
             Sub(f)
                 Press(f.Button13)
                 rows = f.DGV_EstateProductionVolume.Rows.Cast(Of DataGridViewRow).
                     Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))).ToArray()
                 UiHarness.Click(f, "Button1")
             End Sub)
-        Answer(Of EstateCard.FormEstateProductionVolume)(
+        OnDialog(Of EstateCard.FormEstateProductionVolume)(
             Sub(f)
                 f.MaskedTextBox6.Text = "100"
                 f.MaskedTextBox1.Text = "90,5"
@@ -149,47 +124,47 @@ Public Class DialogsTests
         Assert.Equal("Ремонт дорог", volume("Name").InnerText)
         Assert.Equal("100", volume("ProductionVolumeValueP").InnerText)
         Assert.Equal("90,5", volume("ProductionVolumeValueF").InnerText)
-        Finish()
+        UiHarness.CloseMain()
     End Sub
 
     <Fact>
     Public Sub BridgeWithACharacteristicAndADefectCategoryIsSavedInTheMotorRoad()
         RenewDefaultInstances()
         Dim main = UiHarness.StartMain()
-        Answer(Of EstateCard.MotorRoadAddEditForm)(
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Дорога 1"
                 Press(f.btnAddRoadConstrElements)
                 UiHarness.Click(f, "btnOk")
             End Sub)
-        Answer(Of EstateCard.RoadConstrElementsAddEditForm)(
+        OnDialog(Of EstateCard.RoadConstrElementsAddEditForm)(
             Sub(f)
                 f.tbStart.Text = "0"
                 f.tbFinish.Text = "12"
                 UiHarness.Click(f, "btnAddRoadBridgeInfo")
                 UiHarness.Click(f, "btnOk")
             End Sub)
-        Answer(Of EstateCard.RoadBridgeInfoAddEditForm)(
+        OnDialog(Of EstateCard.RoadBridgeInfoAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2020, 5, 1)
                 UiHarness.Click(f, "btnAddBridge")
                 UiHarness.Click(f, "btnOk")
             End Sub)
-        Answer(Of EstateCard.RoadBridgeAddEditForm)(
+        OnDialog(Of EstateCard.RoadBridgeAddEditForm)(
             Sub(f)
                 f.tbName.Text = "Мост через Исеть"
                 f.tbBinding.Text = "км 3"
                 UiHarness.Click(f, "btnAddBridgeCharacteristic")
                 UiHarness.Click(f, "btnOk")
             End Sub)
-        Answer(Of EstateCard.RoadBridgeCharacteristicAddEditForm)(
+        OnDialog(Of EstateCard.RoadBridgeCharacteristicAddEditForm)(
             Sub(f)
                 f.dtpDate.Value = New Date(2021, 6, 2)
                 f.tbBarrierName.Text = "Исеть"
                 UiHarness.Click(f, "btnAddBridgeDefectCategory")
                 UiHarness.Click(f, "btnOk")
             End Sub)
-        Answer(Of EstateCard.RoadBridgeDefectCategoryAddEditForm)(
+        OnDialog(Of EstateCard.RoadBridgeDefectCategoryAddEditForm)(
             Sub(f)
                 ' The category is required: OK without one keeps the dialog open.
                 UiHarness.Click(f, "btnOk")
@@ -207,7 +182,7 @@ Public Class DialogsTests
         Assert.Equal(New Date(2021, 6, 2), CDate(characteristic("Date").InnerText))
         Assert.Equal("Исеть", characteristic("BarrierName").InnerText)
         Assert.Equal("00DefectCt02", characteristic.SelectSingleNode("BridgeDefectCategories/BridgeDefectCategory/DefectCategoryID").InnerText)
-        Finish()
+        UiHarness.CloseMain()
     End Sub
 
     <Fact>
@@ -215,7 +190,7 @@ Public Class DialogsTests
         RenewDefaultInstances()
         UiHarness.StartMain()
         Dim shown As EstateCard.FormReport = Nothing
-        Answer(Of EstateCard.FormReport)(
+        OnDialog(Of EstateCard.FormReport)(
             Sub(f)
                 shown = f
                 f.Close()
@@ -226,6 +201,6 @@ Public Class DialogsTests
         ' The page is the shipped template, copied unchanged.
         Assert.Equal(File.ReadAllBytes(Path.Combine(UiHarness.AppDir, "TemplateFinancial.htm")),
                      File.ReadAllBytes(Path.Combine(UiHarness.AppDir, "ReportFinancial.htm")))
-        Finish()
+        UiHarness.CloseMain()
     End Sub
 End Class

@@ -8,12 +8,7 @@ Public Class IntellectualPropertyTests
     ' Opens the Объекты интеллектуальной собственности tab, so that its buttons can be clicked.
     Private Shared Function StartOnItems() As EstateCard.MainForm
         Dim main = UiHarness.StartMain()
-        Dim page As Control = main.dgvIntellectualPropertyItem
-        Do Until TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-        UiHarness.DoEventsFor(100)
+        UiHarness.ShowTabsOf(main.dgvIntellectualPropertyItem)
         Return main
     End Function
 

@@ -8,11 +8,9 @@ Public Class LotTests
 
     ''' <summary>
     ''' Queues FormCadCost's answer (after the handler of the dialog that opens it): a value on a
-    ''' date, then OK. The program reuses FormCadCost's default instance, which the harness answers
-    ''' only once, so a fresh one is made each time.
+    ''' date, then OK.
     ''' </summary>
     Private Shared Sub AnswerCadCost(value As String, costDate As Date)
-        EstateCard.My.MyProject.Forms.FormCadCost = Nothing
         UiHarness.OnDialog(Of FormCadCost)(
             Sub(c)
                 c.mtbCostValue.Text = value

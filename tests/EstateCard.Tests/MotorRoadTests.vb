@@ -4,12 +4,7 @@
 Public Class MotorRoadTests
     Implements IDisposable
 
-    Private ReadOnly Opened As New List(Of Form)
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' The dialogs the program made with New are left undisposed by it; Mono's finalizer would
-        ' dispose them after the main window is gone.
-        For Each f In Opened : f.Dispose() : Next
         UiHarness.CloseMain()
     End Sub
 
@@ -19,31 +14,9 @@ Public Class MotorRoadTests
         Return main
     End Function
 
-    ' Selects every tab page that holds the control, as the user does before pressing in it.
-    Private Shared Sub ShowTabsOf(c As Control)
-        Dim page = c
-        Do While page IsNot Nothing
-            If TypeOf page Is TabPage Then DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-            page = page.Parent
-        Loop
-        UiHarness.DoEventsFor(100)
-    End Sub
-
-    Private Shared Sub Press(button As Button)
-        ShowTabsOf(button)
-        button.PerformClick()
-    End Sub
-
-    Private Sub Answer(Of T As Form)(handler As Action(Of T))
-        UiHarness.OnDialog(Of T)(Sub(f)
-                                     Opened.Add(f)
-                                     handler(f)
-                                 End Sub)
-    End Sub
-
     ' Answers the next road dialog with a name and an inventory number; steps run before its OK.
     Private Sub AnswerRoad(name As String, inventoryNo As String, Optional steps As Action(Of EstateCard.MotorRoadAddEditForm) = Nothing)
-        Answer(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
                                                        f.tbName.Text = name
                                                        f.tbInventaryNo.Text = inventoryNo
                                                        If steps IsNot Nothing Then steps(f)
@@ -83,7 +56,7 @@ Public Class MotorRoadTests
         Dim main = StartOnRegister()
         AddRoad(main, "Подъезд к школе", "АД-1")
 
-        Answer(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
                                                        f.tbName.Text = "Подъезд к больнице"
                                                        f.rtbChangeReason.Text = "Переименование"
                                                        f.btnOk.PerformClick()
@@ -104,7 +77,7 @@ Public Class MotorRoadTests
         Dim main = StartOnRegister()
         AddRoad(main, "Подъезд к школе", "АД-1")
 
-        Answer(Of EstateCard.MotorRoadAddEditForm)(Sub(f) f.btnOk.PerformClick())
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(Sub(f) f.btnOk.PerformClick())
         Press(main.btnCopyMotorRoad)
 
         Assert.Equal(2, Roads(main).Count)
@@ -136,7 +109,7 @@ Public Class MotorRoadTests
         Dim main = StartOnRegister()
         AddRoad(main, "Подъезд к школе", "АД-1")
 
-        Answer(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
                                                        f.tbInventaryNo.Text = "АД-2"
                                                        f.btnOk.PerformClick()
                                                        f.tbName.Text = "Объезд"
@@ -148,7 +121,7 @@ Public Class MotorRoadTests
         ' A road known to the register has a 12-character OID; a change to it needs a reason.
         Roads(main)(0)("OID").InnerText = "000000000123"
         main.dgvMotorRoad.Rows(0).Cells(0).Value = "000000000123"
-        Answer(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.MotorRoadAddEditForm)(Sub(f)
                                                        f.tbName.Text = "Объезд"
                                                        f.btnOk.PerformClick()
                                                        f.btnCancel.PerformClick()
@@ -166,7 +139,7 @@ Public Class MotorRoadTests
     Public Sub GeneralInfoNeedsADateAndGivesTheRoadItsLength()
         Dim main = StartOnRegister()
         AnswerRoad("Подъезд к школе", "", Sub(f) Press(f.btnAddRoadGeneralInfo))
-        Answer(Of EstateCard.RoadGeneralInfoAddEditForm)(Sub(g)
+        OnDialog(Of EstateCard.RoadGeneralInfoAddEditForm)(Sub(g)
                                                              g.btnOk.PerformClick()
                                                              g.dtpDate.Value = New Date(2022, 7, 1)
                                                              ' Leaving a length box sums the surfaces into the totals.
@@ -195,7 +168,7 @@ Public Class MotorRoadTests
     Public Sub ConstructiveElementsNeedAStartAndAnEndAndTheirBridgeInfoADate()
         Dim main = StartOnRegister()
         AnswerRoad("Подъезд к школе", "", Sub(f) Press(f.btnAddRoadConstrElements))
-        Answer(Of EstateCard.RoadConstrElementsAddEditForm)(Sub(c)
+        OnDialog(Of EstateCard.RoadConstrElementsAddEditForm)(Sub(c)
                                                                 c.tbStart.Text = "0"
                                                                 c.btnOk.PerformClick()
                                                                 c.tbFinish.Text = "12"
@@ -203,7 +176,7 @@ Public Class MotorRoadTests
                                                                 c.btnAddRoadBridgeInfo.PerformClick()
                                                                 c.btnOk.PerformClick()
                                                             End Sub)
-        Answer(Of EstateCard.RoadBridgeInfoAddEditForm)(Sub(b)
+        OnDialog(Of EstateCard.RoadBridgeInfoAddEditForm)(Sub(b)
                                                             b.btnOk.PerformClick()
                                                             b.dtpDate.Value = New Date(2020, 5, 1)
                                                             b.btnOk.PerformClick()
@@ -224,13 +197,13 @@ Public Class MotorRoadTests
         Dim main = StartOnRegister()
         AnswerRoad("Подъезд к школе", "", Sub(f) Press(f.btnAddRoadCategoriesInfo))
         Dim lanes As String() = Nothing
-        Answer(Of EstateCard.RoadCategoriesInfoAddEditForm)(Sub(c)
+        OnDialog(Of EstateCard.RoadCategoriesInfoAddEditForm)(Sub(c)
                                                                 c.btnOk.PerformClick()
                                                                 c.dtpDate.Value = New Date(2021, 3, 1)
                                                                 c.btnAddRoadPartCategoriesInfo.PerformClick()
                                                                 c.btnOk.PerformClick()
                                                             End Sub)
-        Answer(Of EstateCard.RoadPartCategoriesInfoAddEditForm)(Sub(p)
+        OnDialog(Of EstateCard.RoadPartCategoriesInfoAddEditForm)(Sub(p)
                                                                     p.tbStart.Text = "0"
                                                                     p.tbFinish.Text = "7"
                                                                     p.btnOk.PerformClick()

@@ -10,12 +10,9 @@ Public Class ObjectSubDialogTests
 
     ''' <summary>Errors thrown inside dialog handlers; the dialog is closed so the test ends.</summary>
     Private Shared ReadOnly Failures As New List(Of Exception)
-    ''' <summary>The dialogs answered; the program leaves them undisposed, and Mono's finalizer would lay out their owner off the UI thread.</summary>
-    Private Shared ReadOnly Answered As New List(Of Form)
 
     Private Shared Sub Answer(Of T As Form)(handler As Action(Of T))
         UiHarness.OnDialog(Of T)(Sub(f)
-                                     Answered.Add(f)
                                      Try
                                          handler(f)
                                      Catch ex As Exception
@@ -31,16 +28,6 @@ Public Class ObjectSubDialogTests
         UiHarness.Messages.Clear()
         Return main
     End Function
-
-    ''' <summary>Clicks a button, bringing its tab page to the front first.</summary>
-    Private Shared Sub Press(button As Button)
-        Dim c = button.Parent
-        While c IsNot Nothing
-            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
-            c = c.Parent
-        End While
-        button.PerformClick()
-    End Sub
 
     ''' <summary>Clicks a main-window button and waits until its dialogs are done.</summary>
     Private Shared Sub Run(button As Button)
@@ -337,8 +324,6 @@ Public Class ObjectSubDialogTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Answered : f.Dispose() : Next
-        Answered.Clear()
         UiHarness.CloseMain()
     End Sub
 End Class

@@ -14,15 +14,9 @@ Public Class RatesTests
         End With
     End Sub
 
-    ' Shows the tab pages that hold a button, as the user does before pressing it.
+    ' Presses as the user does, then lets the dialogs it opens finish.
     Private Shared Sub Press(button As Button)
-        Dim c As Control = button
-        Do While c IsNot Nothing
-            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
-            c = c.Parent
-        Loop
-        UiHarness.DoEventsFor(100)
-        button.PerformClick()
+        UiHarness.Press(button)
         UiHarness.DoEventsFor(400)
     End Sub
 

@@ -8,12 +8,7 @@ Public Class StuffTests
     ' Opens the Прочее имущество tab, so that its buttons can be clicked.
     Private Shared Function StartOnStuffs() As EstateCard.MainForm
         Dim main = UiHarness.StartMain()
-        Dim page As Control = main.DGV_Stuff
-        Do Until TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-        UiHarness.DoEventsFor(100)
+        UiHarness.ShowTabsOf(main.DGV_Stuff)
         Return main
     End Function
 

@@ -8,12 +8,7 @@ Public Class TransportTests
     ' Opens the Транспортные средства tab, so that its buttons can be clicked.
     Private Shared Function StartOnTransports() As EstateCard.MainForm
         Dim main = UiHarness.StartMain()
-        Dim page As Control = main.DGV_Transport
-        Do Until TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-        UiHarness.DoEventsFor(100)
+        UiHarness.ShowTabsOf(main.DGV_Transport)
         Return main
     End Function
 

@@ -103,6 +103,21 @@ Public Module UiHarness
                         End Sub)
     End Sub
 
+    ''' <summary>Brings every tab page that holds the control to the front, as the user does before pressing in it.</summary>
+    Public Sub ShowTabsOf(c As Control)
+        Do While c IsNot Nothing
+            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
+            c = c.Parent
+        Loop
+        DoEventsFor(100)
+    End Sub
+
+    ''' <summary>Presses a button as the user does, its tab pages first: PerformClick does nothing on a hidden page.</summary>
+    Public Sub Press(button As Button)
+        ShowTabsOf(button)
+        button.PerformClick()
+    End Sub
+
     ''' <summary>Clicks a control's button by name inside a form (searching child controls).</summary>
     Public Sub Click(form As Form, buttonName As String)
         DirectCast(Find(form, buttonName), Button).PerformClick()

@@ -5,12 +5,7 @@
 Public Class UnderConstructionTests
     Implements IDisposable
 
-    Private ReadOnly Opened As New List(Of Form)
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' The dialogs the program made with New are left undisposed by it; Mono's finalizer would
-        ' dispose them after the main window is gone.
-        For Each f In Opened : f.Dispose() : Next
         UiHarness.CloseMain()
     End Sub
 
@@ -27,30 +22,8 @@ Public Class UnderConstructionTests
         Return main
     End Function
 
-    ' Selects every tab page that holds the control, as the user does before pressing in it.
-    Private Shared Sub ShowTabsOf(c As Control)
-        Dim page = c
-        Do While page IsNot Nothing
-            If TypeOf page Is TabPage Then DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-            page = page.Parent
-        Loop
-        UiHarness.DoEventsFor(100)
-    End Sub
-
-    Private Shared Sub Press(button As Button)
-        ShowTabsOf(button)
-        button.PerformClick()
-    End Sub
-
-    Private Sub Answer(Of T As Form)(handler As Action(Of T))
-        UiHarness.OnDialog(Of T)(Sub(f)
-                                     Opened.Add(f)
-                                     handler(f)
-                                 End Sub)
-    End Sub
-
     Private Sub AddObject(main As EstateCard.MainForm, name As String, inventoryNo As String)
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = name
                                                                f.tbInventaryNo.Text = inventoryNo
                                                                f.btnOk.PerformClick()
@@ -60,7 +33,7 @@ Public Class UnderConstructionTests
 
     ' Answers the next SimpleCostForm with a value and a date.
     Private Sub AnswerSimpleCost(value As String, day As Date)
-        Answer(Of EstateCard.SimpleCostForm)(Sub(s)
+        OnDialog(Of EstateCard.SimpleCostForm)(Sub(s)
                                                  s.mtbCostValue.Text = value
                                                  s.dtpCostDate.Value = day
                                                  s.btnOk.PerformClick()
@@ -69,7 +42,7 @@ Public Class UnderConstructionTests
 
     ' Answers the next FormCost with a balance and a residual value on a date.
     Private Sub AnswerCost(balance As String, residual As String, day As Date, Optional prefill As List(Of String) = Nothing)
-        Answer(Of EstateCard.FormCost)(Sub(c)
+        OnDialog(Of EstateCard.FormCost)(Sub(c)
                                            If prefill IsNot Nothing Then prefill.AddRange({c.MaskedTextBox5.Text, c.MaskedTextBox1.Text})
                                            ' The shared dialog blanks the kind's text only, so it is picked afresh.
                                            c.ComboBox4.SelectedIndex = -1
@@ -88,7 +61,7 @@ Public Class UnderConstructionTests
     <Fact>
     Public Sub AddedObjectGetsItsRowAndCounts()
         Dim main = StartOnRegister()
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Б"
                                                                f.tbInventaryNo.Text = "НС-1"
                                                                f.dtpStartConstructionDate.Value = New Date(2023, 5, 10)
@@ -113,14 +86,14 @@ Public Class UnderConstructionTests
     <Fact>
     Public Sub EditedObjectKeepsItsReasonAndLosesAClearedStartDate()
         Dim main = StartOnRegister()
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Б"
                                                                f.dtpStartConstructionDate.Value = New Date(2023, 5, 10)
                                                                f.btnOk.PerformClick()
                                                            End Sub)
         Press(main.btnAddUnderConstruction)
 
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус В"
                                                                f.rtbChangeReason.Text = "Уточнение"
                                                                f.btnSelectStartConstructionDate.PerformClick()
@@ -143,7 +116,7 @@ Public Class UnderConstructionTests
         Dim main = StartOnRegister()
         AddObject(main, "Корпус Б", "НС-1")
 
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f) f.btnOk.PerformClick())
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f) f.btnOk.PerformClick())
         Press(main.btnCopyUnderConstruction)
 
         Assert.Equal(2, Objects(main).Count)
@@ -175,7 +148,7 @@ Public Class UnderConstructionTests
         Dim main = StartOnRegister()
         AddObject(main, "Корпус Б", "НС-1")
 
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = ""
                                                                f.tbInventaryNo.Text = "НС-2"
                                                                f.btnOk.PerformClick()
@@ -188,7 +161,7 @@ Public Class UnderConstructionTests
         ' An object known to the register has a 12-character OID; a change to it needs a reason.
         Objects(main)(0)("OID").InnerText = "000000000123"
         main.DGV_UnderConstruction.Rows(0).Cells(0).Value = "000000000123"
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Г"
                                                                f.btnOk.PerformClick()
                                                                f.btnCancel.PerformClick()
@@ -205,21 +178,21 @@ Public Class UnderConstructionTests
     <Fact>
     Public Sub ProjectCostsAndAllocatedAndSpentSumsAreSavedAndReopened()
         Dim main = StartOnRegister()
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Б"
                                                                Press(f.btnAddProjectCost)
                                                                Press(f.btnAddBoRCost)
                                                                f.btnOk.PerformClick()
                                                            End Sub)
         ' The project cost needs a value: OK without one keeps the dialog open.
-        Answer(Of EstateCard.SimpleCostForm)(Sub(s)
+        OnDialog(Of EstateCard.SimpleCostForm)(Sub(s)
                                                  s.mtbCostValue.Text = ""
                                                  s.btnOk.PerformClick()
                                                  s.mtbCostValue.Text = "5000"
                                                  s.dtpCostDate.Value = New Date(2023, 3, 1)
                                                  s.btnOk.PerformClick()
                                              End Sub)
-        Answer(Of EstateCard.BudgetOrRealCostAddEditFrom)(Sub(b)
+        OnDialog(Of EstateCard.BudgetOrRealCostAddEditFrom)(Sub(b)
                                                               b.rtbComment.Text = "Бюджет 2023"
                                                               Press(b.btnAddBudgetCost)
                                                               Press(b.btnAddRealCost)
@@ -244,11 +217,11 @@ Public Class UnderConstructionTests
 
         ' Reopened, the sums come back from the card into the edit dialog's two grids.
         Dim budget As String = Nothing, real As String = Nothing, comment As String = Nothing
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                Press(f.btnEditBoRCost)
                                                                f.btnCancel.PerformClick()
                                                            End Sub)
-        Answer(Of EstateCard.BudgetOrRealCostAddEditFrom)(Sub(b)
+        OnDialog(Of EstateCard.BudgetOrRealCostAddEditFrom)(Sub(b)
                                                               comment = b.rtbComment.Text
                                                               budget = b.dgvBudgetCostOnDate.Rows(0).Cells(0).Value & " " & b.dgvBudgetCostOnDate.Rows(0).Cells(1).Value
                                                               real = b.dgvRealCostOnDate.Rows(0).Cells(0).Value & " " & b.dgvRealCostOnDate.Rows(0).Cells(1).Value
@@ -265,7 +238,7 @@ Public Class UnderConstructionTests
     <Fact>
     Public Sub NextAddedObjectStartsWithoutTheSumsOfThePreviousOne()
         Dim main = StartOnRegister()
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Б"
                                                                Press(f.btnAddProjectCost)
                                                                f.btnOk.PerformClick()
@@ -273,7 +246,7 @@ Public Class UnderConstructionTests
         AnswerSimpleCost("5000", New Date(2023, 3, 1))
         Press(main.btnAddUnderConstruction)
         Dim rows = -1
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                rows = f.dgvProjectCostOnDate.Rows.Count
                                                                f.tbName.Text = "Корпус В"
                                                                f.btnOk.PerformClick()
@@ -288,7 +261,7 @@ Public Class UnderConstructionTests
     <Fact>
     Public Sub CostAddedToAnExistingObjectStartsFromItsCostAndReplacesItInTheTotal()
         Dim main = StartOnRegister()
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.tbName.Text = "Корпус Б"
                                                                Press(f.btnAddCost)
                                                                f.btnOk.PerformClick()
@@ -298,7 +271,7 @@ Public Class UnderConstructionTests
         Assert.Contains("Стоимость (действ./ост.): 1000 / 400р.", main.L_UnderConstruction_Stat.Text)
 
         Dim prefill As New List(Of String)
-        Answer(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
+        OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                f.rtbChangeReason.Text = "Переоценка"
                                                                Press(f.btnAddCost)
                                                                f.btnOk.PerformClick()
