@@ -1,10 +1,14 @@
 ' Stand-in for Microsoft.Reporting.WinForms (the Report Viewer control), which the package registries
-' here do not serve. It lays out no report: RefreshReport shows the parameters it was given and, for each
-' data set the report file declares, the rows of its data source as plain text.
+' here do not serve. It renders no page: RefreshReport shows the parameters it was given and, for each
+' table of the report's layout, its header captions and a line per row of the table's data set with the
+' fields its detail cells name, as plain text; a column whose Hidden expression holds is left out. It reads
+' only what the layout of Report1.rdlc uses: cells of text or =Fields!X.Value, and Hidden of true/false or
+' =Parameters!X.Value <> "text".
 Imports System.Collections.ObjectModel
 Imports System.Collections.Specialized
 Imports System.Drawing
 Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 
 Namespace Microsoft.Reporting.WinForms
@@ -60,26 +64,67 @@ Namespace Microsoft.Reporting.WinForms
             For Each p In Parameters.Values
                 text.AppendLine(p.Name & ": " & String.Join(", ", p.Values.Cast(Of String)))
             Next
-            For Each dataSet In Elements("DataSet")
-                Dim name As String = dataSet.@Name
+            Dim dataSets = Elements("DataSet")
+            For Each tablix In Elements("Tablix")
+                Dim name = Named(tablix, "DataSetName").Single().Value
                 text.AppendLine().AppendLine(name)
+                Dim dataSet = dataSets.FirstOrDefault(Function(d) d.@Name = name)
+                If dataSet Is Nothing Then
+                    Throw New ArgumentException("The tablix '" & tablix.@Name & "' refers to the dataset '" & name & "', which is not defined in this report.")
+                End If
+                For Each cell In Named(tablix, "Value")
+                    Evaluate(cell.Value, dataSet, Nothing)
+                Next
                 Dim source = DataSources.FirstOrDefault(Function(s) s.Name = name)
                 If source Is Nothing Then
                     text.AppendLine("A data source instance has not been supplied for the data source '" & name & "'.")
                     Continue For
                 End If
-                ' Fields bind to the public properties of the rows by their DataField names.
-                Dim fields = dataSet.Descendants().Where(Function(e) e.Name.LocalName = "DataField").Select(Function(e) e.Value).ToList()
-                Dim table As New List(Of String()) From {fields.ToArray()}
-                For Each row In CType(source.Value, IEnumerable)
-                    table.Add(fields.Select(Function(f) CStr(CallByName(row, f, CallType.Get))).ToArray())
+                Dim shown = Named(Named(tablix, "TablixColumnHierarchy").Single(), "TablixMember").Select(Function(m) Not IsHidden(m)).ToList()
+                Dim members = Named(Named(tablix, "TablixRowHierarchy").Single(), "TablixMember").ToList()
+                Dim rows = Named(tablix, "TablixRow").ToList()
+                Dim table As New List(Of String())
+                For r = 0 To rows.Count - 1
+                    ' The detail row (its member has a group) repeats for each row of the data source.
+                    Dim records = If(Named(members(r), "Group").Any(), CType(source.Value, IEnumerable).Cast(Of Object)(), {Nothing})
+                    Dim cells = Named(rows(r), "Value").Where(Function(c, i) shown(i)).ToList()
+                    For Each record In records
+                        table.Add(cells.Select(Function(c) Evaluate(c.Value, dataSet, record)).ToArray())
+                    Next
                 Next
-                Dim widths = fields.Select(Function(f, i) table.Max(Function(r) Len(r(i)))).ToList()
-                For Each r In table
-                    text.AppendLine(String.Join(" | ", r.Select(Function(v, i) If(v, "").PadRight(widths(i)))))
+                Dim widths = shown.Where(Function(v) v).Select(Function(v, i) table.Max(Function(row) Len(row(i)))).ToList()
+                For Each row In table
+                    text.AppendLine(String.Join(" | ", row.Select(Function(v, i) If(v, "").PadRight(widths(i)))))
                 Next
             Next
             Return text.ToString()
+        End Function
+
+        ' A cell's value: its text, or the field that =Fields!X.Value names, bound by its DataField to the row's property.
+        Private Function Evaluate(value As String, dataSet As XElement, record As Object) As String
+            Dim field = Regex.Match(value, "^=Fields!(\w+)\.Value$")
+            If Not field.Success Then Return value
+            Dim declared = Named(dataSet, "Field").FirstOrDefault(Function(f) f.@Name = field.Groups(1).Value)
+            If declared Is Nothing Then
+                Throw New ArgumentException("The Value expression refers to the field '" & field.Groups(1).Value & "', which the dataset '" & dataSet.@Name & "' does not define.")
+            End If
+            If record Is Nothing Then Return ""
+            Return CStr(CallByName(record, Named(declared, "DataField").Single().Value, CallType.Get))
+        End Function
+
+        Private Function IsHidden(member As XElement) As Boolean
+            Dim hidden = Named(member, "Hidden").FirstOrDefault()
+            If hidden Is Nothing Then Return False
+            Dim test = Regex.Match(hidden.Value, "^=Parameters!(\w+)\.Value\s*<>\s*""(.*)""$")
+            If Not test.Success Then Return CBool(hidden.Value)
+            If Not Parameters.ContainsKey(test.Groups(1).Value) Then
+                Throw New ArgumentException("The report parameter '" & test.Groups(1).Value & "' has no value.")
+            End If
+            Return String.Join(", ", Parameters(test.Groups(1).Value).Values.Cast(Of String)) <> test.Groups(2).Value
+        End Function
+
+        Private Shared Function Named(parent As XElement, localName As String) As IEnumerable(Of XElement)
+            Return parent.Descendants().Where(Function(e) e.Name.LocalName = localName)
         End Function
 
         Private Function Elements(localName As String) As IEnumerable(Of XElement)

@@ -46,6 +46,8 @@ Public Class PrintTests
                 f.Close()
             End Sub)
         main.ПечатьToolStripMenuItem.PerformClick()
+        ' The harness answers the hidden default-instance dialog again once it has seen it hidden.
+        UiHarness.DoEventsFor(100)
         Assert.Empty(UiHarness.Unexpected)
         Return report
     End Function
@@ -53,6 +55,31 @@ Public Class PrintTests
     Private Shared Function Line(report As String, text As String) As String
         Return report.Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(l) l.Contains(text))
     End Function
+
+    ' The table that the report's layout gives a data set: the header captions, then a line per row, each as its cells.
+    Private Shared Function Table(report As String, dataSet As String) As List(Of String())
+        Dim lines = report.Split({vbCrLf, vbLf}, StringSplitOptions.None).SkipWhile(Function(l) l <> dataSet).Skip(1)
+        Return lines.TakeWhile(Function(l) l <> "").Select(Function(l) l.Split("|"c).Select(Function(c) c.Trim()).ToArray()).ToList()
+    End Function
+
+    <Fact>
+    Public Sub PrintLaysOutEachRegisterAsATableWhoseMoveColumnShowsOnlyWithTheOption()
+        Dim main = OpenCard()
+        Dim report = Print(main, False, True)
+        Dim buildings = Table(report, "EstateCard_DataBuilding")
+        Assert.Equal({"Наименование", "Реестровый номер", "Инвентарный номер", "Год ввода в эксплуатацию", "Адрес", "Площадь, кв.м",
+                      "Балансовая стоимость, руб.", "Остаточная стоимость, руб.", "Дата стоимости", "Движение"}, buildings(0))
+        Assert.Equal({"Административное здание", "Р-1", "", "1975", "", "120,5", "1000", "400", "01.01.2020", ""}, buildings(1))
+        Assert.Equal("предполагается списание", buildings(2).Last())
+        Dim lots = Table(report, "EstateCard_DataLot")
+        Assert.Equal({"Кадастровый номер", "Реестровый номер", "Адрес", "Декларированная площадь, кв.м", "Уточненная площадь, кв.м",
+                      "Кадастровая стоимость, руб.", "Дата кадастровой стоимости", "Движение"}, lots(0))
+        Assert.Equal({"66:41:0000000:1", "700", "01.01.2020"}, {lots(1)(0), lots(1)(5), lots(1)(6)})
+        buildings = Table(Print(main, False, False), "EstateCard_DataBuilding")
+        Assert.Equal({"Наименование", "Дата стоимости"}, {buildings(0).First(), buildings(0).Last()})
+        Assert.Equal({"Склад", "01.01.2020"}, {buildings(2).First(), buildings(2).Last()})
+        UiHarness.CloseMain()
+    End Sub
 
     <Fact>
     Public Sub PrintShowsTheOrganisationTotalsAndObjectsWithTheirMoves()
