@@ -207,7 +207,9 @@ Partial Public Class MainForm
     '================================================================================================================================================
     Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Loading starts on Shown rather than Load, so the window and its progress bar are already
-        ' visible.
+        ' visible. After an accepted update Load stops before it sets aPath and the documents, and
+        ' the shutdown that Application.Exit posted follows.
+        If aPath Is Nothing Then Exit Sub
         ReloadData()
     End Sub
     Private Sub LoadLocal()

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class ExportTests
     Private Const Inn As String = "7701234567"
-    Private Shared ReadOnly Servers As String = If(Environment.GetEnvironmentVariable("ESTATECARD_SERVERS"), "/tmp/estatecard-servers")
+    Friend Shared ReadOnly Servers As String = If(Environment.GetEnvironmentVariable("ESTATECARD_SERVERS"), "/tmp/estatecard-servers")
 
     ' The default card with the fields the export requires and the settings stubs/servers serves for member "local".
     Private Shared Function StartCard() As EstateCard.MainForm

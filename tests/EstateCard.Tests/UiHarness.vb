@@ -32,10 +32,11 @@ Public Module UiHarness
         End Get
     End Property
 
-    ''' <summary>Resets the card to the shipped default, opens the main window and waits until the card is loaded.</summary>
-    Public Function StartMain() As EstateCard.MainForm
+    ''' <summary>Resets the card to the shipped default, opens the main window and waits until the card is loaded; answers are for the start's message boxes.</summary>
+    Public Function StartMain(ParamArray startAnswers As DialogResult()) As EstateCard.MainForm
         CloseMain()
         Messages.Clear() : Answers.Clear() : Dialogs.Clear() : Unexpected.Clear() : HandlerErrors.Clear()
+        For Each answer In startAnswers : Answers.Enqueue(answer) : Next
         Dim data = Path.Combine(AppDir, "Data")
         For Each f In Directory.GetFiles(data) : File.Delete(f) : Next
         If Directory.Exists(Path.Combine(data, "attachments")) Then Directory.Delete(Path.Combine(data, "attachments"), True)

@@ -41,4 +41,27 @@ Public Class UpdateCheckTests
         Assert.True(newer.IsUpdateAvaliable())
         Assert.Equal({"data", "data\default"}, newer.BaseDirs.ToArray())
     End Sub
+
+    <Fact>
+    Public Sub AcceptedProgramUpdateAtStartStartsTheUpdaterAndLoadsNoCard()
+        Dim feed = Path.Combine(ExportTests.Servers, "http", "update", "estatecard.xml")
+        Dim updaterLog = Path.Combine(UiHarness.AppDir, "EstateCardUpd.log")
+        File.Delete(updaterLog)
+        Dim shipped = File.ReadAllText(feed)
+        File.WriteAllText(feed, "<update><version>2.2.4.0</version></update>")
+        Try
+            Dim main = UiHarness.StartMain(DialogResult.Yes)
+            Assert.StartsWith("Доступно обновление программы (новая версия 2.2.4.0)", UiHarness.Messages.Single())
+            ' The program ends instead of loading the card.
+            Assert.Null(main.XMLOrg)
+            Dim waited = 0
+            Do While Not File.Exists(updaterLog) AndAlso waited < 50
+                UiHarness.DoEventsFor(100) : waited += 1
+            Loop
+            Assert.Contains("estatecard.zip", File.ReadAllText(updaterLog))
+        Finally
+            File.WriteAllText(feed, shipped)
+            UiHarness.CloseMain()
+        End Try
+    End Sub
 End Class
