@@ -193,10 +193,11 @@ Partial Public Class MainForm
         miImportChangeCost.Enabled = True
         miCopyCostOnDate.Enabled = True
 
-        ' Both flags are cleared after loading, so a freshly loaded card starts unmodified and
-        ' does not ask to be archived.
+        ' Both flags and the status "Изменено" are cleared after loading, so a freshly loaded card
+        ' starts unmodified and does not ask to be archived.
         OrgIsEdited = False
         NeedArchive = False
+        ToolStripStatusLabel2.Text = ""
     End Sub
     '================================================================================================================================================
     '================================================================================================================================================

@@ -152,6 +152,7 @@ Public Class CardLifecycleTests
         Assert.Equal("4345000000", Saved("Org.xml").SelectSingleNode("meta/Org/Inn").InnerText)
         Assert.Equal(2, Directory.GetFiles(ArchiveDir, "*.ece").Length)
         Assert.False(main.OrgIsEdited)
+        Assert.Equal("", main.ToolStripStatusLabel2.Text)
         UiHarness.CloseMain()
     End Sub
 
