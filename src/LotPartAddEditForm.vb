@@ -81,8 +81,8 @@ Public Class LotPartAddEditForm
     End Sub
 
     ''' <summary>
-    ''' The default instance is reused by the caller, so the grids of a previous record are
-    ''' emptied here.
+    ''' The default instance is reused by the caller, so the grids and dates of a previous record
+    ''' are emptied here.
     ''' </summary>
     Private Sub NewData()
         dgvCosts.Rows.Clear()
@@ -90,6 +90,8 @@ Public Class LotPartAddEditForm
         dgvObjects.Rows.Clear()
         dgvAttachments.Rows.Clear()
         GeneralUtils.SetupComboBoxMoveAsNew(CB_Move)
+        B_Petition_Click(B_Petition, EventArgs.Empty)
+        btnOnBalanceDate_Click(btnOnBalanceDate, EventArgs.Empty)
     End Sub
 
     ''' <summary>

@@ -197,4 +197,31 @@ Public Class LotTests
         Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub
+
+    <Fact>
+    Public Sub ASecondLotPartAddedOpensWithoutTheFirstOnesDates()
+        Dim main = UiHarness.StartMain()
+        Dim lotNode = main.XMLOrg.CreateElement("Lot")
+        lotNode.InnerXml = main.AddNodeLot()
+        lotNode("CadNo").InnerText = "50:01:0000001:7"
+        main.XMLOrg.SelectSingleNode("meta/Lots").AppendChild(lotNode)
+        main.TabControl1.SelectedTab = main.tbLotParts
+        UiHarness.DoEventsFor(300)
+        For Each nom In {"1", "2"}
+            UiHarness.OnDialog(Of LotPartAddEditForm)(
+                Sub(f)
+                    f.TextBoxNom.Text = nom
+                    f.cbLot.SelectedIndex = 0
+                    If nom = "1" Then f.DTP_PetitionDate.Value = New Date(2025, 3, 15) : f.dtpOnBalanceDate.Value = New Date(2025, 3, 1)
+                    f.Button1.PerformClick()
+                End Sub)
+            main.btnAddLotPart.PerformClick()
+            ' The harness answers the hidden default-instance dialog again once it has seen it hidden.
+            UiHarness.DoEventsFor(100)
+        Next
+        Dim parts = main.XMLOrg.SelectNodes("meta/LotParts/LotPart")
+        Assert.Equal({"15.03.2025", "01.03.2025"}, {parts(0)("PetitionDate").InnerText, parts(0)("OnBalanceDate").InnerText})
+        Assert.Equal({"2", "", ""}, {parts(1)("Nom").InnerText, parts(1)("PetitionDate").InnerText, parts(1)("OnBalanceDate").InnerText})
+        UiHarness.CloseMain()
+    End Sub
 End Class
