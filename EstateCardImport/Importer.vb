@@ -70,6 +70,12 @@ Public Class Importer
         For Each column In register.Columns
             If row.Text(column.Key) <> "" Then fields(column.Value) = row.Text(column.Key)
         Next
+        ' An area is written as the program writes numbers (ru-RU), whether typed as a number or as text.
+        If fields.ContainsKey("DeclareSpace") Then
+            Dim area As Double
+            If Not row.TryNumber(Register.ColArea, area) Then Return BadValue(row, Register.ColArea)
+            fields("DeclareSpace") = area.ToString(CardWriter.RuCulture)
+        End If
         ' A lot part names its lot by the lot's cadastral number.
         If register.Name = "LotPart" AndAlso row.Text(Register.ColCadNo) <> "" Then
             Dim lot As XmlNode = writer.FindObject(Register.Find("Lot"), Register.ColCadNo, row.Text(Register.ColCadNo))

@@ -195,6 +195,17 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub AnAreaTypedAsTextIsWrittenAsTheProgramWritesNumbersAndANonNumberSkipsItsRow()
+        Dim log = Import(main.miImportCard, Header,
+            New Object() {"Помещения", "Кабинет", "INV-1", "", "", "", "45.3"},
+            New Object() {"Помещения", "Склад", "INV-2", "", "", "", "много"})
+
+        Assert.Equal({"2: добавлен объект «Кабинет» (Помещения).", "3: неверное значение поля «Площадь»: «много».", ": Записано строк: 1 из 2."},
+                     log.Rows.Cast(Of LogDS.LogsRow).Select(Function(r) If(r.IsNull("RowNum"), "", CStr(r.RowNum)) & ": " & r.Message).ToArray())
+        Assert.Equal({"45,3"}, Card().SelectNodes("meta/Apartments/Apartment/DeclareSpace").Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub RowWithAMissingRequiredValueIsNamedByItsRowNumberAndNotWritten()
         Dim log = Import(main.miImportCard, Header,
             New Object() {"Здания", "Склад", "INV-1"},
