@@ -445,6 +445,7 @@ Partial Public Class MainForm
                 NewLot.CadDate = GetCadDate(item)
                 f_Lot.Add(NewLot)
                 Application.DoEvents()
+                If IsNumeric(NewLot.DeclareSpace) Then TotalAreaLot += CDbl(NewLot.DeclareSpace)
                 TotalCostLot += CadCost
             Next
         End If
@@ -471,6 +472,7 @@ Partial Public Class MainForm
                 NewLotPart.CadDate = GetCadDate(item)
                 f_LotPart.Add(NewLotPart)
                 Application.DoEvents()
+                If IsNumeric(NewLotPart.DeclareSpace) Then TotalAreaLotPart += CDbl(NewLotPart.DeclareSpace)
                 TotalCostLotPart += CadCost
             Next
         End If

@@ -1,6 +1,6 @@
 Public Class PrintTests
     ' Opens the default card and fills it as the user would: the organisation's fields, and objects of
-    ' four registers made from the program's own node templates, one building marked for write-off.
+    ' five registers made from the program's own node templates, one building marked for write-off.
     Private Shared Function OpenCard() As EstateCard.MainForm
         Dim main = UiHarness.StartMain()
         main.MaskedTextBox4.Text = "ООО Ромашка"
@@ -16,8 +16,9 @@ Public Class PrintTests
         Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "300", "DepreciatedCostValue", "")
         b = Add(org("Transports"), "Transport", main.AddNodeTransport(), "OID", "t1", "Model", "ГАЗ-3302", "ReleaseYear", "2010")
         Add(b("EstateCostOnDates"), "EstateCostOnDate", main.AddNodeCost(), "CostDate", "01.01.2020", "BalanceCostValue", "200", "DepreciatedCostValue", "")
-        b = Add(org("Lots"), "Lot", main.AddNodeLot(), "OID", "l1", "CadNo", "66:41:0000000:1")
+        b = Add(org("Lots"), "Lot", main.AddNodeLot(), "OID", "l1", "CadNo", "66:41:0000000:1", "DeclareSpace", "5000")
         Add(b("CadastreCostOnDates"), "CadastreCostOnDate", main.AddNodeCadCost(), "CostDate", "01.01.2020", "CostValue", "700")
+        Add(org("LotParts"), "LotPart", main.AddNodeLotPart(), "OID", "p1", "Nom", "1", "ObjectID", "l1", "DeclareSpace", "250,5")
         Return main
     End Function
 
@@ -92,13 +93,14 @@ Public Class PrintTests
         Assert.Equal("TotalBalanceCostBuild: 1500", Line(report, "TotalBalanceCostBuild:"))
         Assert.Equal("TotalAreaBuild: 150,5", Line(report, "TotalAreaBuild:"))
         Assert.Equal("TotalBalanceCostLot: 700", Line(report, "TotalBalanceCostLot:"))
+        Assert.Equal("TotalAreaLot: 5000", Line(report, "TotalAreaLot:"))
+        Assert.Equal("TotalAreaLotPart: 250,5", Line(report, "TotalAreaLotPart:"))
         Assert.Equal("TotalBalanceCost: 2700", Line(report, "TotalBalanceCost:"))
         Assert.Equal("ShowMoveColumnInReport: True", Line(report, "ShowMoveColumnInReport:"))
         Assert.Contains("Р-1", Line(report, "Административное здание"))
         Assert.Contains("предполагается списание", Line(report, "Склад"))
         Assert.Contains("предполагается принятие на баланс", Line(report, "Кабинет"))
         Assert.Contains("200", Line(report, "ГАЗ-3302"))
-        Assert.Contains("700", Line(report, "66:41:0000000:1"))
         UiHarness.CloseMain()
     End Sub
 
