@@ -8,8 +8,10 @@ Partial Public Class EstateControlledBusinessAddEditForm
     Public Sub MTB_Leave(ByVal sender As System.Object, _
                          ByVal e As System.EventArgs)
 
-        ' Only the box being left is checked: text that is not numeric even after "." becomes ","
-        ' is reset to "0", so the CDbl sums below can read that box.
+        ' Only the box being left is checked: its "." (KeyPress types a comma as ".") becomes the
+        ' ru-RU ",", and text that is still not numeric is reset to "0", so the CDbl sums below can
+        ' read that box.
+        DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text = DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text.Replace(".", ",")
         If Not IsNumeric(DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text.Replace(".", ",")) Then DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text = "0"
 
         'Раздел II, Актив, стр.3
