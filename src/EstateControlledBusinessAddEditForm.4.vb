@@ -380,6 +380,10 @@ Partial Public Class EstateControlledBusinessAddEditForm
     Private Sub EstateControlledBusinessAddEditForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         RecursiveSetEvent(Me)
 
+        ' The grid is cleared before loading so that the rows of the previous or edited record are
+        ' not kept in a new record or appended to the rows loaded below.
+        DGV_EstateProductionVolume.Rows.Clear()
+
         If aOID = "" Then
             ' A blank new record takes its Issue02 values from the Debit47 values of the record
             ' with the latest Date. When no record has a readable Date, these fields stay empty.
@@ -401,11 +405,6 @@ Partial Public Class EstateControlledBusinessAddEditForm
                 LoadData(True)
             End If
         Else
-
-            ' The grid is cleared before loading so that the rows of the edited record are not
-            ' appended to rows already present.
-            DGV_EstateProductionVolume.Rows.Clear()
-
             LoadData(False)
         End If
 
