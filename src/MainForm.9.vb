@@ -536,10 +536,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles Button30.Click
-        FormEstateFunds.aOID = ""
-        FormEstateFunds.copyOID = ""
-        FormEstateFunds.Text = "Добавление объекта"
-        FormEstateFunds.ShowDialog()
+        ' A new fund opens in a fresh dialog: the shared one still holds the last fund shown.
+        Dim f As New FormEstateFunds
+        f.aOID = ""
+        f.copyOID = ""
+        f.Text = "Добавление объекта"
+        f.ShowDialog()
     End Sub
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
