@@ -26,12 +26,16 @@ Public Class Properties
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim before As String = MainForm.XMLLocal.SelectSingleNode("meta/DefaultCostDate").InnerText
         If DateTimePicker1.Format <> DateTimePickerFormat.Custom Then
             MainForm.XMLLocal.SelectSingleNode("meta/DefaultCostDate").InnerText = DateTimePicker1.Value
         Else
             ' Writes the empty value that Load reads as "no date".
             MainForm.XMLLocal.SelectSingleNode("meta/DefaultCostDate").InnerText = ""
         End If
+        ' A changed setting marks the card as edited, so that saving (and the close prompt and the
+        ' autosave) writes it to Local.xml.
+        If MainForm.XMLLocal.SelectSingleNode("meta/DefaultCostDate").InnerText <> before Then MainForm.SetOrgIsEdited(False)
         Me.Close()
 
     End Sub
