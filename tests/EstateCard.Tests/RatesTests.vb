@@ -271,4 +271,81 @@ Public Class RatesTests
         Assert.Empty(UiHarness.Unexpected)
         UiHarness.CloseMain()
     End Sub
+
+    <Fact>
+    Public Sub BusinessFigureWithADecimalIsSummedSavedAndShownOnEdit()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        Dim total As String = Nothing
+        UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+            Sub(f)
+                f.mtbYear.Text = CStr(Today.Year)
+                f.MTB_Issue29P.Text = "2" : f.MTB_Issue30P.Text = "3"
+                ' KeyPress leaves a typed 1,5 as 1.5.
+                f.MTB_Issue28P.Text = "1.5"
+                f.MTB_Leave(f.MTB_Issue28P, EventArgs.Empty)
+                total = f.MTB_Issue27P.Text
+                UiHarness.Click(f, "Button1")
+            End Sub)
+        Press(main.Button27)
+        Dim shown As String() = Nothing
+        UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+            Sub(f)
+                shown = {f.MTB_Issue28P.Text, f.MTB_Issue27P.Text}
+                UiHarness.Click(f, "Button2")
+            End Sub)
+        main.DGV_EstateControlledBusiness.CurrentCell = main.DGV_EstateControlledBusiness.Rows(0).Cells(1)
+        Press(main.Button26)
+
+        Assert.Equal("6,5", total)
+        Dim record = Records(main, "EstateControlledBusiness")(0)
+        Assert.Equal({"1,5", "6,5"}, {record("Issue28P").InnerText, record("Issue27P").InnerText})
+        Assert.Equal({"1,5", "6,5"}, shown)
+        Assert.Empty(UiHarness.Unexpected)
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub ANewBusinessRecordStartsWithoutThePreviousRecordsVolumes()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        Dim shown As Integer = -1
+        For Each volume In {"Мясо, т", ""}
+            UiHarness.OnDialog(Of EstateCard.EstateControlledBusinessAddEditForm)(
+                Sub(f)
+                    If volume = "" Then shown = f.DGV_EstateProductionVolume.Rows.Count Else f.DGV_EstateProductionVolume.Rows.Add(volume, "50", "47")
+                    f.mtbYear.Text = CStr(Today.Year)
+                    UiHarness.Click(f, "Button1")
+                End Sub)
+            Press(main.Button27)
+        Next
+
+        Assert.Equal(0, shown)
+        Assert.Equal({1, 0}, Records(main, "EstateControlledBusiness").Cast(Of XmlNode).Select(Function(n) n.SelectNodes("EstateProductionVolumes/EstateProductionVolume").Count).ToArray())
+        UiHarness.CloseMain()
+    End Sub
+
+    <Fact>
+    Public Sub AddOpensAnEmptyFundAfterAnotherFundWasAddedOrItsEditCancelled()
+        RenewDefaultInstances()
+        Dim main = UiHarness.StartMain()
+        UiHarness.OnDialog(Of EstateCard.FormEstateFunds)(Sub(f)
+                                                              FillFund(f, "Фонд развития")
+                                                              UiHarness.Click(f, "Button2")
+                                                          End Sub)
+        Press(main.Button30)
+        main.DGV_Funds.CurrentCell = main.DGV_Funds.Rows(0).Cells(1)
+        UiHarness.OnDialog(Of EstateCard.FormEstateFunds)(Sub(f) UiHarness.Click(f, "Button1"))
+        Press(main.Button29)
+        Dim shown As String() = Nothing
+        UiHarness.OnDialog(Of EstateCard.FormEstateFunds)(Sub(f)
+                                                              shown = {f.MTB_Name.Text, f.MTB_BeginP.Text, f.MTB_itogoF.Text}
+                                                              UiHarness.Click(f, "Button1")
+                                                          End Sub)
+        Press(main.Button30)
+
+        Assert.Equal({"", "", ""}, shown)
+        Assert.Equal(1, Records(main, "EstateFunds").Count)
+        UiHarness.CloseMain()
+    End Sub
 End Class

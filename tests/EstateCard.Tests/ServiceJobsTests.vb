@@ -162,6 +162,7 @@ Public Class ServiceJobsTests
         main.ToolStripMenuItem2.PerformClick()
         Forget()
         Assert.Equal(New Date(2025, 7, 1), CDate(main.XMLLocal.SelectSingleNode("meta/DefaultCostDate").InnerText))
+        Assert.Equal({"True", "Изменено"}, {CStr(main.OrgIsEdited), main.ToolStripStatusLabel2.Text})
 
         main.mtbInn.Text = "4343000000"
         main.mtbExecutorName.Text = "Иванов И. И."
