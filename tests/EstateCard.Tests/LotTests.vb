@@ -216,8 +216,6 @@ Public Class LotTests
                     f.Button1.PerformClick()
                 End Sub)
             main.btnAddLotPart.PerformClick()
-            ' The harness answers the hidden default-instance dialog again once it has seen it hidden.
-            UiHarness.DoEventsFor(100)
         Next
         Dim parts = main.XMLOrg.SelectNodes("meta/LotParts/LotPart")
         Assert.Equal({"15.03.2025", "01.03.2025"}, {parts(0)("PetitionDate").InnerText, parts(0)("OnBalanceDate").InnerText})

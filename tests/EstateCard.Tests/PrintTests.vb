@@ -47,8 +47,6 @@ Public Class PrintTests
                 f.Close()
             End Sub)
         main.ПечатьToolStripMenuItem.PerformClick()
-        ' The harness answers the hidden default-instance dialog again once it has seen it hidden.
-        UiHarness.DoEventsFor(100)
         Assert.Empty(UiHarness.Unexpected)
         Return report
     End Function

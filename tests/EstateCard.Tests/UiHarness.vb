@@ -171,7 +171,8 @@ Public Module UiHarness
             ElseIf Dialogs.Count > 0 Then
                 ' Posted, so that this tick ends and the timer goes on answering what the handler opens.
                 Dim handler = Dialogs.Dequeue()
-                Answered.Add(f)
+                ' A default-instance dialog may be shown again before a tick sees it hidden.
+                If Answered.Add(f) Then AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Seen.Remove(f)
                 f.BeginInvoke(New Action(Sub()
                                              Try
                                                  handler(f)
