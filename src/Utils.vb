@@ -280,6 +280,7 @@ Public Class Utils
         ' fields are prefilled with the object's current values.
         With FormCost
             .ComboBox4.Text = ""
+            .ComboBox4.SelectedIndex = -1
             .MaskedTextBox6.Text = ""
             .MaskedTextBox2.Text = ""
             .MaskedTextBox3.Text = ""

@@ -210,4 +210,29 @@ Public Class TransportTests
 
         Assert.All(dates, Sub(d) Assert.Equal("", Transports(main)(0)(d).InnerText))
     End Sub
+
+    <Fact>
+    Public Sub TwoCostsOfTheSameKindAreBothAddedToTheGrid()
+        Dim main = StartOnTransports()
+        Dim kinds As New List(Of String)
+        OnTransport(Sub(f)
+                        FillRequired(f, "ВАЗ-2109", "Т-1")
+                        For i = 1 To 2
+                            UiHarness.OnDialog(Of EstateCard.FormCost)(Sub(c)
+                                                                           c.ComboBox4.SelectedIndex = c.ComboBox4.FindStringExact("Действительная стоимость")
+                                                                           c.MaskedTextBox5.Text = "2400000"
+                                                                           c.Button2.PerformClick()
+                                                                           If Not c.ResOK Then c.Button1.PerformClick()
+                                                                       End Sub)
+                            UiHarness.Press(f.Button4)
+                        Next
+                        kinds.AddRange(f.dgvCosts.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                        f.Button1.PerformClick()
+                    End Sub)
+        UiHarness.Click(main, "Button10")
+
+        Assert.Empty(UiHarness.Messages)
+        Assert.Equal({"Действительная стоимость", "Действительная стоимость"}, kinds)
+        Assert.Equal(2, Transports(main)(0).SelectNodes("EstateCostOnDates/EstateCostOnDate").Count)
+    End Sub
 End Class
