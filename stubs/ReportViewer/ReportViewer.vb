@@ -129,7 +129,7 @@ Namespace Microsoft.Reporting.WinForms
 
         Private Function Elements(localName As String) As IEnumerable(Of XElement)
             Using file = IO.File.OpenRead(ReportPath)
-                Return XDocument.Load(file).Descendants().Where(Function(e) e.Name.LocalName = localName).ToList()
+                Return Named(XDocument.Load(file).Root, localName).ToList()
             End Using
         End Function
     End Class
