@@ -11,8 +11,9 @@ Partial Public Class EstateControlledBusinessAddEditForm
         ' Only the box being left is checked: its "." (KeyPress types a comma as ".") becomes the
         ' ru-RU ",", and text that is still not numeric is reset to "0", so the CDbl sums below can
         ' read that box.
-        DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text = DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text.Replace(".", ",")
-        If Not IsNumeric(DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text) Then DirectCast(sender, System.Windows.Forms.MaskedTextBox).Text = "0"
+        Dim box = DirectCast(sender, System.Windows.Forms.MaskedTextBox)
+        box.Text = box.Text.Replace(".", ",")
+        If Not IsNumeric(box.Text) Then box.Text = "0"
 
         'Раздел II, Актив, стр.3
         MTB_Issue27P.Text = (CDbl(MTB_Issue28P.Text) + CDbl(MTB_Issue29P.Text) + CDbl(MTB_Issue30P.Text))
