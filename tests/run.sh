@@ -21,7 +21,9 @@ fi
 trap "cd '$PWD'; $cleanup" EXIT
 cd "$out"
 set +e
-LANG=ru_RU.UTF-8 MONO_IOMAP=all timeout 900 mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@" 2>&1 | tee /tmp/estatecard-tests.log
+# Mono's file dialogs remember their last folder in ~/.mono; a folder since deleted leaves them unable
+# to open a typed path. The runner gets an empty home, as on a new machine.
+LANG=ru_RU.UTF-8 MONO_IOMAP=all HOME=$(mktemp -d) timeout 900 mono xunit.console.exe EstateCard.Tests.dll -parallel none "$@" 2>&1 | tee /tmp/estatecard-tests.log
 rc=${PIPESTATUS[0]}
 # Mono may crash or hang while finalizing fonts at exit, after the runner has printed its summary:
 # such a run counts by its summary.
