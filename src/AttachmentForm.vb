@@ -285,13 +285,21 @@ Public Class AttachmentForm
     Private Sub btnLoad_Click(sender As System.Object, e As System.EventArgs) Handles btnLoad.Click
         If openFileDialog.ShowDialog() = DialogResult.OK Then
             Dim fileName As String = openFileDialog.FileName
+            Dim fileData() As Byte
+
+            Try
+                fileData = System.IO.File.ReadAllBytes(fileName)
+            Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                MsgBox(ex.Message, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+                Return
+            End Try
 
             tbName.Text = System.IO.Path.GetFileNameWithoutExtension(fileName)
             tbFileName.Text = Utils.FixedAttachmentName(System.IO.Path.GetFileName(fileName))
 
             rtbDescription.Text = fileName
             tbBrowse.Text = fileName
-            Data = System.IO.File.ReadAllBytes(fileName)
+            Data = fileData
 
             ' A freshly loaded file is not saved to disk from here, so unloading stays off until
             ' the dialog reopens.
@@ -310,7 +318,7 @@ Public Class AttachmentForm
         If Not (String.IsNullOrEmpty(tbFileName.Text)) Then
             Dim fileName = tbFileName.Text
             Dim extension = System.IO.Path.GetExtension(fileName)
-            Dim dlgSave = New SaveFileDialog()
+            Using dlgSave As New SaveFileDialog()
 
             With dlgSave
                 .FileName = fileName
@@ -325,6 +333,7 @@ Public Class AttachmentForm
                     MsgBox("Файл выгружен.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
                 End If
             End With
+            End Using
         End If
     End Sub
 End Class
