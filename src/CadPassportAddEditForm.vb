@@ -38,7 +38,7 @@ Public Class CadPassportAddEditForm
         End If
     End Sub
 
-    Private Sub dtpDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         ' Any pick switches to Long so the date counts as entered; the clear button restores the
         ' blank Custom state.
         dtpDate.Format = DateTimePickerFormat.Long
