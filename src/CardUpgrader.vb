@@ -333,17 +333,15 @@ Friend Class CardUpgrader
         ' ConstrHousingStocks is added only to Building and Apartment elements, appended empty
         ' when missing.
         Dim root_x As XmlElement = org.DocumentElement.SelectSingleNode("Buildings")
-        If root_x Is Nothing Then
-            Return
+        If root_x IsNot Nothing Then
+            For Each e As XmlElement In root_x.SelectNodes("Building")
+                Dim sub_x As XmlElement = e("ConstrHousingStocks")
+                If sub_x Is Nothing Then
+                    sub_x = org.CreateElement("ConstrHousingStocks")
+                    e.AppendChild(sub_x)
+                End If
+            Next e
         End If
-
-        For Each e As XmlElement In root_x.SelectNodes("Building")
-            Dim sub_x As XmlElement = e("ConstrHousingStocks")
-            If sub_x Is Nothing Then
-                sub_x = org.CreateElement("ConstrHousingStocks")
-                e.AppendChild(sub_x)
-            End If
-        Next e
 
         root_x = org.DocumentElement.SelectSingleNode("Apartments")
         If root_x Is Nothing Then
@@ -1029,23 +1027,21 @@ Friend Class CardUpgrader
     Private Sub Update_1_7_2_0(org As XmlDocument, path As String)
         For Each e As XmlElement In org.DocumentElement.SelectNodes(path)
             Dim costs_x As XmlElement = e("EstateCostOnDates")
-            If costs_x Is Nothing Then
-                Continue For
+            If costs_x IsNot Nothing Then
+                For Each sub_e As XmlElement In costs_x.SelectNodes("EstateCostOnDate")
+                    Dim sub_x As XmlElement = sub_e("BalanceCostValuePerUnit")
+                    If sub_x Is Nothing Then
+                        sub_x = org.CreateElement("BalanceCostValuePerUnit")
+                        sub_e.AppendChild(sub_x)
+                    End If
+
+                    sub_x = sub_e("DepreciatedCostValuePerUnit")
+                    If sub_x Is Nothing Then
+                        sub_x = org.CreateElement("DepreciatedCostValuePerUnit")
+                        sub_e.AppendChild(sub_x)
+                    End If
+                Next sub_e
             End If
-
-            For Each sub_e As XmlElement In costs_x.SelectNodes("EstateCostOnDate")
-                Dim sub_x As XmlElement = sub_e("BalanceCostValuePerUnit")
-                If sub_x Is Nothing Then
-                    sub_x = org.CreateElement("BalanceCostValuePerUnit")
-                    sub_e.AppendChild(sub_x)
-                End If
-
-                sub_x = sub_e("DepreciatedCostValuePerUnit")
-                If sub_x Is Nothing Then
-                    sub_x = org.CreateElement("DepreciatedCostValuePerUnit")
-                    sub_e.AppendChild(sub_x)
-                End If
-            Next sub_e
 
             Dim x_x As XmlElement
 
