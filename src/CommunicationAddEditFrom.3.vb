@@ -24,6 +24,7 @@ Partial Public Class CommunicationAddEditFrom
     Public dgvTechPassports As DataGridView
     Public dgvCadPassports As DataGridView
     Public dgvAttachments As DataGridView
+    Private provinceFillVersion As Integer
 #End Region
 
 #Region " Обработчики событий "
@@ -53,11 +54,15 @@ Partial Public Class CommunicationAddEditFrom
         ' Every list item is a DictionaryEntry with Key = Name and Value = OID. The selected
         ' item's Value is the parent OID that filters the next level.
         Dim NodeColl As XmlNodeList = MainForm.XMLAddress.SelectNodes("meta/AddrProvinceRoot/AddrProvince[CountryID='" + CType(Me.ComboBox1.SelectedItem, DictionaryEntry).Value + "']")
+        provinceFillVersion += 1
+        Dim myFillVersion As Integer = provinceFillVersion
         For i As Integer = 0 To NodeColl.Count - 1
             Me.ComboBox2.Items.Add(New DictionaryEntry(NodeColl.Item(i).SelectSingleNode("Name").InnerText, NodeColl.Item(i).SelectSingleNode("OID").InnerText))
             ' This lets the message loop run between items while a long list is filled from the
             ' XML directory.
             System.Windows.Forms.Application.DoEvents()
+            ' A newer country selection has already rebuilt the list; stop adding this one's items.
+            If myFillVersion <> provinceFillVersion Then Return
         Next
         ' The box shows the Key (name) while the Value keeps the OID for the next lookup and for
         ' saving.
