@@ -32,11 +32,12 @@ Friend Class EmailSender
             Throw New ArgumentNullException("message", "Отсутствует сообщение для отправки.")
         End If
 
-        Dim client = New System.Net.Mail.SmtpClient(_smtpSettings.Server, _smtpSettings.Port)
+        Using client As New System.Net.Mail.SmtpClient(_smtpSettings.Server, _smtpSettings.Port)
         client.EnableSsl = _smtpSettings.UseSsl
         client.Credentials = New System.Net.NetworkCredential(_smtpSettings.Login, _smtpSettings.Password)
         ' SMTP runs first, so an SMTP error reaches the caller and no copy is filed.
         client.Send(message)
+        End Using
 
         ' Часть, отвечающая за добавление в папку "Отправленные" почтового ящика на IMAP-сервере
 
@@ -86,6 +87,18 @@ Friend Class EmailSender
                 End If
 
                 Dim sentFolder As ImapX.Folder = im.Folders.Sent
+
+                If sentFolder Is Nothing Then
+                    For Each folderName As String In CommonSentFolderNames
+                        For Each folder As ImapX.Folder In im.Folders
+                            If String.Equals(folder.Name, folderName, StringComparison.OrdinalIgnoreCase) Then
+                                sentFolder = folder
+                                Exit For
+                            End If
+                        Next
+                        If sentFolder IsNot Nothing Then Exit For
+                    Next
+                End If
 
                 If sentFolder Is Nothing Then
                     Throw New Exception("Folder ""Sent"" not found.")

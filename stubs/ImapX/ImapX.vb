@@ -48,26 +48,34 @@ Namespace ImapX
         End Sub
     End Class
 
+    ''' <summary>Enumerates the folders at the top of the personal namespace.</summary>
     Public Class CommonFolderCollection
+        Implements IEnumerable(Of Folder)
+
         Private ReadOnly _client As MailKit.Net.Imap.ImapClient
 
         Friend Sub New(client As MailKit.Net.Imap.ImapClient)
             _client = client
         End Sub
 
-        ''' <summary>The folder flagged \Sent (SPECIAL-USE or XLIST), else the personal folder named Sent; Nothing if neither.</summary>
+        ''' <summary>The folder flagged \Sent (SPECIAL-USE or XLIST); Nothing if none is flagged.</summary>
         Public ReadOnly Property Sent As Folder
             Get
                 Dim found As IMailFolder = Nothing
                 If (_client.Capabilities And (ImapCapabilities.SpecialUse Or ImapCapabilities.XList)) <> 0 Then
                     found = _client.GetFolder(SpecialFolder.Sent)
                 End If
-                If found Is Nothing Then
-                    found = _client.GetFolder(_client.PersonalNamespaces(0)).GetSubfolders().FirstOrDefault(Function(f) f.Name = "Sent")
-                End If
                 Return If(found Is Nothing, Nothing, New Folder(found))
             End Get
         End Property
+
+        Public Function GetEnumerator() As IEnumerator(Of Folder) Implements IEnumerable(Of Folder).GetEnumerator
+            Return _client.GetFolder(_client.PersonalNamespaces(0)).GetSubfolders().Select(Function(f) New Folder(f)).GetEnumerator()
+        End Function
+
+        Private Function GetNonGenericEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
     End Class
 
     Public Class Folder
@@ -76,6 +84,12 @@ Namespace ImapX
         Friend Sub New(folder As IMailFolder)
             _folder = folder
         End Sub
+
+        Public ReadOnly Property Name As String
+            Get
+                Return _folder.Name
+            End Get
+        End Property
 
         Public Function AppendMessage(message As System.Net.Mail.MailMessage) As Boolean
             _folder.Append(MimeMessage.CreateFromMailMessage(message), MessageFlags.Seen)
