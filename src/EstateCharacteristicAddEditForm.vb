@@ -135,8 +135,8 @@ Public Class EstateCharacteristicAddEditForm
             ResultString = "append"
             MainForm.SetOrgIsEdited(True)
         Else
-            ' This assumes the grid's current row is the record being edited.
-            Index = MainForm.DGV_EstateCharacteristic.CurrentRow.Index
+            ' The row is found by the OID in cell 0, so an Apply after an append updates the new row.
+            Index = MainForm.DGV_EstateCharacteristic.Rows.Cast(Of DataGridViewRow).First(Function(row) CStr(row.Cells(0).Value) = aOID).Index
             ResultString = "modify"
             MainForm.SetOrgIsEdited(False)
         End If
