@@ -138,7 +138,9 @@ Public Class FormEstateFunds
                 nod1.SelectSingleNode("Fund03F").InnerText = MTB_minusF.Text
                 nod1.SelectSingleNode("Fund04F").InnerText = MTB_itogoF.Text
 
-                MainForm.DGV_Funds.Rows(Index).Cells(1).Value = DateTimePicker2.Value
+                If DateTimePicker2.Format = DateTimePickerFormat.Long Then
+                    MainForm.DGV_Funds.Rows(Index).Cells(1).Value = DateTimePicker2.Value.Date
+                End If
                 MainForm.DGV_Funds.Rows(Index).Cells(2).Value = MTB_Name.Text
 
 
