@@ -1039,6 +1039,7 @@ Public Class GeneralUtils
             If dgvLaw.Rows.Item(i).Cells(7).Value IsNot Nothing Then
                 Dim law As LawStructure = dgvLaw.Rows.Item(i).Cells(7).Value
                 NewNode.SelectSingleNode("LawKindID").InnerText = law.LawKindID
+                NewNode.SelectSingleNode("UnRegistrationNo").InnerText = law.UnRegistrationNo
                 NewNode.SelectSingleNode("ContractProcessID").InnerText = law.ContractProcessID
                 NewNode.SelectSingleNode("ContractProcessKindID").InnerText = law.ContractProcessKindID
                 NewNode.SelectSingleNode("ContractNo").InnerText = law.ContractNo
