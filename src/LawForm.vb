@@ -80,10 +80,12 @@ Public Class LawForm
             End If
 
             .ContractNo = tbContractNo.Text
-            ' An empty picker leaves the existing LawInfo value untouched rather than clearing it.
-            ' The same applies to the other dates.
+            ' An empty contract date picker clears the stored contract date.
+            ' For the other dates, an empty picker leaves the existing LawInfo value untouched.
             If dtbContractDate.Format = DateTimePickerFormat.Long Then
                 .ContractDate = dtbContractDate.Value.Date
+            Else
+                .ContractDate = Nothing
             End If
             If dtpFinishDate.Format = DateTimePickerFormat.Long Then
                 .FinishDate = dtpFinishDate.Value.Date
