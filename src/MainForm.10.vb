@@ -109,7 +109,7 @@ Partial Public Class MainForm
     End Function
 
     Private Sub cbOktmo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbOktmo.SelectedIndexChanged
-        If cbOktmo.SelectedIndex <> -1 And Not String.IsNullOrEmpty(cbOktmo.SelectedItem.Value) Then
+        If cbOktmo.SelectedIndex <> -1 AndAlso Not String.IsNullOrEmpty(cbOktmo.SelectedItem.Value) Then
             ' Unlike the other classifiers, OKTMO fills the box with StatInfo.Code looked up by
             ' the selected Value. It leaves the box unchanged when the lookup finds nothing.
             Dim info = FindStatInfo("OrgStat", "Oktmo", cbOktmo.SelectedItem.Value)
@@ -120,25 +120,25 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub cbOkved_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbOkved.SelectedIndexChanged
-        If cbOkved.SelectedIndex <> -1 And Not String.IsNullOrEmpty(cbOkved.SelectedItem.Value) Then
+        If cbOkved.SelectedIndex <> -1 AndAlso Not String.IsNullOrEmpty(cbOkved.SelectedItem.Value) Then
             mtbOkvedValue.Text = cbOkved.SelectedItem.Value
         End If
     End Sub
 
     Private Sub cbOkonh_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbOkonh.SelectedIndexChanged
-        If cbOkonh.SelectedIndex <> -1 And Not String.IsNullOrEmpty(cbOkonh.SelectedItem.Value) Then
+        If cbOkonh.SelectedIndex <> -1 AndAlso Not String.IsNullOrEmpty(cbOkonh.SelectedItem.Value) Then
             mtbOkonhValue.Text = cbOkonh.SelectedItem.Value
         End If
     End Sub
 
     Private Sub cbOkfs_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbOkfs.SelectedIndexChanged
-        If cbOkfs.SelectedIndex <> -1 And Not String.IsNullOrEmpty(cbOkfs.SelectedItem.Value) Then
+        If cbOkfs.SelectedIndex <> -1 AndAlso Not String.IsNullOrEmpty(cbOkfs.SelectedItem.Value) Then
             mtbOkfsValue.Text = cbOkfs.SelectedItem.Value
         End If
     End Sub
 
     Private Sub cbOkopf_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbOkopf.SelectedIndexChanged
-        If cbOkopf.SelectedIndex <> -1 And Not String.IsNullOrEmpty(cbOkopf.SelectedItem.Value) Then
+        If cbOkopf.SelectedIndex <> -1 AndAlso Not String.IsNullOrEmpty(cbOkopf.SelectedItem.Value) Then
             mtbOkopf.Text = cbOkopf.SelectedItem.Value
         End If
     End Sub
