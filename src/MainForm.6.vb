@@ -275,7 +275,10 @@ Partial Public Class MainForm
           Exit Sub
         Else
           e.Cancel = False
-          If Not SaveOrg() Then Exit Sub
+          If Not SaveOrg() Then
+            e.Cancel = True
+            Exit Sub
+          End If
         End If
       End If
 
@@ -309,6 +312,7 @@ Partial Public Class MainForm
       .copyOID = ""
       .Text = "Редактирование объекта"
       .ShowDialog()
+      .Dispose()
     End With
   End Sub
 
@@ -323,6 +327,7 @@ Partial Public Class MainForm
       .Text = "Добавление объекта"
       .ParamCount = 1
       .ShowDialog()
+      .Dispose()
     End With
   End Sub
 
