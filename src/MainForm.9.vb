@@ -120,13 +120,13 @@ Partial Public Class MainForm
         Dim v As Integer
         For v = 0 To aFormat.Length - 1
             If aFormat(v) = "%" Then
-                If aFormat(v + 1) = "s" Then
+                If v + 1 < aFormat.Length AndAlso aFormat(v + 1) = "s" Then
                     ReplaceFormat &= aText
                 Else
                     ReplaceFormat &= aFormat(v)
                 End If
             ElseIf aFormat(v) = "s" Then
-                If aFormat(v - 1) = "%" Then
+                If v > 0 AndAlso aFormat(v - 1) = "%" Then
                     ' The "s" of a "%s" pair adds nothing here, because aText was already added at
                     ' the "%".
                     ReplaceFormat = ReplaceFormat
