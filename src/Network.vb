@@ -16,6 +16,7 @@ Class Network
             Dim client As New TcpClient()
             client.Connect(host, port)
             If client.Connected = True Then
+                client.Close()
                 Return
             Else
                 client.Close()
