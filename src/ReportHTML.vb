@@ -14,9 +14,9 @@ Public Class ReportHTML
     ''' </summary>
     Public Shared Sub MakeReport(ByVal aPath As String)
         'объявляем обертку на читателя файлов
-        Dim sr As New StreamReader(aPath & "\TemplateFinancial.htm", Encoding.GetEncoding(1251))
+        Using sr As New StreamReader(aPath & "\TemplateFinancial.htm", Encoding.GetEncoding(1251))
         'объявляем обертку на писателя файлов
-        Dim sw As New StreamWriter(aPath & "\ReportFinancial.htm", False, Encoding.GetEncoding(1251))
+        Using sw As New StreamWriter(aPath & "\ReportFinancial.htm", False, Encoding.GetEncoding(1251))
         Dim nextline As String
         nextline = sr.ReadToEnd
         sr.Close()
@@ -26,6 +26,8 @@ Public Class ReportHTML
         sw.Write(nextline)
         ' Closing flushes the file before the browser loads it below.
         sw.Close()
+        End Using
+        End Using
 
         FormReport.WebBrowser1.Navigate(aPath & "\ReportFinancial.htm")
         FormReport.ShowDialog()
