@@ -119,7 +119,7 @@ Public Class RoadBridgeInfoAddEditForm
         dgvRoadBridges.Rows.Remove(dgvRoadBridges.CurrentRow)
     End Sub
 
-    Private Sub dtpDate_ValueChanged(sender As System.Object, e As System.EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(sender As System.Object, e As System.EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         ' Any date the user picks switches the blank Custom view to Long, which lets CheckText
         ' pass.
         If (dtpDate.Format <> DateTimePickerFormat.Long) Then
