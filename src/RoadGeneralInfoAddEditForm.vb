@@ -73,7 +73,7 @@ Public Class RoadGeneralInfoAddEditForm
     ''' Picking any date leaves the blank Custom marker. After that, CheckText treats the date as
     ''' set.
     ''' </summary>
-    Private Sub dtpDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         If Not dtpDate.Format = DateTimePickerFormat.Long Then dtpDate.Format = DateTimePickerFormat.Long
     End Sub
 
