@@ -34,7 +34,7 @@ Public Class TechPassportAddEditForm
         Close()
     End Sub
 
-    Private Sub dtpDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         ' Picking a date leaves the blank state; otherwise the date stays hidden and OK keeps
         ' refusing.
         Me.dtpDate.Format = DateTimePickerFormat.Long
