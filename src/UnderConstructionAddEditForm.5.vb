@@ -168,6 +168,7 @@ Partial Public Class UnderConstructionAddEditForm
         With BudgetOrRealCostAddEditFrom
             .dgvBudgetCostOnDate.Rows.Clear()
             .dgvRealCostOnDate.Rows.Clear()
+            .rtbComment.Text = ""
             .ResOK = False
             .Text = "Добавление"
             .ShowDialog()
@@ -201,8 +202,8 @@ Partial Public Class UnderConstructionAddEditForm
     End Sub
     Private Sub btnEditBoRCost_Click(sender As Object, e As EventArgs) Handles btnEditBoRCost.Click
         ' A new instance is used for each edit, so no rows or comment carry over from earlier use.
-        Dim aBRF As New BudgetOrRealCostAddEditFrom
         If dgvBudgetOrRealCost.CurrentRow Is Nothing Then Exit Sub
+        Using aBRF As New BudgetOrRealCostAddEditFrom
         With aBRF
             .rtbComment.Text = dgvBudgetOrRealCost.CurrentRow.Cells(0).Value
             ' These are the same list objects stored in the row. They are cleared and refilled
@@ -252,6 +253,7 @@ Partial Public Class UnderConstructionAddEditForm
                 btnApply.Enabled = True
             End If
         End With
+        End Using
     End Sub
     Private Sub btnDeleteBoRCost_Click(sender As Object, e As EventArgs) Handles btnDeleteBoRCost.Click
         If dgvBudgetOrRealCost.CurrentRow Is Nothing Then Exit Sub
