@@ -16,8 +16,10 @@ Public MustInherit Class UpdateChecker
     End Sub
 
     Protected Function CheckForUpdate() As String
-        Dim webClient As New System.Net.WebClient
-        Dim result As String = webClient.DownloadString(_updateCheckLink)
+        Dim result As String
+        Using webClient As New System.Net.WebClient
+            result = webClient.DownloadString(_updateCheckLink)
+        End Using
         Dim xmlDoc As New XmlDocument()
         xmlDoc.LoadXml(result)
         ' Expects a "version" child under the root element. Without it this line throws.
