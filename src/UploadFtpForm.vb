@@ -368,9 +368,10 @@ Public Class UploadFtpForm
         End If
 
         Try
-            Dim client = New WebClient()
-            client.UseDefaultCredentials = True
-            client.DownloadFile(webLink, resultPath)
+            Using client = New WebClient()
+                client.UseDefaultCredentials = True
+                client.DownloadFile(webLink, resultPath)
+            End Using
         Catch ex As WebException
             Throw New InvalidOperationException("Вы пытаетесь отправить файл карты учета через сеть интернет. У Вас отсутствует доступ в сеть интернет. Обратитесь к администратору Вашей организации.")
         End Try
@@ -402,7 +403,7 @@ Public Class UploadFtpForm
             Return
         End If
 
-        If xmlSmtpSettings.SelectSingleNode("server") Is Nothing Or xmlSmtpSettings.SelectSingleNode("login") Is Nothing Or xmlSmtpSettings.SelectSingleNode("port") Is Nothing Or xmlSmtpSettings.SelectSingleNode("email") Is Nothing Or xmlSmtpSettings.SelectSingleNode("ssl") Is Nothing Then
+        If xmlSmtpSettings.SelectSingleNode("server") Is Nothing Or xmlSmtpSettings.SelectSingleNode("login") Is Nothing Or xmlSmtpSettings.SelectSingleNode("password") Is Nothing Or xmlSmtpSettings.SelectSingleNode("port") Is Nothing Or xmlSmtpSettings.SelectSingleNode("email") Is Nothing Or xmlSmtpSettings.SelectSingleNode("ssl") Is Nothing Then
             Return
         End If
 
@@ -441,7 +442,7 @@ Public Class UploadFtpForm
             Return
         End If
 
-        If xmlImapSettings.SelectSingleNode("server") Is Nothing Or xmlImapSettings.SelectSingleNode("login") Is Nothing Or xmlImapSettings.SelectSingleNode("port") Is Nothing Then
+        If xmlImapSettings.SelectSingleNode("server") Is Nothing Or xmlImapSettings.SelectSingleNode("login") Is Nothing Or xmlImapSettings.SelectSingleNode("password") Is Nothing Or xmlImapSettings.SelectSingleNode("email") Is Nothing Or xmlImapSettings.SelectSingleNode("port") Is Nothing Then
             Return
         End If
 
@@ -617,7 +618,7 @@ Public Class UploadFtpForm
             Return
         End If
 
-        If _noteAttemptsCount > _maxNoteAttemptsCount Then
+        If _noteAttemptsCount >= _maxNoteAttemptsCount Then
             Return
         End If
 
@@ -633,7 +634,13 @@ Public Class UploadFtpForm
                 Dim result As MsgBoxResult = MsgBox("Ошибки отправки уведомлений: " & exceptionsText & " Отправить уведомления повторно?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                 If result = MsgBoxResult.Yes Then
                     SetStatusText("Повторная отправка уведомлений...")
-                    SendNotifications()
+                    _sendingNotesResult = Nothing
+                    _sendingNotesExceptions.Clear()
+                    Try
+                        SendNotifications()
+                    Catch ex As Exception
+                        CheckSendingNotesError(ex)
+                    End Try
                     ResendNotifications()
                 End If
             End If
