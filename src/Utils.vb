@@ -513,8 +513,8 @@ Public Class Utils
     Public Shared Function HasLawWithProcess(law As LawStructure) As Boolean
         Dim hasProcess = False
         If law Is Nothing Then Return hasProcess
-        If String.IsNullOrEmpty(law.ContractProcessID) And
-            String.IsNullOrEmpty(law.ContractProcessKindID) Then
+        If Not (String.IsNullOrEmpty(law.ContractProcessID) And
+            String.IsNullOrEmpty(law.ContractProcessKindID)) Then
             Return True
         End If
         Return hasProcess
