@@ -77,9 +77,8 @@ Partial Public Class EstateBalanceAddEditForm
             operation = "append"
             MainForm.SetOrgIsEdited(True)
         Else
-            ' In edit mode the grid row is taken to be the main list's current row. That row must
-            ' still be the record being edited when this runs.
-            index = MainForm.DGV_EstateBalance.CurrentRow.Index
+            ' The row is found by the OID in cell 0, so an Apply after an append updates the new row.
+            index = MainForm.DGV_EstateBalance.Rows.Cast(Of DataGridViewRow).First(Function(row) CStr(row.Cells(0).Value) = aOID).Index
             operation = "modify"
             MainForm.SetOrgIsEdited(False)
         End If

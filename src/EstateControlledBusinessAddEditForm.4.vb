@@ -40,9 +40,8 @@ Partial Public Class EstateControlledBusinessAddEditForm
             MainForm.SetOrgIsEdited(True)
         Else
 
-            ' In edit mode the row to update is whatever row is current in the main grid. It must
-            ' still be the row of the edited record when the dialog is accepted.
-            n = MainForm.DGV_EstateControlledBusiness.CurrentRow.Index
+            ' The row is found by the OID in cell 0, so an Apply after an append updates the new row.
+            n = MainForm.DGV_EstateControlledBusiness.Rows.Cast(Of DataGridViewRow).First(Function(row) CStr(row.Cells(0).Value) = aOID).Index
             History_Type = "modify"
 
             MainForm.SetOrgIsEdited(False)
