@@ -297,7 +297,7 @@ Partial Public Class ApartmentAddEditForm
     End Sub
 
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
 
         ' Picking a date returns the picker to the Long format so the chosen value becomes
         ' visible.
@@ -392,7 +392,7 @@ Partial Public Class ApartmentAddEditForm
 
 #End Region
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If

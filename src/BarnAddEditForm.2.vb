@@ -249,7 +249,7 @@ Partial Public Class BarnAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         If Not DTP_PetitionDate.Format = DateTimePickerFormat.Long Then
             DTP_PetitionDate.Format = DateTimePickerFormat.Long
         End If
@@ -265,7 +265,7 @@ Partial Public Class BarnAddEditForm
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If Not dtpOnBalanceDate.Format = DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If

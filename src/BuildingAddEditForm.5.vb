@@ -233,7 +233,7 @@ Partial Public Class BuildingAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         ' Picking a date after a clear switches back to Long so the chosen date shows again. Apply
         ' is enabled on every change.
         If Not DTP_PetitionDate.Format = DateTimePickerFormat.Long Then
@@ -338,7 +338,7 @@ Partial Public Class BuildingAddEditForm
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If Not dtpOnBalanceDate.Format = DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If

@@ -295,7 +295,7 @@ Partial Public Class CommunicationAddEditFrom
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         ' Picking any value switches the picker back to Long, so the date becomes visible and
         ' counts as set again.
         If Me.DTP_PetitionDate.Format <> DateTimePickerFormat.Long Then
@@ -398,7 +398,7 @@ Partial Public Class CommunicationAddEditFrom
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         ' Choosing a date restores the Long format, which marks the on-balance date as set.
         If Me.dtpOnBalanceDate.Format <> DateTimePickerFormat.Long Then
             Me.dtpOnBalanceDate.Format = DateTimePickerFormat.Long

@@ -72,7 +72,7 @@ Public Class FormCadCost
         Me.dtpCostDate.Format = DateTimePickerFormat.Custom
     End Sub
 
-    Private Sub dtpCostDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpCostDate.ValueChanged
+    Private Sub dtpCostDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpCostDate.ValueChanged, dtpCostDate.CloseUp
         Me.dtpCostDate.Format = DateTimePickerFormat.Long
     End Sub
 

@@ -556,7 +556,7 @@ Public Class IntellectualPropertyItemAddEditForm
     ''' Any picked value switches the picker to Long, so AcceptData treats the date as set. This
     ''' also fires when LoadData assigns Value, which is why Load resets Apply afterwards.
     ''' </summary>
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbPetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbPetitionDate.ValueChanged, dtbPetitionDate.CloseUp
         If dtbPetitionDate.Format <> DateTimePickerFormat.Long Then
             dtbPetitionDate.Format = DateTimePickerFormat.Long
         End If
@@ -628,7 +628,7 @@ Public Class IntellectualPropertyItemAddEditForm
     ''' <summary>
     ''' Same as DTP_PetitionDate_ValueChanged: picking a value marks the date as set.
     ''' </summary>
-    Private Sub dtpTechnicalDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpTechnicalDocDate.ValueChanged
+    Private Sub dtpTechnicalDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpTechnicalDocDate.ValueChanged, dtpTechnicalDocDate.CloseUp
         If dtpTechnicalDocDate.Format <> DateTimePickerFormat.Long Then
             dtpTechnicalDocDate.Format = DateTimePickerFormat.Long
         End If
@@ -636,7 +636,7 @@ Public Class IntellectualPropertyItemAddEditForm
         Button3.Enabled = True
     End Sub
 
-    Private Sub dtpSecurityDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpSecurityDocDate.ValueChanged
+    Private Sub dtpSecurityDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpSecurityDocDate.ValueChanged, dtpSecurityDocDate.CloseUp
         If dtpSecurityDocDate.Format <> DateTimePickerFormat.Long Then
             dtpSecurityDocDate.Format = DateTimePickerFormat.Long
         End If
@@ -644,7 +644,7 @@ Public Class IntellectualPropertyItemAddEditForm
         Button3.Enabled = True
     End Sub
 
-    Private Sub dtpDevelopmentFinishDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopmentFinishDate.ValueChanged
+    Private Sub dtpDevelopmentFinishDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopmentFinishDate.ValueChanged, dtpDevelopmentFinishDate.CloseUp
         If dtpDevelopmentFinishDate.Format <> DateTimePickerFormat.Long Then
             dtpDevelopmentFinishDate.Format = DateTimePickerFormat.Long
         End If
@@ -652,7 +652,7 @@ Public Class IntellectualPropertyItemAddEditForm
         Button3.Enabled = True
     End Sub
 
-    Private Sub dtpDevelopmentStartDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopmentStartDate.ValueChanged
+    Private Sub dtpDevelopmentStartDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopmentStartDate.ValueChanged, dtpDevelopmentStartDate.CloseUp
         If dtpDevelopmentStartDate.Format <> DateTimePickerFormat.Long Then
             dtpDevelopmentStartDate.Format = DateTimePickerFormat.Long
         End If
@@ -660,7 +660,7 @@ Public Class IntellectualPropertyItemAddEditForm
         Button3.Enabled = True
     End Sub
 
-    Private Sub dtpDevelopDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopDocDate.ValueChanged
+    Private Sub dtpDevelopDocDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpDevelopDocDate.ValueChanged, dtpDevelopDocDate.CloseUp
         If dtpDevelopDocDate.Format <> DateTimePickerFormat.Long Then
             dtpDevelopDocDate.Format = DateTimePickerFormat.Long
         End If
@@ -680,7 +680,7 @@ Public Class IntellectualPropertyItemAddEditForm
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If

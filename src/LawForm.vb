@@ -156,7 +156,7 @@ Public Class LawForm
         Me.Close()
     End Sub
 
-    Private Sub dtpRegistrationDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpRegistrationDate.ValueChanged
+    Private Sub dtpRegistrationDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpRegistrationDate.ValueChanged, dtpRegistrationDate.CloseUp
         ' Picking a date switches the picker from the blank " " display to a real date.
         ' btnOk_Click reads only pickers in Long format.
         dtpRegistrationDate.Format = DateTimePickerFormat.Long
@@ -166,15 +166,15 @@ Public Class LawForm
 
     End Sub
 
-    Private Sub dtpUnRegistrationDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpUnRegistrationDate.ValueChanged
+    Private Sub dtpUnRegistrationDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpUnRegistrationDate.ValueChanged, dtpUnRegistrationDate.CloseUp
         dtpUnRegistrationDate.Format = DateTimePickerFormat.Long
     End Sub
 
-    Private Sub dtpStartDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpStartDate.ValueChanged
+    Private Sub dtpStartDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpStartDate.ValueChanged, dtpStartDate.CloseUp
         dtpStartDate.Format = DateTimePickerFormat.Long
     End Sub
 
-    Private Sub dtpFinishDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFinishDate.ValueChanged
+    Private Sub dtpFinishDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFinishDate.ValueChanged, dtpFinishDate.CloseUp
         dtpFinishDate.Format = DateTimePickerFormat.Long
     End Sub
 
@@ -356,7 +356,7 @@ Public Class LawForm
         ChangeVisibleLawSubjectPersonPanel(False)
     End Sub
 
-    Private Sub dtbBirthDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbBirthDate.ValueChanged
+    Private Sub dtbBirthDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbBirthDate.ValueChanged, dtbBirthDate.CloseUp
         ' Any chosen date turns the blank Custom display into a real Long date. The guard skips
         ' reassigning a format that is already set.
         If dtbBirthDate.Format <> DateTimePickerFormat.Long Then
@@ -364,7 +364,7 @@ Public Class LawForm
         End If
     End Sub
 
-    Private Sub dtbContractDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbContractDate.ValueChanged
+    Private Sub dtbContractDate_ValueChanged(sender As Object, e As EventArgs) Handles dtbContractDate.ValueChanged, dtbContractDate.CloseUp
         If dtbContractDate.Format <> DateTimePickerFormat.Long Then
             dtbContractDate.Format = DateTimePickerFormat.Long
         End If

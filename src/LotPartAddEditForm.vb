@@ -378,7 +378,7 @@ Public Class LotPartAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         If DTP_PetitionDate.Format <> DateTimePickerFormat.Short Then DTP_PetitionDate.Format = DateTimePickerFormat.Short
         Button3.Enabled = True
     End Sub
@@ -391,7 +391,7 @@ Public Class LotPartAddEditForm
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Short Then dtpOnBalanceDate.Format = DateTimePickerFormat.Short
         Button3.Enabled = True
     End Sub

@@ -921,7 +921,7 @@ Public Class MotorRoadAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         ' Picking a date turns a blank picker back into a Short date, which AcceptData treats as
         ' entered.
         If DTP_PetitionDate.Format <> DateTimePickerFormat.Short Then DTP_PetitionDate.Format = DateTimePickerFormat.Short
@@ -1174,7 +1174,7 @@ Public Class MotorRoadAddEditForm
     End Sub
 
     'Обработка изменения значения даты принятия объекта на баланс.
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Short Then dtpOnBalanceDate.Format = DateTimePickerFormat.Short
         btnApply.Enabled = True
     End Sub

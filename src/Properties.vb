@@ -40,7 +40,7 @@ Public Class Properties
 
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
+    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged, DateTimePicker1.CloseUp
         ' Any date the user picks leaves the blank state.
         If DateTimePicker1.Format <> DateTimePickerFormat.Long Then DateTimePicker1.Format = DateTimePickerFormat.Long
     End Sub

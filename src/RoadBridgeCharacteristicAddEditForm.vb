@@ -97,7 +97,7 @@ Public Class RoadBridgeCharacteristicAddEditForm
         Me.Close()
     End Sub
 
-    Private Sub dtpDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         ' Any value change, whether picked by the user or set in code, turns the blank picker into
         ' a real date.
         If Not dtpDate.Format = DateTimePickerFormat.Long Then

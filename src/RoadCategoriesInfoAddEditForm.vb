@@ -115,7 +115,7 @@ Public Class RoadCategoriesInfoAddEditForm
     ''' <summary>
     ''' Picking a date leaves the blank state. Setting Value during Load also lands here.
     ''' </summary>
-    Private Sub dtpDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpDate.ValueChanged, dtpDate.CloseUp
         If dtpDate.Format <> DateTimePickerFormat.Long Then
             dtpDate.Format = DateTimePickerFormat.Long
         End If

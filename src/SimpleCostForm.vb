@@ -73,7 +73,7 @@ Public Class SimpleCostForm
 
     End Sub
 
-    Private Sub dtpCostDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCostDate.ValueChanged
+    Private Sub dtpCostDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCostDate.ValueChanged, dtpCostDate.CloseUp
         ' Any value change, including those made in Load, marks the date as filled by leaving
         ' Custom format.
         dtpCostDate.Format = DateTimePickerFormat.Long

@@ -511,7 +511,7 @@ Public Class TransportAddEditForm
     ''' <summary>
     ''' Picking a value leaves the blank state, so the date counts as set.
     ''' </summary>
-    Private Sub DateTimePicker2_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker2.ValueChanged
+    Private Sub DateTimePicker2_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker2.ValueChanged, DateTimePicker2.CloseUp
         If DateTimePicker2.Format <> DateTimePickerFormat.Long Then
             DateTimePicker2.Format = DateTimePickerFormat.Long
         End If
@@ -532,7 +532,7 @@ Public Class TransportAddEditForm
     End Sub
 
 
-    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
+    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged, DateTimePicker1.CloseUp
         If DateTimePicker1.Format <> DateTimePickerFormat.Long Then
             DateTimePicker1.Format = DateTimePickerFormat.Long
         End If
@@ -557,7 +557,7 @@ Public Class TransportAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(sender As Object, e As EventArgs) Handles DTP_PetitionDate.ValueChanged, DTP_PetitionDate.CloseUp
         If DTP_PetitionDate.Format <> DateTimePickerFormat.Long Then
             DTP_PetitionDate.Format = DateTimePickerFormat.Long
         End If
@@ -585,7 +585,7 @@ Public Class TransportAddEditForm
         End If
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If

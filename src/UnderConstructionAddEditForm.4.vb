@@ -383,7 +383,7 @@ Partial Public Class UnderConstructionAddEditForm
         End If
     End Sub
 
-    Private Sub DTP_PetitionDate_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtbPetitionDate.ValueChanged
+    Private Sub DTP_PetitionDate_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtbPetitionDate.ValueChanged, dtbPetitionDate.CloseUp
         ' Picking a value brings back Long format, so the chosen date is saved.
         If Not dtbPetitionDate.Format = DateTimePickerFormat.Long Then
             dtbPetitionDate.Format = DateTimePickerFormat.Long

@@ -278,7 +278,7 @@ Partial Public Class UnderConstructionAddEditForm
     ''' A date picked on a blank picker restores Long format, so the date is visible again and the
     ''' field no longer counts as unset.
     ''' </summary>
-    Private Sub dtpStartConstructionDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpStartConstructionDate.ValueChanged
+    Private Sub dtpStartConstructionDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpStartConstructionDate.ValueChanged, dtpStartConstructionDate.CloseUp
         If dtpStartConstructionDate.Format <> DateTimePickerFormat.Long Then
             dtpStartConstructionDate.Format = DateTimePickerFormat.Long
         End If
@@ -299,7 +299,7 @@ Partial Public Class UnderConstructionAddEditForm
         btnApply.Enabled = True
     End Sub
 
-    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged
+    Private Sub dtpOnBalanceDate_ValueChanged(sender As Object, e As EventArgs) Handles dtpOnBalanceDate.ValueChanged, dtpOnBalanceDate.CloseUp
         If dtpOnBalanceDate.Format <> DateTimePickerFormat.Long Then
             dtpOnBalanceDate.Format = DateTimePickerFormat.Long
         End If
