@@ -333,6 +333,7 @@ Public Class LotPartAddEditForm
                 row.SetValues(.GetObjectKind(kind), obj.Value, kind, obj.Key, row.Cells(4).Value)
                 Button3.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 

@@ -75,6 +75,7 @@ Partial Public Class MainForm
                     Dim logWindow As New LogForm
                     logWindow.logDS = logData
                     logWindow.ShowDialog()
+                    logWindow.Dispose()
                 End If
             End SyncLock
         End If
@@ -380,6 +381,7 @@ Partial Public Class MainForm
             ' Node = Nothing opens the form for a new lot.
             .Node = Nothing
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -398,6 +400,7 @@ Partial Public Class MainForm
             ' It gives Nothing when no lot has that OID.
             .Node = XMLOrg.SelectSingleNode("meta/Lots/Lot/OID[. ='" & OID & "']")
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -453,6 +456,7 @@ Partial Public Class MainForm
             .Text = "Редактирование объекта"
             .Node = XMLOrg.SelectSingleNode("meta/LotParts/LotPart/OID[. ='" & OID & "']")
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -475,6 +479,7 @@ Partial Public Class MainForm
             .ParamCount = 1
             .Node = XMLOrg.SelectSingleNode("meta/LotParts/LotPart/OID[. ='" & OID & "']")
             .ShowDialog()
+            .Dispose()
         End With
         If Not SaveOrg() Then
         End If
@@ -606,6 +611,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -619,6 +625,7 @@ Partial Public Class MainForm
             .copyOID = ""
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

@@ -22,6 +22,7 @@ Partial Public Class MainForm
             .Text = "Копирование объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
         ' The card is saved after the dialog closes, so a copied record is persisted without a
         ' separate save.
@@ -147,6 +148,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub btnEditIntellectualPropertyItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditIntellectualPropertyItem.Click
@@ -162,6 +164,7 @@ Partial Public Class MainForm
             .copyOID = ""
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub btnDeleteIntellectualPropertyItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteIntellectualPropertyItem.Click
@@ -183,6 +186,7 @@ Partial Public Class MainForm
             .Text = "Копирование объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
         If Not SaveOrg() Then
         End If
@@ -197,6 +201,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub btnEditMotorRoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditMotorRoad.Click
@@ -209,6 +214,7 @@ Partial Public Class MainForm
             .copyOID = ""
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub btnDeleteMotorRoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteMotorRoad.Click
@@ -228,6 +234,7 @@ Partial Public Class MainForm
             .Text = "Копирование объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
         If Not SaveOrg() Then
         End If

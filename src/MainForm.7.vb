@@ -176,6 +176,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -192,6 +193,7 @@ Partial Public Class MainForm
             .IsRefreshStats = False
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -206,6 +208,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -220,6 +223,7 @@ Partial Public Class MainForm
             .IsRefreshStats = False
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -235,6 +239,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -249,6 +254,7 @@ Partial Public Class MainForm
             .IsRefreshStats = False
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -263,6 +269,7 @@ Partial Public Class MainForm
             .Text = "Добавление объекта"
             .ParamCount = 1
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -277,6 +284,7 @@ Partial Public Class MainForm
             .IsRefreshStats = False
             .Text = "Редактирование объекта"
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -558,6 +566,7 @@ Partial Public Class MainForm
                 Else
                     Throw New InvalidOperationException("Не заданы параметры передачи карты.")
                 End If
+                .Dispose()
             End With
 
             ' Reached with an empty path when the folder dialog is cancelled.
@@ -699,6 +708,7 @@ Partial Public Class MainForm
                     End Select
 
                     MsgBox(uploadingMessage, uploadingMsgStyle)
+                    .Dispose()
                 End With
             Else
                 MsgBox("Карта выгружена.", MsgBoxStyle.Information)

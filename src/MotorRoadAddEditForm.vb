@@ -1015,6 +1015,7 @@ Public Class MotorRoadAddEditForm
 
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -1037,6 +1038,7 @@ Public Class MotorRoadAddEditForm
                 tbTotalLength.Text = FillTotalLength()
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -1069,6 +1071,7 @@ Public Class MotorRoadAddEditForm
                 dgvRoadConstrElements.Rows.Add(CurObjects)
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -1093,6 +1096,7 @@ Public Class MotorRoadAddEditForm
 
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -1131,6 +1135,7 @@ Public Class MotorRoadAddEditForm
                 dgvRoadCategoriesInfos.Rows.Add(CurObjects)
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -1152,6 +1157,7 @@ Public Class MotorRoadAddEditForm
 
                 btnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 

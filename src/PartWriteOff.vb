@@ -45,6 +45,7 @@ Public Class PartWriteOff
             .ParamCount = 1
             .Text = "Частичное списание"
             .ShowDialog()
+            .Dispose()
         End With
         Me.Close()
     End Sub

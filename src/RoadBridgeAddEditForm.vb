@@ -83,6 +83,7 @@ Public Class RoadBridgeAddEditForm
                 row(1) = .BridgeCharacteristicObject
                 dgvBridgeCharacteristics.Rows.Add(row)
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -105,6 +106,7 @@ Public Class RoadBridgeAddEditForm
                 dgvBridgeCharacteristics.CurrentRow.Cells(0).Value = GetCharacteristicCaption(.BridgeCharacteristicObject)
                 dgvBridgeCharacteristics.CurrentRow.Cells(1).Value = .BridgeCharacteristicObject
             End If
+            .Dispose()
         End With
     End Sub
 

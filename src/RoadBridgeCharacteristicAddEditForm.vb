@@ -218,6 +218,7 @@ Public Class RoadBridgeCharacteristicAddEditForm
                 arr(1) = .BridgeDefectCategoryObject
                 Me.dgvRoadBridgeDefectCategories.Rows.Add(arr)
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -245,6 +246,7 @@ Public Class RoadBridgeCharacteristicAddEditForm
                 Me.dgvRoadBridgeDefectCategories.CurrentRow.Cells(0).Value = GetDefectCategoryName(.BridgeDefectCategoryObject.DefectCategoryID)
                 Me.dgvRoadBridgeDefectCategories.CurrentRow.Cells(1).Value = .BridgeDefectCategoryObject
             End If
+            .Dispose()
         End With
     End Sub
 

@@ -87,6 +87,7 @@ Public Class RoadBridgeInfoAddEditForm
                 row(1) = .BridgeObject
                 dgvRoadBridges.Rows.Add(row)
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -109,6 +110,7 @@ Public Class RoadBridgeInfoAddEditForm
                 dgvRoadBridges.CurrentRow.Cells(0).Value = .BridgeObject.Name
                 dgvRoadBridges.CurrentRow.Cells(1).Value = .BridgeObject
             End If
+            .Dispose()
         End With
     End Sub
 

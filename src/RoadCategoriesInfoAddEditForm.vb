@@ -155,6 +155,7 @@ Public Class RoadCategoriesInfoAddEditForm
 
                 Me.dgvRoadPartCategoriesInfo.Rows.Add(str)
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -182,6 +183,7 @@ Public Class RoadCategoriesInfoAddEditForm
                 dgvRoadPartCategoriesInfo.CurrentRow.Cells(4).Value = GetDictName("RoadTrafficLaneCount", .RoadPartCategoriesInfoObject.TrafficLaneCountID)
                 dgvRoadPartCategoriesInfo.CurrentRow.Cells(5).Value = .RoadPartCategoriesInfoObject
             End If
+            .Dispose()
         End With
     End Sub
 

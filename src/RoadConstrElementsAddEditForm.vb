@@ -92,6 +92,7 @@ Public Class RoadConstrElementsAddEditForm
                 row(1) = .BridgeInfoObject
                 dgvRoadBridgeInfo.Rows.Add(row)
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -109,6 +110,7 @@ Public Class RoadConstrElementsAddEditForm
                 dgvRoadBridgeInfo.CurrentRow.Cells(0).Value = .BridgeInfoObject.BridgeInfoDate.Value.Date
                 dgvRoadBridgeInfo.CurrentRow.Cells(1).Value = .BridgeInfoObject
             End If
+            .Dispose()
         End With
     End Sub
 

@@ -435,6 +435,7 @@ Public Class Utils
                 attachmentSettings.DGV.Rows.Add(Nothing, .AttachmentInfo.Name, .AttachmentInfo.FileName, .AttachmentInfo)
                 attachmentSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -464,6 +465,7 @@ Public Class Utils
 
                 attachmentSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -506,6 +508,7 @@ Public Class Utils
                 lawSettings.DGV.Rows.Add(Nothing, law(1).ToString, law(2), law(3), law(4), law(5), law(6), law(7))
                 lawSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
 
     End Sub
@@ -586,6 +589,7 @@ Public Class Utils
                 lawSettings.DGV.CurrentRow.Cells(7).Value = .LawInfo
                 lawSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -613,6 +617,7 @@ Public Class Utils
                 techPassportSettings.DGV.Rows.Add(Nothing, techPassport(1), techPassport(2), techPassport(3))
                 techPassportSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -640,6 +645,7 @@ Public Class Utils
                 If .dtpDate.Format = DateTimePickerFormat.Long Then techPassportSettings.DGV.CurrentRow.Cells(2).Value = .dtpDate.Value.Date Else techPassportSettings.DGV.CurrentRow.Cells(2).Value = Nothing
                 techPassportSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -666,6 +672,7 @@ Public Class Utils
                 cadPassportSettings.DGV.Rows.Add(Nothing, cadPassport(1), cadPassport(2), cadPassport(3))
                 cadPassportSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -691,6 +698,7 @@ Public Class Utils
                 If .dtpDate.Format = DateTimePickerFormat.Long Then cadPassportSettings.DGV.CurrentRow.Cells(2).Value = .dtpDate.Value.Date Else cadPassportSettings.DGV.CurrentRow.Cells(2).Value = Nothing
                 cadPassportSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -717,6 +725,7 @@ Public Class Utils
                 constrElemSettings.DGV.Rows.Add(Nothing, constrElem(1), constrElem(2), constrElem(3), constrElem(4))
                 constrElemSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
 
@@ -742,6 +751,7 @@ Public Class Utils
 
                 constrElemSettings.BtnApply.Enabled = True
             End If
+            .Dispose()
         End With
     End Sub
     Public Shared Sub RemoveConstrElem(constrElemSettings As ConstrElemSettings)
