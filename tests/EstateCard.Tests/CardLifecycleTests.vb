@@ -101,11 +101,22 @@ Public Class CardLifecycleTests
         Assert.Contains("должны быть заполнены", UiHarness.Messages.Last())
 
         FillRequired(main)
+        ' A save that fails, here over two attachments of one object under one file name, keeps the
+        ' window too.
+        For i = 1 To 2
+            main.Attachments.Add(New EstateCard.AttachmentInfo With {.FileName = "a.txt", .ObjectID = "1", .ObjectKindID = "1", .Data = {}})
+        Next
+        UiHarness.Answers.Enqueue(DialogResult.Yes)
+        main.Close()
+        Assert.False(main.IsDisposed)
+        Assert.StartsWith("В процессе сохранения вложений произошла ошибка", UiHarness.Messages.Last())
+        main.Attachments.Clear()
+
         UiHarness.Answers.Enqueue(DialogResult.Yes)
         main.Close()
         Assert.True(main.IsDisposed)
-        Assert.Equal(4, UiHarness.Messages.Count)
-        Assert.All({0, 1, 3}, Sub(i) Assert.Equal("Данные изменены! Сохранить?", UiHarness.Messages(i)))
+        Assert.Equal(6, UiHarness.Messages.Count)
+        Assert.All({0, 1, 3, 5}, Sub(i) Assert.Equal("Данные изменены! Сохранить?", UiHarness.Messages(i)))
         Assert.Equal("4343000000", Saved("Org.xml").SelectSingleNode("meta/Org/Inn").InnerText)
 
         ' No closes without saving.
@@ -178,7 +189,19 @@ Public Class CardLifecycleTests
         Dim building = Saved("Org.xml").SelectSingleNode("meta/Buildings/Building")
         Assert.NotNull(building("Laws"))
         Assert.NotNull(building("ConstrHousingStocks"))
+        Assert.NotNull(building("ChangeReason"))
         Assert.Equal("Школа", main.DGV_Building.Rows(0).Cells(1).Value)
+
+        ' A card without a Buildings section still gets its apartments' housing stocks.
+        card = MakeCardFile("v202.ece", Sub(org)
+                                           org.SelectSingleNode("meta/version").InnerText = "2.0.2"
+                                           org.DocumentElement.RemoveChild(org.SelectSingleNode("meta/Buildings"))
+                                           org.SelectSingleNode("meta/Apartments").InnerXml =
+                                               "<Apartment>" & main.AddNodeApart().Replace("<ConstrHousingStocks/>", "") & "</Apartment>"
+                                       End Sub)
+        UiHarness.OnFileDialog(card)
+        main.ИзФайлаToolStripMenuItem.PerformClick()
+        Assert.NotNull(Saved("Org.xml").SelectSingleNode("meta/Apartments/Apartment/ConstrHousingStocks"))
         UiHarness.CloseMain()
     End Sub
 

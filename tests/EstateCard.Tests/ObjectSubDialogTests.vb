@@ -161,6 +161,36 @@ Public Class ObjectSubDialogTests
     End Sub
 
     <Fact>
+    Public Sub EditingALawKeepsItsUnregistrationNumberAndAKindChangeDropsItsContractDate()
+        Dim main = Start()
+        WithBuilding(main, Sub(b)
+                               Answer(Of LawForm)(Sub(l)
+                                                      Pick(l.cbLawKind, "Наем жилого помещения")
+                                                      l.dtpStartDate.Value = New Date(2025, 3, 1)
+                                                      l.dtbContractDate.Value = New Date(2025, 2, 1)
+                                                      l.btnOk.PerformClick()
+                                                  End Sub)
+                               Press(b.btnAddLaw)
+                           End Sub)
+        Dim law = Building(main).SelectSingleNode("Laws/Law")
+        Assert.Equal(New Date(2025, 2, 1), CDate(law("ContractDate").InnerText))
+        law("UnRegistrationNo").InnerText = "77"
+
+        WithBuilding(main, Sub(b)
+                               Answer(Of LawForm)(Sub(l)
+                                                      Pick(l.cbLawKind, "Федеральная собственность")
+                                                      l.btnOk.PerformClick()
+                                                  End Sub)
+                               b.dgvLaws.CurrentCell = b.dgvLaws.Rows(0).Cells(1)
+                               Press(b.btnEditLaw)
+                           End Sub, edit:=True)
+        law = Building(main).SelectSingleNode("Laws/Law")
+        Assert.Equal("Федеральная собственность", law("LawKind").InnerText)
+        Assert.Equal("", law("ContractDate").InnerText)
+        Assert.Equal("77", law("UnRegistrationNo").InnerText)
+    End Sub
+
+    <Fact>
     Public Sub TenancyOfServiceHousingNeedsTheWholePerson()
         Dim main = Start()
         Dim lawRows = 0
