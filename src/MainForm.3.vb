@@ -371,9 +371,9 @@ Partial Public Class MainForm
             Dim bName = filterSettings.ByName
             Dim bShowObjectsWithInvalidCosts = filterSettings.ShowObjectsWithInvalidCosts
             If Not String.IsNullOrEmpty(bName) Then
-                ' The element text is uppercased but ByName is not, so a filter containing
-                ' lowercase letters never matches. An object is hidden only when neither Name nor
-                ' InventaryNo contains the filter.
+                ' Both the element text and ByName (in GetFilterSettings) are uppercased, so case
+                ' does not matter. An object is hidden only when neither Name nor InventaryNo
+                ' contains the filter.
                 Dim b1 = Not loadXmlObject("Name").InnerText.ToUpper.Contains(bName)
                 Dim b2 = Not loadXmlObject("InventaryNo").InnerText.ToUpper.Contains(bName)
                 If b1 And b2 Then
