@@ -1,5 +1,6 @@
 ''' <summary>
-''' The dialogs of issue 7, each opened from its caller in the running program.
+''' The part write-off, production volume, bridge and financial report dialogs, each opened from
+''' its caller in the running program.
 ''' </summary>
 Public Class DialogsTests
 
