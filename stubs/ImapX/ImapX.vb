@@ -33,9 +33,12 @@ Namespace ImapX
             Return _client.IsAuthenticated
         End Function
 
+        Private _folders As CommonFolderCollection
+
         Public ReadOnly Property Folders As CommonFolderCollection
             Get
-                Return New CommonFolderCollection(_client)
+                If _folders Is Nothing Then _folders = New CommonFolderCollection(_client)
+                Return _folders
             End Get
         End Property
 
@@ -53,6 +56,8 @@ Namespace ImapX
         Implements IEnumerable(Of Folder)
 
         Private ReadOnly _client As MailKit.Net.Imap.ImapClient
+        ' Listed from the server on the first enumeration only, as the library keeps a loaded collection.
+        Private _listed As List(Of Folder)
 
         Friend Sub New(client As MailKit.Net.Imap.ImapClient)
             _client = client
@@ -70,7 +75,10 @@ Namespace ImapX
         End Property
 
         Public Function GetEnumerator() As IEnumerator(Of Folder) Implements IEnumerable(Of Folder).GetEnumerator
-            Return _client.GetFolder(_client.PersonalNamespaces(0)).GetSubfolders().Select(Function(f) New Folder(f)).GetEnumerator()
+            If _listed Is Nothing Then
+                _listed = _client.GetFolder(_client.PersonalNamespaces(0)).GetSubfolders().Select(Function(f) New Folder(f)).ToList()
+            End If
+            Return _listed.GetEnumerator()
         End Function
 
         Private Function GetNonGenericEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
