@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Dialog for a note and two dated cost lists. The caller reads ResOK after the dialog closes to
 ''' decide whether to save.
 ''' </summary>
@@ -142,8 +142,7 @@ Public Class BudgetOrRealCostAddEditFrom
 
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        ' This also undoes an earlier Apply, so Apply followed by Cancel reports nothing to save.
-        ResOK = False
+        ' The caller resets ResOK before showing, so it stays True only after an Apply.
         Me.Close()
     End Sub
 

@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Объекты незавершенного строительства: the register's buttons through UnderConstructionAddEditForm
 ''' and its cost dialogs.
 ''' </summary>
@@ -215,16 +215,21 @@ Public Class UnderConstructionTests
         Assert.Equal("2500", sums.SelectSingleNode("RealCostOnDates/RealCostOnDate/CostValue").InnerText)
         Assert.Equal(New Date(2023, 4, 1), CDate(sums.SelectSingleNode("RealCostOnDates/RealCostOnDate/CostDate").InnerText))
 
-        ' Reopened, the sums come back from the card into the edit dialog's two grids.
+        ' Reopened, the sums come back from the card into the edit dialog's two grids. A deletion
+        ' applied there and then closed with Cancel is kept.
         Dim budget As String = Nothing, real As String = Nothing, comment As String = Nothing
         OnDialog(Of EstateCard.UnderConstructionAddEditForm)(Sub(f)
                                                                Press(f.btnEditBoRCost)
-                                                               f.btnCancel.PerformClick()
+                                                               f.btnOk.PerformClick()
                                                            End Sub)
         OnDialog(Of EstateCard.BudgetOrRealCostAddEditFrom)(Sub(b)
                                                               comment = b.rtbComment.Text
                                                               budget = b.dgvBudgetCostOnDate.Rows(0).Cells(0).Value & " " & b.dgvBudgetCostOnDate.Rows(0).Cells(1).Value
                                                               real = b.dgvRealCostOnDate.Rows(0).Cells(0).Value & " " & b.dgvRealCostOnDate.Rows(0).Cells(1).Value
+                                                              ShowTabsOf(b.dgvRealCostOnDate)
+                                                              b.dgvRealCostOnDate.CurrentCell = b.dgvRealCostOnDate.Rows(0).Cells(0)
+                                                              Press(b.btnDeleteRealCost)
+                                                              Press(b.btnApply)
                                                               b.btnCancel.PerformClick()
                                                           End Sub)
         Press(main.btnEditUnderConstruction)
@@ -233,6 +238,9 @@ Public Class UnderConstructionTests
         Assert.Equal("Бюджет 2023", comment)
         Assert.Equal("3000 " & New Date(2023, 2, 1).ToShortDateString, budget)
         Assert.Equal("2500 " & New Date(2023, 4, 1).ToShortDateString, real)
+        sums = Objects(main)(0).SelectSingleNode("BudgetOrRealCostOnDates/BudgetOrRealCostOnDate")
+        Assert.Equal(1, sums.SelectNodes("BudgetCostOnDates/BudgetCostOnDate").Count)
+        Assert.Equal(0, sums.SelectNodes("RealCostOnDates/RealCostOnDate").Count)
     End Sub
 
     <Fact>
