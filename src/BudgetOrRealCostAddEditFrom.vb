@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Dialog for a note and two dated cost lists. The caller reads ResOK after the dialog closes to
 ''' decide whether to save.
 ''' </summary>

@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Объекты незавершенного строительства: the register's buttons through UnderConstructionAddEditForm
 ''' and its cost dialogs.
 ''' </summary>
